@@ -1,0 +1,2 @@
+Partial Class DataSet24
+End Class
