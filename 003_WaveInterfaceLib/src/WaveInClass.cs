@@ -93,5 +93,11 @@ namespace WaveInterfaceLib
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void AboutBox();
+
+        public virtual extern event _DWaveInEvents_OnPausedFlagChangeEventHandler OnPausedFlagChange;
+        public virtual extern event _DWaveInEvents_OnBusyFlagChangeEventHandler OnBusyFlagChange;
+        public virtual extern event _DWaveInEvents_OnDoneEventHandler OnDone;
+        public virtual extern event _DWaveInEvents_OnOpenEventHandler OnOpen;
+        public virtual extern event _DWaveInEvents_OnCloseEventHandler OnClose;
     }
 }

@@ -91,5 +91,11 @@ namespace WaveInterfaceLib
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern void AboutBox();
+
+        public virtual extern event _DWaveOutEvents_OnPausedFlagChangeEventHandler OnPausedFlagChange;
+        public virtual extern event _DWaveOutEvents_OnBusyFlagChangeEventHandler OnBusyFlagChange;
+        public virtual extern event _DWaveOutEvents_OnDoneEventHandler OnDone;
+        public virtual extern event _DWaveOutEvents_OnOpenEventHandler OnOpen;
+        public virtual extern event _DWaveOutEvents_OnCloseEventHandler OnClose;
     }
 }

@@ -87,7 +87,6 @@ namespace WaveInterfaceLib
     /// COM.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveInEvents_OnCloseEventHandler();
 
     /// <summary>
@@ -125,21 +124,17 @@ namespace WaveInterfaceLib
     }
 
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveInEvents_OnOpenEventHandler();
 
     /// <summary>
     /// Its signature must match OnDone exactly (short, int, bool), or the event sink will not bind.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveInEvents_OnDoneEventHandler(short BufferIndex, int BytesRecorded, bool bStopped);
 
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveInEvents_OnBusyFlagChangeEventHandler();
 
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveInEvents_OnPausedFlagChangeEventHandler();
 }

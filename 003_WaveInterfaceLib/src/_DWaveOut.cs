@@ -122,26 +122,21 @@ namespace WaveInterfaceLib
         void OnPausedFlagChange();
     }
 
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DWaveOutEvents_OnOpenEventHandler();
 
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DWaveOutEvents_OnCloseEventHandler();
 
     /// <summary>
     /// Its signature must match the playback OnDone (short, bool) for the sink to bind.
     /// </summary>
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DWaveOutEvents_OnDoneEventHandler(short BufferIndex, bool bStopped);
 
     [ComVisible(false)]
-    [TypeLibType(16)]
     public delegate void _DWaveOutEvents_OnBusyFlagChangeEventHandler();
 
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DWaveOutEvents_OnPausedFlagChangeEventHandler();
 }
