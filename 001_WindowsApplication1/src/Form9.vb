@@ -84,7 +84,7 @@ Public Class Form9
                             t_st(Val(name(0) - 1)) = Val(name(1))
                             ' Times are seconds counted from 1970/1/1, with no time zone
                             ' conversion. For example, 86400 shows as 1970/01/02 00:00:00.
-                            wk_date = DateAdd(DateInterval.Second, Val(name(1)), "1970/1/1")
+                            wk_date = DateAdd(DateInterval.Second, Val(name(1)), #1/1/1970#)
                             string_time = wk_date.ToString("yyyy/MM/dd HH:mm:ss")
                             item.SubItems.Add(string_time)
 
@@ -92,7 +92,7 @@ Public Class Form9
                             '通知終了時刻をドット間隔に知らせるために保持
                             t_end(Val(name(0) - 1)) = Val(name(2))
 
-                            wk_date = DateAdd(DateInterval.Second, Val(name(2)), "1970/1/1")
+                            wk_date = DateAdd(DateInterval.Second, Val(name(2)), #1/1/1970#)
                             string_time = wk_date.ToString("yyyy/MM/dd HH:mm:ss")
                             item.SubItems.Add(string_time)
 
@@ -101,7 +101,7 @@ Public Class Form9
                             If name(3) <> "" Then
                                 'ドット通知結果用。  着信終了時刻をドット間隔に知らせるために保持
                                 c_end(Val(name(0) - 1)) = Val(name(3))
-                                wk_date = DateAdd(DateInterval.Second, Val(name(3)), "1970/1/1")
+                                wk_date = DateAdd(DateInterval.Second, Val(name(3)), #1/1/1970#)
                                 string_time = wk_date.ToString("yyyy/MM/dd HH:mm:ss")
                                 item.SubItems.Add(string_time)
                             Else
@@ -288,12 +288,12 @@ Public Class Form9
                             ' A result code of 0 means there is no test result, so all three
                             ' columns stay blank. Times in this list are shown to the minute only.
                             If Val(name(3)) <> 0 Then
-                                wk_date = DateAdd(DateInterval.Second, Val(name(1)), "1970/1/1")
+                                wk_date = DateAdd(DateInterval.Second, Val(name(1)), #1/1/1970#)
                                 string_time = wk_date.ToString("yyyy/MM/dd HH:mm")
                                 item.SubItems.Add(string_time)
 
 
-                                wk_date = DateAdd(DateInterval.Second, Val(name(2)), "1970/1/1")
+                                wk_date = DateAdd(DateInterval.Second, Val(name(2)), #1/1/1970#)
                                 string_time = wk_date.ToString("yyyy/MM/dd HH:mm")
                                 item.SubItems.Add(string_time)
                                 name1 = f54.test_kaitou_set(Val(name(3)))
