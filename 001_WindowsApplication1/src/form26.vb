@@ -34,11 +34,11 @@ Public Class Form26
     Private LhaCommand As String    'Lha命令
 
     'UNLHA.dll 関数定義
-    Declare Function Unlha Lib "Unlha32" (ByVal hWnd As Integer, ByVal szCmdLine As String, ByVal szOutPut As String, ByVal dwSize As Integer) As Integer
+    Declare Function Unlha Lib "Unlha32" (ByVal hWnd As Integer, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal szCmdLine As String, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal szOutPut As String, ByVal dwSize As Integer) As Integer
     Declare Function UnlhaGetVersion Lib "Unlha32" () As Short
     Declare Function UnlhaGetSubVersion Lib "Unlha32" () As Short
     Declare Function UnlhaGetRunning Lib "Unlha32" () As Integer
-    Declare Function UnlhaCheckArchive Lib "Unlha32" (ByVal szFileName As String, ByVal iMode As Integer) As Integer
+    Declare Function UnlhaCheckArchive Lib "Unlha32" (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal szFileName As String, ByVal iMode As Integer) As Integer
 
 
 #Region " コード はコンポーネント デザイナーで生成されたものです "
