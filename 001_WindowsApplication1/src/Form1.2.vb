@@ -14,7 +14,7 @@ Partial Public Class Form1
 
         ' The button is redrawn unpressed before any check, so it looks released even when the
         ' action is refused.
-        Me.PictureBox8.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\設定･登録 淵なし.bmp")
+        Me.PictureBox8.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\設定・登録 淵なし.bmp")
 
         ' Without LAN there is no device to ask, so every state check and the device request are
         ' skipped.

@@ -21,6 +21,12 @@ Partial Public Class Form1
         ' Every path built in this form starts from this value, captured once at load.
         _Application_StartupPath = Application.StartupPath
 
+        ' Resting images of the buttons whose MouseUp alone sets them (the same files).
+        PictureBox8.Image = Image.FromFile(_Application_StartupPath & "\bmp\設定・登録 淵なし.bmp")
+        PictureBox7.Image = Image.FromFile(_Application_StartupPath & "\bmp\結果・集計 淵なしver2.bmp")
+        PictureBox9.Image = Image.FromFile(_Application_StartupPath & "\bmp\ファイル管理 淵なし.bmp")
+        PictureBox10.Image = Image.FromFile(_Application_StartupPath & "\bmp\終了 淵なし.bmp")
+
         If System.IO.Directory.Exists(_Application_StartupPath & "\app_file") = False Then
             System.IO.Directory.CreateDirectory(_Application_StartupPath & "\app_file")
         End If

@@ -1,4 +1,4 @@
-Partial Public Class Form10
+Partial Public Class Form49
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -401,9 +401,6 @@ Partial Public Class Form10
                     Label60.BackColor = ColorTranslator.FromWin32(jouhou_rinji_color)
             End Select
         End If
-
-    End Sub
-    Private Sub Button51_Click(sender As Object, e As EventArgs) Handles Button51.Click
 
     End Sub
 End Class

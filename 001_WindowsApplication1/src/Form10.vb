@@ -1,128 +1,21 @@
-Partial Public Class Form10
+Partial Public Class Form49
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' grp_select is indexed by group number minus one. A 1 marks a group already added to
-    ''' ListView4, so a group named in several steps or fields is listed and counted once.
-    ''' </summary>
-    Dim grp_select() As Integer
     ''' <summary>
     ''' grp_button gets 1 at row index i for each group that has members, and 0 at group number
     ''' minus one for each group listed in a step. These two indexes only agree when row i holds
     ''' グループ番号 i+1.
     ''' </summary>
-    Dim grp_button() As Integer
+    Dim grp_button(Jouhou_Group_Max - 1) As Integer
 
-    Friend WithEvents ListView4 As System.Windows.Forms.ListView
-    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Label60 As System.Windows.Forms.Label
-    Friend WithEvents Label59 As System.Windows.Forms.Label
-    Friend WithEvents Label58 As System.Windows.Forms.Label
-    Friend WithEvents Label57 As System.Windows.Forms.Label
-    Friend WithEvents Label56 As System.Windows.Forms.Label
-    Friend WithEvents Label55 As System.Windows.Forms.Label
-    Friend WithEvents Label54 As System.Windows.Forms.Label
-    Friend WithEvents Label53 As System.Windows.Forms.Label
-    Friend WithEvents Label52 As System.Windows.Forms.Label
-    Friend WithEvents Label51 As System.Windows.Forms.Label
-    Friend WithEvents Label49 As System.Windows.Forms.Label
-    Friend WithEvents Label48 As System.Windows.Forms.Label
-    Friend WithEvents Label47 As System.Windows.Forms.Label
-    Friend WithEvents Label46 As System.Windows.Forms.Label
-    Friend WithEvents Label45 As System.Windows.Forms.Label
-    Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents Label43 As System.Windows.Forms.Label
-    Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents Label41 As System.Windows.Forms.Label
-    Friend WithEvents Label40 As System.Windows.Forms.Label
-    Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents Label38 As System.Windows.Forms.Label
-    Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents Label35 As System.Windows.Forms.Label
-    Friend WithEvents Label34 As System.Windows.Forms.Label
-    Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents Label32 As System.Windows.Forms.Label
-    Friend WithEvents Label31 As System.Windows.Forms.Label
-    Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents Label28 As System.Windows.Forms.Label
-    Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents Label24 As System.Windows.Forms.Label
-    Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Button50 As System.Windows.Forms.Button
-    Friend WithEvents Button49 As System.Windows.Forms.Button
-    Friend WithEvents Button48 As System.Windows.Forms.Button
-    Friend WithEvents Button47 As System.Windows.Forms.Button
-    Friend WithEvents Button46 As System.Windows.Forms.Button
-    Friend WithEvents Button45 As System.Windows.Forms.Button
-    Friend WithEvents Button44 As System.Windows.Forms.Button
-    Friend WithEvents Button43 As System.Windows.Forms.Button
-    Friend WithEvents Button42 As System.Windows.Forms.Button
-    Friend WithEvents Button41 As System.Windows.Forms.Button
-    Friend WithEvents Button40 As System.Windows.Forms.Button
-    Friend WithEvents Button39 As System.Windows.Forms.Button
-    Friend WithEvents Button38 As System.Windows.Forms.Button
-    Friend WithEvents Button37 As System.Windows.Forms.Button
-    Friend WithEvents Button36 As System.Windows.Forms.Button
-    Friend WithEvents Button35 As System.Windows.Forms.Button
-    Friend WithEvents Button34 As System.Windows.Forms.Button
-    Friend WithEvents Button33 As System.Windows.Forms.Button
-    Friend WithEvents Button32 As System.Windows.Forms.Button
-    Friend WithEvents Button31 As System.Windows.Forms.Button
-    Friend WithEvents Button30 As System.Windows.Forms.Button
-    Friend WithEvents Button29 As System.Windows.Forms.Button
-    Friend WithEvents Button28 As System.Windows.Forms.Button
-    Friend WithEvents Button27 As System.Windows.Forms.Button
-    Friend WithEvents Button26 As System.Windows.Forms.Button
-    Friend WithEvents Button25 As System.Windows.Forms.Button
-    Friend WithEvents Button24 As System.Windows.Forms.Button
-    Friend WithEvents Button23 As System.Windows.Forms.Button
-    Friend WithEvents Button22 As System.Windows.Forms.Button
-    Friend WithEvents Button21 As System.Windows.Forms.Button
-    Friend WithEvents Button20 As System.Windows.Forms.Button
-    Friend WithEvents Button19 As System.Windows.Forms.Button
-    Friend WithEvents Button18 As System.Windows.Forms.Button
-    Friend WithEvents Button17 As System.Windows.Forms.Button
-    Friend WithEvents Button16 As System.Windows.Forms.Button
-    Friend WithEvents Button15 As System.Windows.Forms.Button
-    Friend WithEvents Button14 As System.Windows.Forms.Button
-    Friend WithEvents Button13 As System.Windows.Forms.Button
-    Friend WithEvents Button12 As System.Windows.Forms.Button
-    Friend WithEvents Button11 As System.Windows.Forms.Button
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents Button8 As System.Windows.Forms.Button
-    Friend WithEvents Button7 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Fills the 情報別 tables, shows the current step values, empties ListView4, and then hands the
-    ''' colour reset and button setup to f11.
+    ''' Fills the 情報別 tables, shows the current step values, empties ListView4, and then resets the
+    ''' colours and sets up the group buttons.
     ''' </summary>
     Private Sub Form10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -136,7 +29,7 @@ Partial Public Class Form10
 
 
         '************************************冗長 START**********************************************
-        f11.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " + _Application_StartupPath + "\情報別.mdb"
+        f11.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " + _Application_StartupPath + "\情報別通知.mdb"
         f11.情報別通知Adapter1.Fill(f11.情報別通知DataSet, "情報別通知")
 
         '************************************冗長 END**********************************************
@@ -151,10 +44,10 @@ Partial Public Class Form10
 
         ListView4.Items.Clear()
 
-        f11.clr_dsp_color()
+        clr_dsp_color()
 
         '****************冗長********************START****************
-        f11.settei_button_ld()
+        settei_button_ld()
 
         onoff1 = 0
         '****************冗長**************************************END****************
@@ -181,8 +74,9 @@ Partial Public Class Form10
 
         '*********************グループ設定　ファイルのOPEN************************
         f27.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " + _Application_StartupPath + "\グループ設定.mdb"
-        ' The dataset is cleared at the end of this method, so each call starts from an empty
-        ' table and Rows(i) means the same row every time.
+        ' The dataset is cleared before the Fill, so each call starts from an empty table and Rows(i)
+        ' means the same row every time. The rows stay loaded for the group buttons' clicks.
+        f27.グループ内容DataSet.Clear()
         f27.グループ情報内容Adapter1.Fill(f27.グループ内容DataSet, "グループ設定内容")
 
         '*****************グループ設定用button dsiplay 準備　********************
@@ -669,20 +563,16 @@ Partial Public Class Form10
             i = i + 1
         End While
 
-        ' Column 4 is renamed unless both menus are nonzero. ListView4 must have at least five
-        ' columns, or Columns(4) throws.
+        ' The count column (2) is renamed unless both menus are nonzero.
         If ninzuu_set_menu <> 0 Then
             If ninzuu_naiyou_menu = 0 Then
-                ListView4.Columns(4).Text = "設定人数"
+                ListView4.Columns(2).Text = "設定人数"
             End If
         Else
-            ListView4.Columns(4).Text = "設定人数"
+            ListView4.Columns(2).Text = "設定人数"
         End If
         TextBox13.Text = CType(jouhou_set_group_suu, String)
 
-        ' Clearing here makes the next Fill start from an empty table instead of adding rows to
-        ' the old ones.
-        f27.グループ内容DataSet.Clear()
         f27.OleDbConnection1.Close()
 
     End Sub

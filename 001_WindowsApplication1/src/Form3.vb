@@ -22,6 +22,9 @@ Partial Public Class Form3
     Dim kojn_kensaku_md As Integer '個人検索メニュー遷移時に立てるフラグ
     Dim col_select_md As Integer '何列目でソートしているのかカウント
     Private listViewItemSorter As ListViewItemComparer
+    Dim kojin_a As Integer '登録・上書きする個人情報のオフセット値（１から）
+    Dim kojin_settei_jouhou(5) As Integer '電話１～３、メール１・２、ポケベルの使用（保存後）
+    Dim kojin_settei_jouhou_before(5) As Integer '同上（保存前）
 
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -2,11 +2,11 @@ Partial Public Class Form49
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Holds the chosen groups, one Integer per entry. It is declared without bounds, so it is
-    ''' Nothing until it is given a size by ReDim or an assignment. A clear zeroes its entries
-    ''' without resizing it, so after a clear every entry is 0 and the length is unchanged.
+    ''' Holds the chosen groups, one Integer per group number minus one. A 1 marks a group already
+    ''' added to ListView4, so a group named in several steps or fields is listed and counted once.
+    ''' A clear zeroes its entries without resizing it.
     ''' </summary>
-    Dim grp_select() As Integer
+    Dim grp_select(Jouhou_Group_Max - 1) As Integer
 
     Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
 
@@ -134,10 +134,7 @@ Partial Public Class Form49
     Private Sub Button52_Click(sender As System.Object, e As System.EventArgs) Handles Button52.Click
         'クリアボタン
         ListView4.Items.Clear()
-        ' Array.Clear sets every element of grp_select to 0 but keeps the array's length, so the
-        ' array must already have a size when the clear button is pressed. On Nothing it throws
-        ' ArgumentNullException, and the count, TextBox13 and the colours are then left as they
-        ' were.
+        ' Array.Clear sets every element of grp_select to 0 but keeps the array's length.
         Array.Clear(grp_select, 0, grp_select.Length)
         ' The group count is zeroed in the same step as ListView4 and grp_select, so it never
         ' reports groups that are no longer listed or selected. Anything that reads

@@ -5,13 +5,14 @@ Partial Public Class Form5
     Inherits System.Windows.Forms.Form
 
     Private folder_select As Integer
-    Private ch_sel() As Integer
+    Private ch_sel(4) As Integer
 
     ''' <summary>
     ''' The native library is loaded on the first call, so a missing DLL fails at conversion time
     ''' rather than when the form loads.
     ''' </summary>
     Private Declare Function linear2ulaw Lib "WaveConvert.dll" (ByVal pcm_val As Integer) As Byte
+    Private Declare Function ulaw2linear Lib "WaveConvert.dll" (ByVal u_val As Byte) As Integer
 
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox

@@ -3,11 +3,11 @@ Partial Public Class Form6
     Inherits System.Windows.Forms.Form
 
     Dim f_moni_dsp_chuu As Boolean
-    Dim thread_form_dlg As thread_form_delegate
+    Dim thread_form_dlg As thread_form_delegate = AddressOf dataset_form
     Dim thread_label_text As String
     Dim thread_listview_width As Integer
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
         If _joutai = 16 Then '通知開始中
 
@@ -52,7 +52,7 @@ Partial Public Class Form6
         End If
     End Sub
 
-    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs) Handles Button10.Click
         If _joutai <> 0 Then
 
             ' Adding a group is allowed only in states 5 and 6, and then only for modes 1, 6, 7,
@@ -286,7 +286,7 @@ Partial Public Class Form6
                                 ' The end time is in seconds since 1970/1/1 and is shown with no
                                 ' time-zone shift. For example, 86400 shows as 1970/01/02
                                 ' 00:00:00.
-                                thread_str = DateAdd(DateInterval.Second, kekka_tsuuch_end_jikoku, "1970/1/1").ToString("yyyy/MM/dd HH:mm:ss")
+                                thread_str = DateAdd(DateInterval.Second, kekka_tsuuch_end_jikoku, #1/1/1970#).ToString("yyyy/MM/dd HH:mm:ss")
                             Else
                                 thread_str = ""
                             End If

@@ -308,7 +308,7 @@ Partial Public Class Form6
 			i = hairetsu(0)("通知時刻")
 			' The stored value is seconds counted from 1970/1/1, and no time-zone conversion is
 			' applied. For example, 3600 prints as 01時00分.
-			tsuchi_time = DateAdd(DateInterval.Second, i, "1970/1/1")
+			tsuchi_time = DateAdd(DateInterval.Second, i, #1/1/1970#)
 			j = Hour(tsuchi_time)
 			' The hour and minute are padded to two digits, so 7 becomes "07" and the columns stay
 			' aligned.
@@ -386,7 +386,7 @@ Partial Public Class Form6
 			' A time of 0 means no send event. It prints as eight blanks, the same character count
 			' as "HH時MM分  ".
 			If i <> 0 Then
-				tsuchi_time = DateAdd(DateInterval.Second, i, "1970/1/1")
+				tsuchi_time = DateAdd(DateInterval.Second, i, #1/1/1970#)
 				j = Hour(tsuchi_time)
 				If j < 10 Then
 					s = "0" & j
@@ -409,7 +409,7 @@ Partial Public Class Form6
 			' A time of 0 means no receive event, and it is blanked the same way.
 			i = hairetsu(0)("受信時刻")
 			If i <> 0 Then
-				tsuchi_time = DateAdd(DateInterval.Second, i, "1970/1/1")
+				tsuchi_time = DateAdd(DateInterval.Second, i, #1/1/1970#)
 				j = Hour(tsuchi_time)
 				If j < 10 Then
 					s = "0" & j

@@ -62,7 +62,7 @@ Partial Public Class Form6
                     ' The stored value is seconds from 1970/1/1 with no time zone shift; for
                     ' example, 86400 shows as 1970/01/02 00:00:00. A value of 0 or non-numeric
                     ' text leaves the cell blank.
-                    jikoku_tel_str = DateAdd(DateInterval.Second, tel_no, "1970/1/1").ToString("yyyy/MM/dd HH:mm:ss")
+                    jikoku_tel_str = DateAdd(DateInterval.Second, tel_no, #1/1/1970#).ToString("yyyy/MM/dd HH:mm:ss")
                 Else
                     jikoku_tel_str = ""
                 End If
@@ -187,14 +187,14 @@ Partial Public Class Form6
                 ' Same epoch-second conversion as the phone time, with 0 meaning blank.
                 tel_no = Val(tsuuchi_buf(read_no).mail1_s_jikoku_)
                 If tel_no <> 0 Then
-                    jikoku_mail_str = DateAdd(DateInterval.Second, tel_no, "1970/1/1").ToString("yyyy/MM/dd HH:mm:ss")
+                    jikoku_mail_str = DateAdd(DateInterval.Second, tel_no, #1/1/1970#).ToString("yyyy/MM/dd HH:mm:ss")
                 Else
                     jikoku_mail_str = ""
                 End If
                 .Add(jikoku_mail_str)
                 tel_no = Val(tsuuchi_buf(read_no).mail_j_jikoku_)
                 If tel_no <> 0 Then
-                    jikoku_mail_str = DateAdd(DateInterval.Second, tel_no, "1970/1/1").ToString("yyyy/MM/dd HH:mm:ss")
+                    jikoku_mail_str = DateAdd(DateInterval.Second, tel_no, #1/1/1970#).ToString("yyyy/MM/dd HH:mm:ss")
                 Else
                     jikoku_mail_str = ""
                 End If
@@ -312,7 +312,7 @@ Partial Public Class Form6
         End Select
     End Sub
     '送信待機時に送信中を表示点滅
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         ' f_kensaku_chuu allows only one search window. If one is already open, nothing happens
         ' and it does not get focus.
         If f_kensaku_chuu = 0 Then
@@ -323,7 +323,7 @@ Partial Public Class Form6
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' f_moni_chuu allows only one monitor window. A second click brings the existing one to
         ' the front.
         If f_moni_chuu = 0 Then
@@ -336,7 +336,7 @@ Partial Public Class Form6
     End Sub
 
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         While (lan_rqcommand <> 0)
             lan_thread.Join(100)
@@ -419,7 +419,7 @@ Partial Public Class Form6
 
 
     'リストビュークリック
-    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         ' クリックされたのが 1 列目かどうか調べる
         If e.Column = 0 Then
             ' 1 列目をクリックした場合、1 列目の値が数値であると想定し、
@@ -456,7 +456,7 @@ Partial Public Class Form6
         Me.ListView1.Sort()
     End Sub
     'リストビュークリック
-    Private Sub ListView3_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListView3_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView3.ColumnClick
         ' クリックされたのが 1 列目かどうか調べる
         If e.Column = 0 Then
             ' 1 列目をクリックした場合、1 列目の値が数値であると想定し、
@@ -490,7 +490,7 @@ Partial Public Class Form6
     ''' hassinn_dsp cycles 0→1→2→3→0. Ticks 0 and 1 draw plain, tick 2 draws salmon with a border,
     ''' and tick 3 only resets the counter, so the salmon look stays for 2 of every 4 ticks.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If hassinn_dsp < 2 Then
             Label10.BackColor = Color.BlanchedAlmond
             Label10.BorderStyle = BorderStyle.None
