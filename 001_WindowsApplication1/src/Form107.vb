@@ -372,6 +372,9 @@ load_error:
 
     End Sub
 
+    ' ウィンドウの移動 (WM_SYSCOMMAND の wParam)
+    Private Const SC_MOVE As Integer = &HF010
+
     ' フォームに関するWindowsメッセージを処理するWndProcのオーバーライド
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' ウィンドウの移動コマンドでない場合

@@ -493,7 +493,7 @@ Partial Public Class Form108
         End If
     End Sub
 
-    Private Sub ComboBox28_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ComboBox28.KeyPress
+    Private Sub ComboBox28_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ComboBox28.KeyPress, ComboBox29.KeyPress, ComboBox30.KeyPress, ComboBox31.KeyPress, ComboBox32.KeyPress, ComboBox177.KeyPress, ComboBox178.KeyPress, ComboBox179.KeyPress, ComboBox180.KeyPress
         If nonNumberEntered Then
             e.Handled = True
         End If
@@ -730,11 +730,141 @@ Partial Public Class Form108
         End If
     End Sub
 
-    Private Sub CheckBox54_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CheckBox54.KeyPress
+    Private Sub CheckBox54_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CheckBox54.KeyPress, CheckBox55.KeyPress, CheckBox56.KeyPress
         If nonNumberEntered Then
             e.Handled = True
         End If
     End Sub
 
+    ''' <summary>
+    ''' Enter moves from each answer-target check box to that answer's dial value, as
+    ''' CheckBox53_KeyDown does for answer 1. Any other key has its character discarded.
+    ''' </summary>
+    Private Sub CheckBox54_KeyDown(sender As Object, e As KeyEventArgs) Handles CheckBox54.KeyDown, CheckBox55.KeyDown, CheckBox56.KeyDown
+        nonNumberEntered = False
+        If e.KeyCode = "13" Then
+            If sender Is CheckBox54 Then
+                TextBox5.Focus()
+            ElseIf sender Is CheckBox55 Then
+                TextBox7.Focus()
+            Else
+                TextBox9.Focus()
+            End If
+        Else
+            nonNumberEntered = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The answer names refuse ' , and " as they are typed; the save-time check refuses the rest.
+    ''' </summary>
+    Private Sub TextBox3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox3.KeyPress, TextBox4.KeyPress, TextBox6.KeyPress, TextBox8.KeyPress
+        Select Case e.KeyChar
+            Case "'"c, ","c, ChrW(34)
+                e.Handled = True
+            Case Else
+                If nonNumberEntered Then
+                    e.Handled = True
+                End If
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves from each answer name to that answer's message combo.
+    ''' </summary>
+    Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyDown, TextBox4.KeyDown, TextBox6.KeyDown, TextBox8.KeyDown
+        nonNumberEntered = False
+        If e.KeyCode = "13" Then
+            If sender Is TextBox3 Then
+                ComboBox29.Focus()
+            ElseIf sender Is TextBox4 Then
+                ComboBox30.Focus()
+            ElseIf sender Is TextBox6 Then
+                ComboBox31.Focus()
+            Else
+                ComboBox32.Focus()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves from each answer's message combo to its time-reply combo. Every other key has
+    ''' its character discarded, so typing cannot change the combo text.
+    ''' </summary>
+    Private Sub ComboBox29_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBox29.KeyDown, ComboBox30.KeyDown, ComboBox31.KeyDown, ComboBox32.KeyDown
+        nonNumberEntered = False
+        If e.KeyCode = "13" Then
+            If sender Is ComboBox29 Then
+                ComboBox177.Focus()
+            ElseIf sender Is ComboBox30 Then
+                ComboBox178.Focus()
+            ElseIf sender Is ComboBox31 Then
+                ComboBox179.Focus()
+            Else
+                ComboBox180.Focus()
+            End If
+        Else
+            nonNumberEntered = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves from each time-reply combo to the next answer: its target check box, or its
+    ''' dial value when the headcount limit is off (as TextBox11_KeyDown does). After answer 4 it
+    ''' moves to the first mail reply.
+    ''' </summary>
+    Private Sub ComboBox177_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBox177.KeyDown, ComboBox178.KeyDown, ComboBox179.KeyDown, ComboBox180.KeyDown
+        nonNumberEntered = False
+        If e.KeyCode = "13" Then
+            If sender Is ComboBox177 Then
+                If ninzuu_set_menu <> 0 Then CheckBox54.Focus() Else TextBox5.Focus()
+            ElseIf sender Is ComboBox178 Then
+                If ninzuu_set_menu <> 0 Then CheckBox55.Focus() Else TextBox7.Focus()
+            ElseIf sender Is ComboBox179 Then
+                If ninzuu_set_menu <> 0 Then CheckBox56.Focus() Else TextBox9.Focus()
+            Else
+                TextBox1.Focus()
+            End If
+        Else
+            nonNumberEntered = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The dial boxes drop a just-typed ' , " or any two-byte character through f2.moji_chk.
+    ''' </summary>
+    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged, TextBox5.TextChanged, TextBox7.TextChanged, TextBox9.TextChanged, TextBox10.TextChanged, TextBox11.TextChanged, TextBox73.TextChanged
+        f2.moji_chk(CType(sender, TextBox))
+    End Sub
+
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        'モジュールヘルプ表示
+        f4.pdf_file_open(_Application_StartupPath & "\help\ARS-800ﾊﾟｿｺﾝHELP.pdf")
+    End Sub
+
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
+        '設定表印刷（共通設定）
+        Dim fm_print52 As Form52
+        print_mode = 1
+        print_select_mode = 4
+        fm_print52 = New Form52
+        fm_print52.ShowDialog()
+        fm_print52.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Returns how many of ' ( ) , the string holds. 0 means none, and an empty string gives 0.
+    ''' </summary>
+    Public Function str_check(ByVal ss As String) As Integer
+        Dim moji As String, i As Integer, CNT As Integer
+        CNT = 0
+        For i = 0 To Len(ss) - 1
+            moji = Mid(ss, i + 1, 1)
+            If moji = "'" Or moji = "(" Or moji = ")" Or moji = "," Then
+                CNT = CNT + 1
+            End If
+        Next i
+        str_check = CNT
+    End Function
 
 End Class

@@ -8,8 +8,8 @@ Imports Microsoft.VisualBasic.ControlChars
 Partial Public Class Form34
     Inherits System.Windows.Forms.Form
 
-  Dim frm1 As Form132
-  Dim frm2 As Form133
+  Dim frm1 As New Form132
+  Dim frm2 As New Form133
 
   ''' <summary>
   ''' This flag is shared by every key handler on the form. Each KeyDown clears it first, so a value

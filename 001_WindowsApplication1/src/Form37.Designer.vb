@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form37
     Inherits System.Windows.Forms.Form
 
@@ -29,4 +30,63 @@ Partial Class Form37
     Friend WithEvents 設定Adapter1 As System.Data.OleDb.OleDbDataAdapter
     Friend WithEvents Kaisen_DataSet As WindowsApplication1.DataSet2
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label228 As System.Windows.Forms.Label
+    Friend WithEvents Label227 As System.Windows.Forms.Label
+    Friend WithEvents Label226 As System.Windows.Forms.Label
+    Friend WithEvents Label268 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox72 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label224 As System.Windows.Forms.Label
+    Friend WithEvents Label225 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox71 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label222 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label253 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label215 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox77 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents Label208 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents Label211 As System.Windows.Forms.Label
 End Class

@@ -498,16 +498,16 @@ Partial Public Class Form52
 
                         ' Times are seconds added to 1970/1/1 with no time zone change; e.g. 86400
                         ' prints 1970/01/02 00:00:00.
-                        start_time = DateAdd(DateInterval.Second, Val(tbuff(1)), "1970/1/1")
+                        start_time = DateAdd(DateInterval.Second, Val(tbuff(1)), #1/1/1970#)
                         fs.WriteLine("　　通知開始時刻　：　" & start_time.ToString("yyyy/MM/dd HH:mm:ss"))
 
-                        end_time = DateAdd(DateInterval.Second, Val(tbuff(2)), "1970/1/1")
+                        end_time = DateAdd(DateInterval.Second, Val(tbuff(2)), #1/1/1970#)
                         fs.WriteLine("　　通知終了時刻　：　" & end_time.ToString("yyyy/MM/dd HH:mm:ss"))
 
                         ' An empty field 3 omits the arrival end line, but the field itself must
                         ' still be present.
                         If tbuff(3) <> "" Then
-                            jushou_end_time = DateAdd(DateInterval.Second, Val(tbuff(3)), "1970/1/1")
+                            jushou_end_time = DateAdd(DateInterval.Second, Val(tbuff(3)), #1/1/1970#)
                             fs.WriteLine("　　着信終了時刻　：　" & jushou_end_time.ToString("yyyy/MM/dd HH:mm:ss"))
                         End If
                         ' beforeValue is a Double, so a fractional code matches no case. That,

@@ -111,10 +111,10 @@ Partial Public Class Form52
 
                     ' Times are seconds counted from 1970/1/1 00:00 with no time-zone change. For
                     ' example, 86400 prints as 1970/01/02 00:00.
-                    st_time = DateAdd(DateInterval.Second, Val(cp(1)), "1970/1/1")
+                    st_time = DateAdd(DateInterval.Second, Val(cp(1)), #1/1/1970#)
                     w_msg = w_msg & st_time.ToString("yyyy/MM/dd HH:mm") & "　 　"
 
-                    en_time = DateAdd(DateInterval.Second, Val(cp(2)), "1970/1/1")
+                    en_time = DateAdd(DateInterval.Second, Val(cp(2)), #1/1/1970#)
                     w_msg = w_msg & en_time.ToString("yyyy/MM/dd HH:mm") & "　 　"
                     kaitou_m = f54.test_kaitou_set(Val(cp(3)))
                     kaitou_m = f50.moji_string_henkan(kaitou_m, 8, 0)

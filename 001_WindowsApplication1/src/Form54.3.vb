@@ -128,7 +128,7 @@ Partial Friend Class Form54
 
             ' New StringBuilder(String) takes the text as its initial content, so column 0 starts
             ' the line.
-            Dim sbgrp As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp.Append(joho(1) & ",")                         'グループ名
             sbgrp.Append(joho(2) & ",")                         'グループ区分
             sbgrp.Append(joho(3) & ",")                         'アクセス方法
@@ -136,7 +136,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 1).ItemArray
-            Dim sbgrp1 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp1 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp1.Append(joho(1) & ",")                         'グループ名
             sbgrp1.Append(joho(2) & ",")                         'グループ区分
             sbgrp1.Append(joho(3) & ",")                         'アクセス方法
@@ -144,7 +144,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp1)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 2).ItemArray
-            Dim sbgrp2 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp2 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp2.Append(joho(1) & ",")                         'グループ名
             sbgrp2.Append(joho(2) & ",")                         'グループ区分
             sbgrp2.Append(joho(3) & ",")                         'アクセス方法
@@ -152,7 +152,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp2)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 3).ItemArray
-            Dim sbgrp3 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp3 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp3.Append(joho(1) & ",")                         'グループ名
             sbgrp3.Append(joho(2) & ",")                         'グループ区分
             sbgrp3.Append(joho(3) & ",")                         'アクセス方法
@@ -160,7 +160,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp3)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 4).ItemArray
-            Dim sbgrp4 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp4 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp4.Append(joho(1) & ",")                         'グループ名
             sbgrp4.Append(joho(2) & ",")                         'グループ区分
             sbgrp4.Append(joho(3) & ",")                         'アクセス方法
@@ -168,7 +168,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp4)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 5).ItemArray
-            Dim sbgrp5 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp5 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp5.Append(joho(1) & ",")                         'グループ名
             sbgrp5.Append(joho(2) & ",")                         'グループ区分
             sbgrp5.Append(joho(3) & ",")                         'アクセス方法
@@ -176,7 +176,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp5)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 6).ItemArray
-            Dim sbgrp6 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp6 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp6.Append(joho(1) & ",")                         'グループ名
             sbgrp6.Append(joho(2) & ",")                         'グループ区分
             sbgrp6.Append(joho(3) & ",")                         'アクセス方法
@@ -184,7 +184,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp6)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 7).ItemArray
-            Dim sbgrp7 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp7 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp7.Append(joho(1) & ",")                         'グループ名
             sbgrp7.Append(joho(2) & ",")                         'グループ区分
             sbgrp7.Append(joho(3) & ",")                         'アクセス方法
@@ -192,7 +192,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp7)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 8).ItemArray
-            Dim sbgrp8 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp8 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp8.Append(joho(1) & ",")                         'グループ名
             sbgrp8.Append(joho(2) & ",")                         'グループ区分
             sbgrp8.Append(joho(3) & ",")                         'アクセス方法
@@ -200,7 +200,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp8)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 9).ItemArray
-            Dim sbgrp9 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp9 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp9.Append(joho(1) & ",")                         'グループ名
             sbgrp9.Append(joho(2) & ",")                         'グループ区分
             sbgrp9.Append(joho(3) & ",")                         'アクセス方法
@@ -212,7 +212,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 10).ItemArray
-            Dim sbgrp10 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp10 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp10.Append(joho(1) & ",")                         'グループ名
             sbgrp10.Append(joho(2) & ",")                         'グループ区分
             sbgrp10.Append(joho(3) & ",")                         'アクセス方法
@@ -220,7 +220,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp10)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 11).ItemArray
-            Dim sbgrp11 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp11 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp11.Append(joho(1) & ",")                         'グループ名
             sbgrp11.Append(joho(2) & ",")                         'グループ区分
             sbgrp11.Append(joho(3) & ",")                         'アクセス方法
@@ -228,7 +228,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp11)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 12).ItemArray
-            Dim sbgrp12 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp12 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp12.Append(joho(1) & ",")                         'グループ名
             sbgrp12.Append(joho(2) & ",")                         'グループ区分
             sbgrp12.Append(joho(3) & ",")                         'アクセス方法
@@ -236,7 +236,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp12)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 13).ItemArray
-            Dim sbgrp13 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp13 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp13.Append(joho(1) & ",")                         'グループ名
             sbgrp13.Append(joho(2) & ",")                         'グループ区分
             sbgrp13.Append(joho(3) & ",")                         'アクセス方法
@@ -244,7 +244,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp13)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 14).ItemArray
-            Dim sbgrp14 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp14 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp14.Append(joho(1) & ",")                         'グループ名
             sbgrp14.Append(joho(2) & ",")                         'グループ区分
             sbgrp14.Append(joho(3) & ",")                         'アクセス方法
@@ -252,7 +252,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp14)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 15).ItemArray
-            Dim sbgrp15 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp15 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp15.Append(joho(1) & ",")                         'グループ名
             sbgrp15.Append(joho(2) & ",")                         'グループ区分
             sbgrp15.Append(joho(3) & ",")                         'アクセス方法
@@ -260,7 +260,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp15)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 16).ItemArray
-            Dim sbgrp16 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp16 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp16.Append(joho(1) & ",")                         'グループ名
             sbgrp16.Append(joho(2) & ",")                         'グループ区分
             sbgrp16.Append(joho(3) & ",")                         'アクセス方法
@@ -268,7 +268,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp16)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 17).ItemArray
-            Dim sbgrp17 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp17 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp17.Append(joho(1) & ",")                         'グループ名
             sbgrp17.Append(joho(2) & ",")                         'グループ区分
             sbgrp17.Append(joho(3) & ",")                         'アクセス方法
@@ -276,7 +276,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp17)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 18).ItemArray
-            Dim sbgrp18 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp18 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp18.Append(joho(1) & ",")                         'グループ名
             sbgrp18.Append(joho(2) & ",")                         'グループ区分
             sbgrp18.Append(joho(3) & ",")                         'アクセス方法
@@ -284,7 +284,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp18)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 19).ItemArray
-            Dim sbgrp19 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp19 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp19.Append(joho(1) & ",")                         'グループ名
             sbgrp19.Append(joho(2) & ",")                         'グループ区分
             sbgrp19.Append(joho(3) & ",")                         'アクセス方法
@@ -294,7 +294,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 20).ItemArray
-            Dim sbgrp20 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp20 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp20.Append(joho(1) & ",")                         'グループ名
             sbgrp20.Append(joho(2) & ",")                         'グループ区分
             sbgrp20.Append(joho(3) & ",")                         'アクセス方法
@@ -302,7 +302,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp20)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 21).ItemArray
-            Dim sbgrp21 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp21 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp21.Append(joho(1) & ",")                         'グループ名
             sbgrp21.Append(joho(2) & ",")                         'グループ区分
             sbgrp21.Append(joho(3) & ",")                         'アクセス方法
@@ -310,7 +310,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp21)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 22).ItemArray
-            Dim sbgrp22 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp22 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp22.Append(joho(1) & ",")                         'グループ名
             sbgrp22.Append(joho(2) & ",")                         'グループ区分
             sbgrp22.Append(joho(3) & ",")                         'アクセス方法
@@ -318,7 +318,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp22)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 23).ItemArray
-            Dim sbgrp23 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp23 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp23.Append(joho(1) & ",")                         'グループ名
             sbgrp23.Append(joho(2) & ",")                         'グループ区分
             sbgrp23.Append(joho(3) & ",")                         'アクセス方法
@@ -326,7 +326,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp23)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 24).ItemArray
-            Dim sbgrp24 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp24 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp24.Append(joho(1) & ",")                         'グループ名
             sbgrp24.Append(joho(2) & ",")                         'グループ区分
             sbgrp24.Append(joho(3) & ",")                         'アクセス方法
@@ -334,7 +334,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp24)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 25).ItemArray
-            Dim sbgrp25 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp25 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp25.Append(joho(1) & ",")                         'グループ名
             sbgrp25.Append(joho(2) & ",")                         'グループ区分
             sbgrp25.Append(joho(3) & ",")                         'アクセス方法
@@ -342,7 +342,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp25)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 26).ItemArray
-            Dim sbgrp26 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp26 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp26.Append(joho(1) & ",")                         'グループ名
             sbgrp26.Append(joho(2) & ",")                         'グループ区分
             sbgrp26.Append(joho(3) & ",")                         'アクセス方法
@@ -350,7 +350,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp26)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 27).ItemArray
-            Dim sbgrp27 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp27 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp27.Append(joho(1) & ",")                         'グループ名
             sbgrp27.Append(joho(2) & ",")                         'グループ区分
             sbgrp27.Append(joho(3) & ",")                         'アクセス方法
@@ -358,7 +358,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp27)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 28).ItemArray
-            Dim sbgrp28 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp28 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp28.Append(joho(1) & ",")                         'グループ名
             sbgrp28.Append(joho(2) & ",")                         'グループ区分
             sbgrp28.Append(joho(3) & ",")                         'アクセス方法
@@ -366,7 +366,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp28)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 29).ItemArray
-            Dim sbgrp29 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp29 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp29.Append(joho(1) & ",")                         'グループ名
             sbgrp29.Append(joho(2) & ",")                         'グループ区分
             sbgrp29.Append(joho(3) & ",")                         'アクセス方法
@@ -376,7 +376,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 30).ItemArray
-            Dim sbgrp30 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp30 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp30.Append(joho(1) & ",")                         'グループ名
             sbgrp30.Append(joho(2) & ",")                         'グループ区分
             sbgrp30.Append(joho(3) & ",")                         'アクセス方法
@@ -384,7 +384,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp30)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 31).ItemArray
-            Dim sbgrp31 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp31 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp31.Append(joho(1) & ",")                         'グループ名
             sbgrp31.Append(joho(2) & ",")                         'グループ区分
             sbgrp31.Append(joho(3) & ",")                         'アクセス方法
@@ -392,7 +392,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp31)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 32).ItemArray
-            Dim sbgrp32 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp32 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp32.Append(joho(1) & ",")                         'グループ名
             sbgrp32.Append(joho(2) & ",")                         'グループ区分
             sbgrp32.Append(joho(3) & ",")                         'アクセス方法
@@ -400,7 +400,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp32)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 33).ItemArray
-            Dim sbgrp33 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp33 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp33.Append(joho(1) & ",")                         'グループ名
             sbgrp33.Append(joho(2) & ",")                         'グループ区分
             sbgrp33.Append(joho(3) & ",")                         'アクセス方法
@@ -408,7 +408,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp33)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 34).ItemArray
-            Dim sbgrp34 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp34 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp34.Append(joho(1) & ",")                         'グループ名
             sbgrp34.Append(joho(2) & ",")                         'グループ区分
             sbgrp34.Append(joho(3) & ",")                         'アクセス方法
@@ -416,7 +416,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp34)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 35).ItemArray
-            Dim sbgrp35 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp35 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp35.Append(joho(1) & ",")                         'グループ名
             sbgrp35.Append(joho(2) & ",")                         'グループ区分
             sbgrp35.Append(joho(3) & ",")                         'アクセス方法
@@ -424,7 +424,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp35)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 36).ItemArray
-            Dim sbgrp36 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp36 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp36.Append(joho(1) & ",")                         'グループ名
             sbgrp36.Append(joho(2) & ",")                         'グループ区分
             sbgrp36.Append(joho(3) & ",")                         'アクセス方法
@@ -432,7 +432,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp36)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 37).ItemArray
-            Dim sbgrp37 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp37 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp37.Append(joho(1) & ",")                         'グループ名
             sbgrp37.Append(joho(2) & ",")                         'グループ区分
             sbgrp37.Append(joho(3) & ",")                         'アクセス方法
@@ -440,7 +440,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp37)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 38).ItemArray
-            Dim sbgrp38 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp38 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp38.Append(joho(1) & ",")                         'グループ名
             sbgrp38.Append(joho(2) & ",")                         'グループ区分
             sbgrp38.Append(joho(3) & ",")                         'アクセス方法
@@ -448,7 +448,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp38)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 39).ItemArray
-            Dim sbgrp39 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp39 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp39.Append(joho(1) & ",")                         'グループ名
             sbgrp39.Append(joho(2) & ",")                         'グループ区分
             sbgrp39.Append(joho(3) & ",")                         'アクセス方法
@@ -458,7 +458,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 40).ItemArray
-            Dim sbgrp40 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp40 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp40.Append(joho(1) & ",")                         'グループ名
             sbgrp40.Append(joho(2) & ",")                         'グループ区分
             sbgrp40.Append(joho(3) & ",")                         'アクセス方法
@@ -466,7 +466,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp40)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 41).ItemArray
-            Dim sbgrp41 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp41 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp41.Append(joho(1) & ",")                         'グループ名
             sbgrp41.Append(joho(2) & ",")                         'グループ区分
             sbgrp41.Append(joho(3) & ",")                         'アクセス方法
@@ -474,7 +474,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp41)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 42).ItemArray
-            Dim sbgrp42 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp42 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp42.Append(joho(1) & ",")                         'グループ名
             sbgrp42.Append(joho(2) & ",")                         'グループ区分
             sbgrp42.Append(joho(3) & ",")                         'アクセス方法
@@ -482,7 +482,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp42)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 43).ItemArray
-            Dim sbgrp43 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp43 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp43.Append(joho(1) & ",")                         'グループ名
             sbgrp43.Append(joho(2) & ",")                         'グループ区分
             sbgrp43.Append(joho(3) & ",")                         'アクセス方法
@@ -490,7 +490,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp43)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 44).ItemArray
-            Dim sbgrp44 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp44 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp44.Append(joho(1) & ",")                         'グループ名
             sbgrp44.Append(joho(2) & ",")                         'グループ区分
             sbgrp44.Append(joho(3) & ",")                         'アクセス方法
@@ -498,7 +498,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp44)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 45).ItemArray
-            Dim sbgrp45 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp45 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp45.Append(joho(1) & ",")                         'グループ名
             sbgrp45.Append(joho(2) & ",")                         'グループ区分
             sbgrp45.Append(joho(3) & ",")                         'アクセス方法
@@ -506,7 +506,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp45)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 46).ItemArray
-            Dim sbgrp46 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp46 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp46.Append(joho(1) & ",")                         'グループ名
             sbgrp46.Append(joho(2) & ",")                         'グループ区分
             sbgrp46.Append(joho(3) & ",")                         'アクセス方法
@@ -514,7 +514,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp46)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 47).ItemArray
-            Dim sbgrp47 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp47 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp47.Append(joho(1) & ",")                         'グループ名
             sbgrp47.Append(joho(2) & ",")                         'グループ区分
             sbgrp47.Append(joho(3) & ",")                         'アクセス方法
@@ -522,7 +522,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp47)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 48).ItemArray
-            Dim sbgrp48 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp48 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp48.Append(joho(1) & ",")                         'グループ名
             sbgrp48.Append(joho(2) & ",")                         'グループ区分
             sbgrp48.Append(joho(3) & ",")                         'アクセス方法
@@ -530,7 +530,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp48)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 49).ItemArray
-            Dim sbgrp49 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp49 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp49.Append(joho(1) & ",")                         'グループ名
             sbgrp49.Append(joho(2) & ",")                         'グループ区分
             sbgrp49.Append(joho(3) & ",")                         'アクセス方法
@@ -540,7 +540,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 50).ItemArray
-            Dim sbgrp50 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp50 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp50.Append(joho(1) & ",")                         'グループ名
             sbgrp50.Append(joho(2) & ",")                         'グループ区分
             sbgrp50.Append(joho(3) & ",")                         'アクセス方法
@@ -548,7 +548,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp50)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 51).ItemArray
-            Dim sbgrp51 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp51 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp51.Append(joho(1) & ",")                         'グループ名
             sbgrp51.Append(joho(2) & ",")                         'グループ区分
             sbgrp51.Append(joho(3) & ",")                         'アクセス方法
@@ -556,7 +556,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp51)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 52).ItemArray
-            Dim sbgrp52 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp52 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp52.Append(joho(1) & ",")                         'グループ名
             sbgrp52.Append(joho(2) & ",")                         'グループ区分
             sbgrp52.Append(joho(3) & ",")                         'アクセス方法
@@ -564,7 +564,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp52)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 53).ItemArray
-            Dim sbgrp53 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp53 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp53.Append(joho(1) & ",")                         'グループ名
             sbgrp53.Append(joho(2) & ",")                         'グループ区分
             sbgrp53.Append(joho(3) & ",")                         'アクセス方法
@@ -572,7 +572,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp53)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 54).ItemArray
-            Dim sbgrp54 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp54 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp54.Append(joho(1) & ",")                         'グループ名
             sbgrp54.Append(joho(2) & ",")                         'グループ区分
             sbgrp54.Append(joho(3) & ",")                         'アクセス方法
@@ -580,7 +580,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp54)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 55).ItemArray
-            Dim sbgrp55 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp55 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp55.Append(joho(1) & ",")                         'グループ名
             sbgrp55.Append(joho(2) & ",")                         'グループ区分
             sbgrp55.Append(joho(3) & ",")                         'アクセス方法
@@ -588,7 +588,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp55)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 56).ItemArray
-            Dim sbgrp56 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp56 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp56.Append(joho(1) & ",")                         'グループ名
             sbgrp56.Append(joho(2) & ",")                         'グループ区分
             sbgrp56.Append(joho(3) & ",")                         'アクセス方法
@@ -596,7 +596,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp56)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 57).ItemArray
-            Dim sbgrp57 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp57 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp57.Append(joho(1) & ",")                         'グループ名
             sbgrp57.Append(joho(2) & ",")                         'グループ区分
             sbgrp57.Append(joho(3) & ",")                         'アクセス方法
@@ -604,7 +604,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp57)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 58).ItemArray
-            Dim sbgrp58 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp58 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp58.Append(joho(1) & ",")                         'グループ名
             sbgrp58.Append(joho(2) & ",")                         'グループ区分
             sbgrp58.Append(joho(3) & ",")                         'アクセス方法
@@ -612,7 +612,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp58)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 59).ItemArray
-            Dim sbgrp59 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp59 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp59.Append(joho(1) & ",")                         'グループ名
             sbgrp59.Append(joho(2) & ",")                         'グループ区分
             sbgrp59.Append(joho(3) & ",")                         'アクセス方法
@@ -622,7 +622,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 60).ItemArray
-            Dim sbgrp60 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp60 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp60.Append(joho(1) & ",")                         'グループ名
             sbgrp60.Append(joho(2) & ",")                         'グループ区分
             sbgrp60.Append(joho(3) & ",")                         'アクセス方法
@@ -630,7 +630,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp60)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 61).ItemArray
-            Dim sbgrp61 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp61 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp61.Append(joho(1) & ",")                         'グループ名
             sbgrp61.Append(joho(2) & ",")                         'グループ区分
             sbgrp61.Append(joho(3) & ",")                         'アクセス方法
@@ -638,7 +638,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp61)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 62).ItemArray
-            Dim sbgrp62 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp62 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp62.Append(joho(1) & ",")                         'グループ名
             sbgrp62.Append(joho(2) & ",")                         'グループ区分
             sbgrp62.Append(joho(3) & ",")                         'アクセス方法
@@ -646,7 +646,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp62)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 63).ItemArray
-            Dim sbgrp63 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp63 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp63.Append(joho(1) & ",")                         'グループ名
             sbgrp63.Append(joho(2) & ",")                         'グループ区分
             sbgrp63.Append(joho(3) & ",")                         'アクセス方法
@@ -654,7 +654,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp63)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 64).ItemArray
-            Dim sbgrp64 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp64 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp64.Append(joho(1) & ",")                         'グループ名
             sbgrp64.Append(joho(2) & ",")                         'グループ区分
             sbgrp64.Append(joho(3) & ",")                         'アクセス方法
@@ -662,7 +662,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp64)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 65).ItemArray
-            Dim sbgrp65 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp65 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp65.Append(joho(1) & ",")                         'グループ名
             sbgrp65.Append(joho(2) & ",")                         'グループ区分
             sbgrp65.Append(joho(3) & ",")                         'アクセス方法
@@ -670,7 +670,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp65)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 66).ItemArray
-            Dim sbgrp66 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp66 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp66.Append(joho(1) & ",")                         'グループ名
             sbgrp66.Append(joho(2) & ",")                         'グループ区分
             sbgrp66.Append(joho(3) & ",")                         'アクセス方法
@@ -678,7 +678,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp66)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 67).ItemArray
-            Dim sbgrp67 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp67 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp67.Append(joho(1) & ",")                         'グループ名
             sbgrp67.Append(joho(2) & ",")                         'グループ区分
             sbgrp67.Append(joho(3) & ",")                         'アクセス方法
@@ -686,7 +686,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp67)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 68).ItemArray
-            Dim sbgrp68 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp68 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp68.Append(joho(1) & ",")                         'グループ名
             sbgrp68.Append(joho(2) & ",")                         'グループ区分
             sbgrp68.Append(joho(3) & ",")                         'アクセス方法
@@ -694,7 +694,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp68)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 69).ItemArray
-            Dim sbgrp69 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp69 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp69.Append(joho(1) & ",")                         'グループ名
             sbgrp69.Append(joho(2) & ",")                         'グループ区分
             sbgrp69.Append(joho(3) & ",")                         'アクセス方法
@@ -704,7 +704,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 70).ItemArray
-            Dim sbgrp70 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp70 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp70.Append(joho(1) & ",")                         'グループ名
             sbgrp70.Append(joho(2) & ",")                         'グループ区分
             sbgrp70.Append(joho(3) & ",")                         'アクセス方法
@@ -712,7 +712,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp70)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 71).ItemArray
-            Dim sbgrp71 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp71 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp71.Append(joho(1) & ",")                         'グループ名
             sbgrp71.Append(joho(2) & ",")                         'グループ区分
             sbgrp71.Append(joho(3) & ",")                         'アクセス方法
@@ -720,7 +720,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp71)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 72).ItemArray
-            Dim sbgrp72 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp72 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp72.Append(joho(1) & ",")                         'グループ名
             sbgrp72.Append(joho(2) & ",")                         'グループ区分
             sbgrp72.Append(joho(3) & ",")                         'アクセス方法
@@ -728,7 +728,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp72)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 73).ItemArray
-            Dim sbgrp73 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp73 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp73.Append(joho(1) & ",")                         'グループ名
             sbgrp73.Append(joho(2) & ",")                         'グループ区分
             sbgrp73.Append(joho(3) & ",")                         'アクセス方法
@@ -736,7 +736,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp73)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 74).ItemArray
-            Dim sbgrp74 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp74 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp74.Append(joho(1) & ",")                         'グループ名
             sbgrp74.Append(joho(2) & ",")                         'グループ区分
             sbgrp74.Append(joho(3) & ",")                         'アクセス方法
@@ -744,7 +744,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp74)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 75).ItemArray
-            Dim sbgrp75 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp75 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp75.Append(joho(1) & ",")                         'グループ名
             sbgrp75.Append(joho(2) & ",")                         'グループ区分
             sbgrp75.Append(joho(3) & ",")                         'アクセス方法
@@ -752,7 +752,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp75)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 76).ItemArray
-            Dim sbgrp76 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp76 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp76.Append(joho(1) & ",")                         'グループ名
             sbgrp76.Append(joho(2) & ",")                         'グループ区分
             sbgrp76.Append(joho(3) & ",")                         'アクセス方法
@@ -760,7 +760,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp76)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 77).ItemArray
-            Dim sbgrp77 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp77 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp77.Append(joho(1) & ",")                         'グループ名
             sbgrp77.Append(joho(2) & ",")                         'グループ区分
             sbgrp77.Append(joho(3) & ",")                         'アクセス方法
@@ -768,7 +768,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp77)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 78).ItemArray
-            Dim sbgrp78 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp78 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp78.Append(joho(1) & ",")                         'グループ名
             sbgrp78.Append(joho(2) & ",")                         'グループ区分
             sbgrp78.Append(joho(3) & ",")                         'アクセス方法
@@ -776,7 +776,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp78)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 79).ItemArray
-            Dim sbgrp79 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp79 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp79.Append(joho(1) & ",")                         'グループ名
             sbgrp79.Append(joho(2) & ",")                         'グループ区分
             sbgrp79.Append(joho(3) & ",")                         'アクセス方法
@@ -786,7 +786,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 80).ItemArray
-            Dim sbgrp80 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp80 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp80.Append(joho(1) & ",")                         'グループ名
             sbgrp80.Append(joho(2) & ",")                         'グループ区分
             sbgrp80.Append(joho(3) & ",")                         'アクセス方法
@@ -794,7 +794,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp80)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 81).ItemArray
-            Dim sbgrp81 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp81 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp81.Append(joho(1) & ",")                         'グループ名
             sbgrp81.Append(joho(2) & ",")                         'グループ区分
             sbgrp81.Append(joho(3) & ",")                         'アクセス方法
@@ -802,7 +802,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp81)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 82).ItemArray
-            Dim sbgrp82 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp82 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp82.Append(joho(1) & ",")                         'グループ名
             sbgrp82.Append(joho(2) & ",")                         'グループ区分
             sbgrp82.Append(joho(3) & ",")                         'アクセス方法
@@ -810,7 +810,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp82)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 83).ItemArray
-            Dim sbgrp83 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp83 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp83.Append(joho(1) & ",")                         'グループ名
             sbgrp83.Append(joho(2) & ",")                         'グループ区分
             sbgrp83.Append(joho(3) & ",")                         'アクセス方法
@@ -818,7 +818,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp83)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 84).ItemArray
-            Dim sbgrp84 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp84 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp84.Append(joho(1) & ",")                         'グループ名
             sbgrp84.Append(joho(2) & ",")                         'グループ区分
             sbgrp84.Append(joho(3) & ",")                         'アクセス方法
@@ -826,7 +826,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp84)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 85).ItemArray
-            Dim sbgrp85 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp85 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp85.Append(joho(1) & ",")                         'グループ名
             sbgrp85.Append(joho(2) & ",")                         'グループ区分
             sbgrp85.Append(joho(3) & ",")                         'アクセス方法
@@ -834,7 +834,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp85)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 86).ItemArray
-            Dim sbgrp86 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp86 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp86.Append(joho(1) & ",")                         'グループ名
             sbgrp86.Append(joho(2) & ",")                         'グループ区分
             sbgrp86.Append(joho(3) & ",")                         'アクセス方法
@@ -842,7 +842,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp86)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 87).ItemArray
-            Dim sbgrp87 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp87 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp87.Append(joho(1) & ",")                         'グループ名
             sbgrp87.Append(joho(2) & ",")                         'グループ区分
             sbgrp87.Append(joho(3) & ",")                         'アクセス方法
@@ -850,7 +850,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp87)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 88).ItemArray
-            Dim sbgrp88 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp88 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp88.Append(joho(1) & ",")                         'グループ名
             sbgrp88.Append(joho(2) & ",")                         'グループ区分
             sbgrp88.Append(joho(3) & ",")                         'アクセス方法
@@ -858,7 +858,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp88)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 89).ItemArray
-            Dim sbgrp89 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp89 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp89.Append(joho(1) & ",")                         'グループ名
             sbgrp89.Append(joho(2) & ",")                         'グループ区分
             sbgrp89.Append(joho(3) & ",")                         'アクセス方法
@@ -868,7 +868,7 @@ Partial Friend Class Form54
             Invoke(thread_form_dlg, thread_id)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 90).ItemArray
-            Dim sbgrp90 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp90 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp90.Append(joho(1) & ",")                         'グループ名
             sbgrp90.Append(joho(2) & ",")                         'グループ区分
             sbgrp90.Append(joho(3) & ",")                         'アクセス方法
@@ -876,7 +876,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp90)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 91).ItemArray
-            Dim sbgrp91 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp91 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp91.Append(joho(1) & ",")                         'グループ名
             sbgrp91.Append(joho(2) & ",")                         'グループ区分
             sbgrp91.Append(joho(3) & ",")                         'アクセス方法
@@ -884,7 +884,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp91)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 92).ItemArray
-            Dim sbgrp92 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp92 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp92.Append(joho(1) & ",")                         'グループ名
             sbgrp92.Append(joho(2) & ",")                         'グループ区分
             sbgrp92.Append(joho(3) & ",")                         'アクセス方法
@@ -892,7 +892,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp92)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 93).ItemArray
-            Dim sbgrp93 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp93 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp93.Append(joho(1) & ",")                         'グループ名
             sbgrp93.Append(joho(2) & ",")                         'グループ区分
             sbgrp93.Append(joho(3) & ",")                         'アクセス方法
@@ -900,7 +900,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp93)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 94).ItemArray
-            Dim sbgrp94 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp94 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp94.Append(joho(1) & ",")                         'グループ名
             sbgrp94.Append(joho(2) & ",")                         'グループ区分
             sbgrp94.Append(joho(3) & ",")                         'アクセス方法
@@ -908,7 +908,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp94)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 95).ItemArray
-            Dim sbgrp95 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp95 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp95.Append(joho(1) & ",")                         'グループ名
             sbgrp95.Append(joho(2) & ",")                         'グループ区分
             sbgrp95.Append(joho(3) & ",")                         'アクセス方法
@@ -916,7 +916,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp95)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 96).ItemArray
-            Dim sbgrp96 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp96 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp96.Append(joho(1) & ",")                         'グループ名
             sbgrp96.Append(joho(2) & ",")                         'グループ区分
             sbgrp96.Append(joho(3) & ",")                         'アクセス方法
@@ -924,7 +924,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp96)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 97).ItemArray
-            Dim sbgrp97 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp97 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp97.Append(joho(1) & ",")                         'グループ名
             sbgrp97.Append(joho(2) & ",")                         'グループ区分
             sbgrp97.Append(joho(3) & ",")                         'アクセス方法
@@ -932,7 +932,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp97)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 98).ItemArray
-            Dim sbgrp98 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp98 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp98.Append(joho(1) & ",")                         'グループ名
             sbgrp98.Append(joho(2) & ",")                         'グループ区分
             sbgrp98.Append(joho(3) & ",")                         'アクセス方法
@@ -940,7 +940,7 @@ Partial Friend Class Form54
             sw2.WriteLine(sbgrp98)
 
             joho = f27.グループ内容DataSet.グループ設定.Rows(i + 99).ItemArray
-            Dim sbgrp99 As New System.Text.StringBuilder(joho(0) & ",")
+            Dim sbgrp99 As New System.Text.StringBuilder(CStr(joho(0) & ","))
             sbgrp99.Append(joho(1) & ",")                         'グループ名
             sbgrp99.Append(joho(2) & ",")                         'グループ区分
             sbgrp99.Append(joho(3) & ",")                         'アクセス方法

@@ -5,7 +5,7 @@ Partial Class Form54
     ''' These fields pass values both ways across Me.Invoke. They are only read or written around
     ''' synchronous calls, so each exchange finishes before the next one starts.
     ''' </summary>
-    Dim thread_form_dlg As thread_form_delegate
+    Dim thread_form_dlg As thread_form_delegate = AddressOf dataset_form
     Dim thread_combobox1_cnt As Integer
 
     Private Sub file_csv_tsuch_pok()

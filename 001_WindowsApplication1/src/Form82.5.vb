@@ -1,7 +1,7 @@
 Partial Public Class Form82
     Inherits System.Windows.Forms.Form
 
-    Private thread_form_dlg As thread_form_delegate
+    Private thread_form_dlg As thread_form_delegate = AddressOf dataset_form
     Dim thread_combobox2_cnt As Integer
     Dim thread_combobox2_items As String
 
