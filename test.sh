@@ -1,12 +1,14 @@
 #!/bin/bash
-# Builds everything and runs the tests under Mono, in a virtual display when none is set.
+# Builds everything and runs the tests under Mono, in a virtual display when none is set. The runner is copied next
+# to the tests so that the program's startup folder (Application.StartupPath) is the tests' output folder.
 set -e
 cd "$(dirname "$0")"
-export MONO_IOMAP=all
 dotnet build WindowsApplication1.sln
-runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+out=Tests/bin/Debug/net48
+cp -u "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+export MONO_IOMAP=all LD_PRELOAD="$PWD/$out/libwinpath.so"
 if [ -n "$DISPLAY" ]; then
-  mono "$runner" Tests/bin/Debug/net48/Tests.dll "$@"
+  mono "$out/xunit.console.exe" "$out/Tests.dll" "$@"
 else
-  xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" Tests/bin/Debug/net48/Tests.dll "$@"
+  xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/Tests.dll" "$@"
 fi
