@@ -85,8 +85,9 @@ Public Class Form14
     Public Function test_kaitou_set(ByVal kekka As Object) As String
         Dim code As Integer = CInt(Val(kekka & ""))
         If code = 0 Then Return "未発信"
-        If code = 5 OrElse ((code And &HF) >= 10 AndAlso (code And &HF) <= 14) Then Return "応答"
-        Return kaitou_set(code)
+        Dim s As String = kaitou_set(code)
+        If s.StartsWith("応答") Then Return "応答"
+        Return s
     End Function
 
     ''' <summary>
