@@ -592,7 +592,7 @@ Public Class Form16
                 If file_msg_koumoku(0, i) <> 0 Then
                     For Each fl_na In System.IO.Directory.GetFiles( _
                                 tensou_moto, "*.wav")
-                        pos = InStrRev(fl_na, "\", , CompareMethod.Binary)          '下位一桁目の"\"を設定
+                        pos = InStrRev(fl_na, IO.Path.DirectorySeparatorChar, , CompareMethod.Binary)          '下位一桁目の"\"を設定
                         pos = Len(fl_na) - pos                                      'データフォルダのファイル名を取得
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         ' Example: for C:\in\jouhou12.wav the last backslash is at 6, so the name
@@ -647,7 +647,7 @@ Public Class Form16
                 If CheckedListBox2.GetItemChecked(i) = True Then
                     For Each fl_na In System.IO.Directory.GetFiles( _
                                 tensou_moto, "*.wav")
-                        pos = InStrRev(fl_na, "\", , CompareMethod.Binary)          '下位一桁目の"\"を設定
+                        pos = InStrRev(fl_na, IO.Path.DirectorySeparatorChar, , CompareMethod.Binary)          '下位一桁目の"\"を設定
                         pos = Len(fl_na) - pos                                      'データフォルダのファイル名を取得
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
@@ -689,7 +689,7 @@ Public Class Form16
                 If CheckedListBox3.GetItemChecked(i) = True Then
                     For Each fl_na In System.IO.Directory.GetFiles( _
                                 tensou_moto, "*.wav")
-                        pos = InStrRev(fl_na, "\", , CompareMethod.Binary)          '下位一桁目の"\"を設定
+                        pos = InStrRev(fl_na, IO.Path.DirectorySeparatorChar, , CompareMethod.Binary)          '下位一桁目の"\"を設定
                         pos = Len(fl_na) - pos                                      'データフォルダのファイル名を取得
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
@@ -731,7 +731,7 @@ Public Class Form16
                 If CheckedListBox4.GetItemChecked(i) = True Then
                     For Each fl_na In System.IO.Directory.GetFiles( _
                                 tensou_moto, "*.wav")
-                        pos = InStrRev(fl_na, "\", , CompareMethod.Binary)          '下位一桁目の"\"を設定
+                        pos = InStrRev(fl_na, IO.Path.DirectorySeparatorChar, , CompareMethod.Binary)          '下位一桁目の"\"を設定
                         pos = Len(fl_na) - pos                                      'データフォルダのファイル名を取得
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
@@ -771,7 +771,7 @@ Public Class Form16
                 If CheckedListBox5.GetItemChecked(i) = True Then
                     For Each fl_na In System.IO.Directory.GetFiles( _
                                 tensou_moto, "*.wav")
-                        pos = InStrRev(fl_na, "\", , CompareMethod.Binary)          '下位一桁目の"\"を設定
+                        pos = InStrRev(fl_na, IO.Path.DirectorySeparatorChar, , CompareMethod.Binary)          '下位一桁目の"\"を設定
                         pos = Len(fl_na) - pos                                      'データフォルダのファイル名を取得
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)

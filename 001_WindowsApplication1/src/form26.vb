@@ -377,7 +377,7 @@ Public Class Form26
                                     DriveReady = IsDriveReady(tensou_folder_name)
                                     If DriveReady Then
                                         init_kakutei = 1
-                                        l_size = InStrRev(tensou_folder_name, "\")
+                                        l_size = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
                                         u_size = Len(tensou_folder_name) - l_size
                                         init_filename = Mid(tensou_folder_name, l_size + 1, u_size)
                                     Else
@@ -962,7 +962,7 @@ cancel3:
                                 GoTo cancel3
                             End If
                         End If
-                        l_size = InStrRev(tensousaki_name1, "\")
+                        l_size = InStrRev(tensousaki_name1, IO.Path.DirectorySeparatorChar)
                         u_size = Len(tensousaki_name1) - l_size
                         init_filename = Mid(tensousaki_name1, l_size + 1, u_size)
                         If lan_mode Then
@@ -1014,7 +1014,7 @@ cancel3:
 
         If frBrowserDialog1.ShowDialog(Me) = DialogResult.OK Then
             folder_name = frBrowserDialog1.SelectedPath
-            l_size = InStrRev(folder_name, "\")
+            l_size = InStrRev(folder_name, IO.Path.DirectorySeparatorChar)
             u_size = Len(folder_name) - l_size
             init_filename = Mid(folder_name, l_size + 1, u_size)
             ' Only the presence of ars_apfile.lzh decides; its contents are checked only by
@@ -2180,7 +2180,7 @@ cancel3:
                     DriveReady = IsDriveReady(tensou_folder_name)
                     If DriveReady Then
                         init_kakutei = 1
-                        l_size = InStrRev(tensou_folder_name, "\")
+                        l_size = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
                         u_size = Len(tensou_folder_name) - l_size
                         init_filename = Mid(tensou_folder_name, l_size + 1, u_size)
                     Else
