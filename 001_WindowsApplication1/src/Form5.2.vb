@@ -35,7 +35,7 @@ Partial Public Class Form5
         whd.ckidRIFF1 = Asc("I")
         whd.ckidRIFF2 = Asc("F")
         whd.ckidRIFF3 = Asc("F")
-        whd.ckSizeRIFF = CInt(file_size_temp + 50)
+        whd.ckSizeRIFF = CInt(file_size_data1 + 50)
         whd.fccType = Asc("W")
         whd.fccType1 = Asc("A")
         whd.fccType2 = Asc("V")
