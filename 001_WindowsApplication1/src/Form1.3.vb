@@ -117,7 +117,7 @@ RETRY_SITEI_CHK2:
                         init_kakutei = 1
                         Dim max_len As Integer
                         Dim now_len As Integer
-                        max_len = InStrRev(tensou_folder_name, "\")
+                        max_len = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
                         now_len = Len(tensou_folder_name) - max_len
                         init_filename = Mid(tensou_folder_name, max_len + 1, now_len)
                     Else

@@ -114,14 +114,14 @@ Partial Public Class Form1
                 init_kakutei = 1
                 ' init_filename is the last path segment. Example: "D:\save\ars" has its last "\"
                 ' at 8 and length 11, so Mid(…, 9, 3) gives "ars".
-                i = InStrRev(tensou_folder_name, "\")
+                i = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
                 get_size = Len(tensou_folder_name) - i
                 init_filename = Mid(tensou_folder_name, i + 1, get_size)
             Else
                 Try
                     If f18.IsDriveReady(tensou_folder_name) Then
                         init_kakutei = 1
-                        i = InStrRev(tensou_folder_name, "\")
+                        i = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
                         get_size = Len(tensou_folder_name) - i
                         init_filename = Mid(tensou_folder_name, i + 1, get_size)
                     Else
