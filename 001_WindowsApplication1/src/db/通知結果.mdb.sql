@@ -106,6 +106,5 @@ CREATE TABLE [通知中個人結果] (
     [住所] TEXT DEFAULT '',
     [メモ] TEXT DEFAULT '',
     [グループ番号] INT DEFAULT 0,
-    [ワンタッチ番号] INT DEFAULT 0,
-    [ID] INTEGER PRIMARY KEY
+    [ワンタッチ番号] INT DEFAULT 0
 );
