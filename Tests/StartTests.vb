@@ -13,10 +13,16 @@ Public Class StartTests
     Public Sub FreshStartShowsTheMenuAndMakesDatabasesAndFolders()
         Assert.True(form1_dsp.Visible)
         Assert.Same(program.MainForm, form1_dsp.MdiParent)
-        For Each name In {"設定.mdb", "個人情報.mdb", "グループ設定.mdb", "ＰＣ用設定.mdb", "PC2004_00.ars"}
-            Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, name)), name)
+        For Each template In IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "app_file"), "*.*")
+            Dim name As String = IO.Path.GetFileName(template)
+            If name.EndsWith(".mdb") OrElse name.EndsWith(".ars") Then
+                Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, name)), name)
+            End If
         Next
-        Assert.True(IO.Directory.Exists(IO.Path.Combine(Application.StartupPath, "Ars800V1/message")))
+        For Each folder In {"Ars800V1/print", "Ars800V1/rireki", "Ars800V1/kekka", "Ars800V1/work", "Ars800V1/file/xls", "lan", "work"}
+            Assert.True(IO.Directory.Exists(IO.Path.Combine(Application.StartupPath, folder)), folder)
+        Next
+        Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Ars800V1/message/rectime.txt")))
     End Sub
 
 End Class
