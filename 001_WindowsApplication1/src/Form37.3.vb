@@ -1,11 +1,13 @@
+Imports System.Runtime.InteropServices
 Partial Public Class Form37
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Ansi marshalling converts the path through the system ANSI code page. The help file name
     ''' contains half-width katakana, so it can be opened only where that code page can encode them.
+    ''' The strings go as plain LPStr: Mono's copy-back of Declare strings fails on multibyte text and on Nothing.
     ''' </summary>
-    Public Declare Ansi Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As IntPtr, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+    Public Declare Ansi Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As IntPtr, ByVal lpOperation As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpFile As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpParameters As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
     Friend WithEvents Label219 As System.Windows.Forms.Label
     Friend WithEvents Label223 As System.Windows.Forms.Label

@@ -140,18 +140,21 @@ Partial Public Class Form52
 
     ''' <summary>
     ''' Draws the lines of printingText from printingPosition down the page with printFont, and
-    ''' asks for another page while text is left.
+    ''' asks for another page while text is left. It draws in points (margins, in hundredths of
+    ''' an inch, times 0.72): Mono's printer graphics put text drawn in Display units 100/72 too
+    ''' far down and right.
     ''' </summary>
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument2.PrintPage
+        e.Graphics.PageUnit = GraphicsUnit.Point
         Dim h As Single = printFont.GetHeight(e.Graphics)
-        Dim y As Single = e.MarginBounds.Top
+        Dim y As Single = e.MarginBounds.Top * 0.72F
         Dim p As Integer = printingPosition
         Dim n As Integer
 
-        Do While p < printingText.Length AndAlso y + h <= e.MarginBounds.Bottom
+        Do While p < printingText.Length AndAlso y + h <= e.MarginBounds.Bottom * 0.72F
             n = printingText.IndexOf(vbLf, p)
             If n < 0 Then n = printingText.Length
-            e.Graphics.DrawString(printingText.Substring(p, n - p).TrimEnd(ChrW(13)), printFont, Brushes.Black, e.MarginBounds.Left, y)
+            e.Graphics.DrawString(printingText.Substring(p, n - p).TrimEnd(ChrW(13)), printFont, Brushes.Black, e.MarginBounds.Left * 0.72F, y)
             y += h
             p = n + 1
         Loop
