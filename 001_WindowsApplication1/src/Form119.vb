@@ -350,7 +350,7 @@ Public Class Form119
 
     ' 印刷
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        print_mode = 4
+        print_mode = 5
         print_select_mode = 0
         Dim frm52 As New Form52
         frm52.ShowDialog()

@@ -140,21 +140,20 @@ Partial Public Class Form52
 
     ''' <summary>
     ''' Draws the lines of printingText from printingPosition down the page with printFont, and
-    ''' asks for another page while text is left. It draws in points (margins, in hundredths of
-    ''' an inch, times 0.72): Mono's printer graphics put text drawn in Display units 100/72 too
-    ''' far down and right.
+    ''' asks for another page while text is left. Mono's printer graphics draw text as if Display
+    ''' units were points (100/72 too far and too large), so there the page is scaled by 72/100.
     ''' </summary>
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument2.PrintPage
-        e.Graphics.PageUnit = GraphicsUnit.Point
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         Dim h As Single = printFont.GetHeight(e.Graphics)
-        Dim y As Single = e.MarginBounds.Top * 0.72F
+        Dim y As Single = e.MarginBounds.Top
         Dim p As Integer = printingPosition
         Dim n As Integer
 
-        Do While p < printingText.Length AndAlso y + h <= e.MarginBounds.Bottom * 0.72F
+        Do While p < printingText.Length AndAlso y + h <= e.MarginBounds.Bottom
             n = printingText.IndexOf(vbLf, p)
             If n < 0 Then n = printingText.Length
-            e.Graphics.DrawString(printingText.Substring(p, n - p).TrimEnd(ChrW(13)), printFont, Brushes.Black, e.MarginBounds.Left * 0.72F, y)
+            e.Graphics.DrawString(printingText.Substring(p, n - p).TrimEnd(ChrW(13)), printFont, Brushes.Black, e.MarginBounds.Left, y)
             y += h
             p = n + 1
         Loop
