@@ -141,10 +141,11 @@ Partial Public Class Form52
     ''' <summary>
     ''' Draws the lines of printingText from printingPosition down the page with printFont, and
     ''' asks for another page while text is left. Mono's printer graphics draw text as if Display
-    ''' units were points (100/72 too far and too large), so there the page is scaled by 72/100.
+    ''' units were points (100/72 too far and too large), so there each page is scaled by 72/100
+    ''' (set, not added: the same Graphics serves every page).
     ''' </summary>
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument2.PrintPage
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         Dim h As Single = printFont.GetHeight(e.Graphics)
         Dim y As Single = e.MarginBounds.Top
         Dim p As Integer = printingPosition
