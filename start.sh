@@ -3,6 +3,7 @@
 # running beside it for LAN mode (it listens on 127.0.0.1: 55000-55003 and FTP on 21, which needs root).
 set -e
 cd "$(dirname "$0")"
+bash print-setup.sh
 dotnet build WindowsApplication1.sln
 out=001_WindowsApplication1/src/bin/Debug/net48
 export MONO_IOMAP=all
