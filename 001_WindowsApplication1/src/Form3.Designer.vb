@@ -925,6 +925,9 @@ Partial Class Form3
         'Form3
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        ' The caption is set before the size: Mono sizes the frame of a form without ControlBox from the
+        ' caption it has at that point, and a caption added later would take its height from the client area.
+        Me.Text = "個人情報の登録"
         Me.ClientSize = New System.Drawing.Size(992, 700)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button1)
@@ -988,7 +991,6 @@ Partial Class Form3
         Me.Name = "Form3"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "個人情報の登録"
         CType(Me.個人情報DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -493,6 +493,9 @@ Partial Class Form5
         'Form5
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        ' The caption is set before the size: Mono sizes the frame of a form without ControlBox from the
+        ' caption it has at that point, and a caption added later would take its height from the client area.
+        Me.Text = "エクスポート　＜項目選択＞"
         Me.ClientSize = New System.Drawing.Size(946, 551)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button4)
@@ -509,7 +512,6 @@ Partial Class Form5
         Me.Name = "Form5"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "エクスポート　＜項目選択＞"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)

@@ -1314,6 +1314,9 @@ Partial Class Form6
         'Form6
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        ' The caption is set before the size: Mono sizes the frame of a form without ControlBox from the
+        ' caption it has at that point, and a caption added later would take its height from the client area.
+        Me.Text = "通知中結果"
         Me.ClientSize = New System.Drawing.Size(1000, 712)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label74)
@@ -1355,7 +1358,6 @@ Partial Class Form6
         Me.Name = "Form6"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "通知中結果"
         Me.TabControl3.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
         Me.TabPage1.PerformLayout()
