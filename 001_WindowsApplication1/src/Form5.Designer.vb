@@ -97,8 +97,8 @@ Partial Class Form5
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(256, 40)
         Me.Label8.TabIndex = 152
-        Me.Label8.Text = "個人情報登録、グループの登録、ワンタッチの登録、タイマー通知の登録、情報別通知の登録   " & _
-            "　　　　 ＣＳＶ形式、Ｅｘｃｅｌ形式は個人情報のみ"
+        Me.Label8.Text = "個人情報登録、グループの登録、ワンタッチの登録、タイマー通知の登録、情報別通知の登録" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
+            "ＣＳＶ形式、Ｅｘｃｅｌ形式は個人情報のみ"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'ComboBox6
@@ -239,7 +239,7 @@ Partial Class Form5
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(184, 40)
         Me.Label5.TabIndex = 145
-        Me.Label5.Text = "本体側の通知結果・テスト発信結果" & "　　　　" & "　　　　" & "　　　　" & "ＣＳＶ形式、Ｅｘｃｅｌ形式は" & _
+        Me.Label5.Text = "本体側の通知結果・テスト発信結果" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "ＣＳＶ形式、Ｅｘｃｅｌ形式は" & _
             "選択不可"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -268,7 +268,7 @@ Partial Class Form5
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(208, 40)
         Me.Label3.TabIndex = 151
-        Me.Label3.Text = "通知履歴、メール履歴、動作履歴" & "　　　　　　　" & "　　　　　　　" & "　　　　　　　" & "ＣＳＶ形式、Ｅ" & _
+        Me.Label3.Text = "通知履歴、メール履歴、動作履歴" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "ＣＳＶ形式、Ｅ" & _
             "ｘｃｅｌ形式は選択不可"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -475,7 +475,7 @@ Partial Class Form5
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(144, 40)
         Me.Button1.TabIndex = 11
-        Me.Button1.Text = "装置用データ" & Global.Microsoft.VisualBasic.ChrW(12288) & Global.Microsoft.VisualBasic.ChrW(12288) & Global.Microsoft.VisualBasic.ChrW(12288) & Global.Microsoft.VisualBasic.ChrW(12288) & Global.Microsoft.VisualBasic.ChrW(12288) & Global.Microsoft.VisualBasic.ChrW(12288) & "（メモリーｶｰﾄﾞへ出力）"
+        Me.Button1.Text = "装置用データ" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "（メモリーｶｰﾄﾞへ出力）"
         Me.Button1.UseVisualStyleBackColor = False
         '
         'Button4

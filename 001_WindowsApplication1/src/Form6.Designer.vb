@@ -1317,7 +1317,7 @@ Partial Class Form6
         ' The caption is set before the size: Mono sizes the frame of a form without ControlBox from the
         ' caption it has at that point, and a caption added later would take its height from the client area.
         Me.Text = "通知中結果"
-        Me.ClientSize = New System.Drawing.Size(1000, 712)
+        Me.ClientSize = New System.Drawing.Size(1000, 710)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.Label64)
