@@ -13,6 +13,7 @@ Public Class Form23
     ''' </summary>
     Friend Shared Sub host_show(ByVal child As Form)
         Dim host As New Form
+        host.AutoScaleBaseSize = New Size(5, 12)
         host.ClientSize = New Size(1020, 740)
         host.ControlBox = False
         host.FormBorderStyle = FormBorderStyle.None
