@@ -140,6 +140,7 @@ Partial Class Form101
         '
         'Form101
         '
+        Me.Text = "初期化項目の選択"
         Me.ClientSize = New System.Drawing.Size(360, 312)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -153,7 +154,6 @@ Partial Class Form101
         Me.Name = "Form101"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "初期化項目の選択"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -52,6 +52,7 @@ Partial Class Form102
         'Form102
         '
         Me.BackColor = System.Drawing.Color.Honeydew
+        Me.Text = "初期化中"
         Me.ClientSize = New System.Drawing.Size(386, 143)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -62,7 +63,6 @@ Partial Class Form102
         Me.Name = "Form102"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "初期化中"
         Me.ResumeLayout(False)
 
     End Sub

@@ -339,6 +339,7 @@ Partial Class Form104
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.Linen
+        Me.Text = "検索"
         Me.ClientSize = New System.Drawing.Size(826, 343)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox2)
@@ -352,7 +353,6 @@ Partial Class Form104
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "検索"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)

@@ -292,6 +292,7 @@ Partial Class Form105
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.Gainsboro
+        Me.Text = "グループ登録　＜グループ－グループ間のコピー＞"
         Me.ClientSize = New System.Drawing.Size(682, 199)
         Me.ControlBox = False
         Me.Controls.Add(Me.PictureBox1)
@@ -305,7 +306,6 @@ Partial Class Form105
         Me.Name = "Form105"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "グループ登録　＜グループ－グループ間のコピー＞"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.ResumeLayout(False)

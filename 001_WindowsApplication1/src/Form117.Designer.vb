@@ -377,6 +377,7 @@ Partial Class Form117
         '
         'Form117
         '
+        Me.Text = "タイマー通知登録"
         Me.ClientSize = New System.Drawing.Size(920, 520)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
@@ -411,7 +412,6 @@ Partial Class Form117
         Me.Name = "Form117"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "タイマー通知登録"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -284,6 +284,7 @@ Partial Class Form119
         '
         'Form119
         '
+        Me.Text = "グループ登録"
         Me.ClientSize = New System.Drawing.Size(1000, 568)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -312,7 +313,6 @@ Partial Class Form119
         Me.Name = "Form119"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "グループ登録"
         Me.ResumeLayout(False)
 
     End Sub

@@ -130,6 +130,7 @@ Partial Class Form13
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(204, Byte), Integer))
+        Me.Text = "結果・集計　＜通知結果＞"
         Me.ClientSize = New System.Drawing.Size(874, 600)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button1)
@@ -143,7 +144,6 @@ Partial Class Form13
         Me.Name = "Form13"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "結果・集計　＜通知結果＞"
         Me.ResumeLayout(False)
 
     End Sub

@@ -42,6 +42,7 @@ Partial Class Form130
         'Form130
         '
         Me.BackColor = System.Drawing.Color.Honeydew
+        Me.Text = "Ｅｘｃｅｌ終了処理"
         Me.ClientSize = New System.Drawing.Size(386, 104)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -51,7 +52,6 @@ Partial Class Form130
         Me.Name = "Form130"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Ｅｘｃｅｌ終了処理"
         Me.ResumeLayout(False)
 
     End Sub

@@ -494,6 +494,7 @@ Partial Class Form16
         'Form16
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "インポート　＜項目選択＞"
         Me.ClientSize = New System.Drawing.Size(946, 551)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button4)
@@ -511,7 +512,6 @@ Partial Class Form16
         Me.Name = "Form16"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "インポート　＜項目選択＞"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)

@@ -685,6 +685,7 @@ Partial Class Form19
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
         Me.CancelButton = Me.Button1
+        Me.Text = "ワンタッチ登録　＜グループ選択＞"
         Me.ClientSize = New System.Drawing.Size(992, 680)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button6)
@@ -716,7 +717,6 @@ Partial Class Form19
         Me.Name = "Form19"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ワンタッチ登録　＜グループ選択＞"
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
         CType(Me.ワンタッチ配列DataSet, System.ComponentModel.ISupportInitialize).EndInit()

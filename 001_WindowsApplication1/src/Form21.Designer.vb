@@ -144,6 +144,7 @@ Partial Class Form21
         'Form21
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(196, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Text = "情報別通知　＜情報選択＞"
         Me.ClientSize = New System.Drawing.Size(554, 327)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button64)
@@ -162,7 +163,6 @@ Partial Class Form21
         Me.Name = "Form21"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "情報別通知　＜情報選択＞"
         Me.ResumeLayout(False)
 
     End Sub

@@ -802,6 +802,7 @@ Partial Class Form22
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "タイマー通知登録　＜ワンタッチ選択＞"
         Me.ClientSize = New System.Drawing.Size(992, 696)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label15)
@@ -825,7 +826,6 @@ Partial Class Form22
         Me.Name = "Form22"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "タイマー通知登録　＜ワンタッチ選択＞"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)

@@ -58,6 +58,7 @@ Partial Class Form25
         '
         'Form25
         '
+        Me.Text = "装置用データ"
         Me.ClientSize = New System.Drawing.Size(400, 264)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -70,7 +71,6 @@ Partial Class Form25
         Me.Name = "Form25"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "装置用データ"
         Me.ResumeLayout(False)
 
     End Sub

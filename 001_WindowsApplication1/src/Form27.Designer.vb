@@ -738,6 +738,7 @@ Partial Class Form27
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(206, 226, 253)
         Me.CancelButton = Me.Button1
+        Me.Text = "マニュアル通知"
         Me.ClientSize = New System.Drawing.Size(994, 551)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button64)
@@ -758,7 +759,6 @@ Partial Class Form27
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "マニュアル通知"
         Me.GroupBox16.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

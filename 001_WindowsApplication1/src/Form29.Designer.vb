@@ -123,6 +123,7 @@ Partial Class Form29
         Me.AcceptButton = Me.Button1
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.CancelButton = Me.Button2
+        Me.Text = "パスワード入力"
         Me.ClientSize = New System.Drawing.Size(360, 144)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button2)
@@ -135,7 +136,6 @@ Partial Class Form29
         Me.Name = "Form29"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "パスワード入力"
         CType(Me.PCﾊﾟｽﾜｰﾄﾞDataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

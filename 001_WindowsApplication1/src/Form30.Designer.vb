@@ -292,6 +292,7 @@ Partial Class Form30
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.AutoScaleBaseSize = New System.Drawing.Size(7, 15)
         Me.BackColor = System.Drawing.Color.FromArgb(220, 248, 241)
+        Me.Text = "設定・登録"
         Me.ClientSize = New System.Drawing.Size(970, 487)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox4)
@@ -308,7 +309,6 @@ Partial Class Form30
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "設定・登録"
         Me.TransparencyKey = System.Drawing.Color.DimGray
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)

@@ -126,6 +126,7 @@ Partial Class Form31
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(196, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Text = "ワンタッチ通知　＜ワンタッチ選択＞"
         Me.ClientSize = New System.Drawing.Size(472, 520)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button2)
@@ -138,7 +139,6 @@ Partial Class Form31
         Me.Name = "Form31"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ワンタッチ通知　＜ワンタッチ選択＞"
         CType(Me.ワンタッチ通知DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

@@ -740,6 +740,7 @@ Partial Class Form33
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "情報別通知登録　＜グループ選択＞"
         Me.ClientSize = New System.Drawing.Size(992, 671)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button28)
@@ -770,7 +771,6 @@ Partial Class Form33
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "情報別通知登録　＜グループ選択＞"
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

@@ -186,6 +186,7 @@ Partial Class Form35
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(196, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Text = "情報別通知　＜通知先選択＞"
         Me.ClientSize = New System.Drawing.Size(520, 408)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button11)
@@ -207,7 +208,6 @@ Partial Class Form35
         Me.Name = "Form35"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "情報別通知　＜通知先選択＞"
         Me.ResumeLayout(False)
 
     End Sub

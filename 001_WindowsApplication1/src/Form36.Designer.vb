@@ -60,6 +60,7 @@ Partial Class Form36
         '
         'Form36
         '
+        Me.Text = "終了確認"
         Me.ClientSize = New System.Drawing.Size(392, 136)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -72,7 +73,6 @@ Partial Class Form36
         Me.Name = "Form36"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "終了確認"
         Me.ResumeLayout(False)
 
     End Sub

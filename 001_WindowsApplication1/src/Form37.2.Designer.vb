@@ -1400,6 +1400,7 @@ Partial Class Form37
         'Form37
         Me.AutoScaleBaseSize = New System.Drawing.Size(7, 15)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "回線設定"
         Me.ClientSize = New System.Drawing.Size(946, 623)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button11)
@@ -1421,7 +1422,6 @@ Partial Class Form37
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "回線設定"
         Me.GroupBox72.ResumeLayout(False)
         Me.GroupBox72.PerformLayout()
         Me.GroupBox71.ResumeLayout(False)

@@ -777,6 +777,7 @@ Partial Class Form39
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "パスワード設定"
         Me.ClientSize = New System.Drawing.Size(882, 543)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox1)
@@ -792,7 +793,6 @@ Partial Class Form39
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "パスワード設定"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox3.ResumeLayout(False)

@@ -878,6 +878,7 @@ Partial Class Form42
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(206, 226, 253)
+        Me.Text = "リモコンＩＤ設定"
         Me.ClientSize = New System.Drawing.Size(554, 615)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button11)
@@ -901,7 +902,6 @@ Partial Class Form42
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "リモコンＩＤ設定"
         Me.GroupBox44.ResumeLayout(False)
         Me.GroupBox44.PerformLayout()
         Me.GroupBox45.ResumeLayout(False)

@@ -158,6 +158,7 @@ Partial Class Form43
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.PapayaWhip
+        Me.Text = "開く"
         Me.ClientSize = New System.Drawing.Size(426, 375)
         Me.ControlBox = False
         Me.Controls.Add(Me.RadioButton2)
@@ -170,7 +171,6 @@ Partial Class Form43
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Form43"
-        Me.Text = "開く"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

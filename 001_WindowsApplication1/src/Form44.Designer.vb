@@ -836,6 +836,7 @@ Partial Class Form44
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(206, 226, 253)
+        Me.Text = "システム設定"
         Me.ClientSize = New System.Drawing.Size(770, 439)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label12)
@@ -862,7 +863,6 @@ Partial Class Form44
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "システム設定"
         Me.GroupBox13.ResumeLayout(False)
         Me.GroupBox70.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

@@ -618,6 +618,7 @@ Partial Class Form46
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "着信設定"
         Me.ClientSize = New System.Drawing.Size(914, 447)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label275)
@@ -636,7 +637,6 @@ Partial Class Form46
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "着信設定"
         Me.GroupBox25.ResumeLayout(False)
         Me.GroupBox69.ResumeLayout(False)
         Me.GroupBox31.ResumeLayout(False)

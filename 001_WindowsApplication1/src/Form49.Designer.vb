@@ -1601,6 +1601,7 @@ Partial Class Form49
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(226, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.Text = "情報別通知　＜グループ選択＞"
         Me.ClientSize = New System.Drawing.Size(962, 655)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label4)
@@ -1726,7 +1727,6 @@ Partial Class Form49
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "情報別通知　＜グループ選択＞"
         CType(Me.情報別通知DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -60,6 +60,7 @@ Partial Class Form50
         '
         'Form50
         '
+        Me.Text = "通知停止"
         Me.ClientSize = New System.Drawing.Size(400, 136)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -72,7 +73,6 @@ Partial Class Form50
         Me.Name = "Form50"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "通知停止"
         Me.ResumeLayout(False)
 
     End Sub

@@ -99,6 +99,7 @@ Partial Class Form51
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(196, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Text = "ワンタッチ通知　＜ワンタッチ追加＞"
         Me.ClientSize = New System.Drawing.Size(424, 508)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button2)
@@ -109,7 +110,6 @@ Partial Class Form51
         Me.Name = "Form51"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ワンタッチ通知　＜ワンタッチ追加＞"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -66,6 +66,7 @@ Partial Class Form53
         '
         'Form53
         '
+        Me.Text = "システム情報"
         Me.ClientSize = New System.Drawing.Size(520, 424)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -77,7 +78,6 @@ Partial Class Form53
         Me.Name = "Form53"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "システム情報"
         Me.ResumeLayout(False)
 
     End Sub

@@ -135,6 +135,7 @@ Partial Class Form55
         '
         'Form55
         '
+        Me.Text = "個人情報一覧"
         Me.ClientSize = New System.Drawing.Size(992, 560)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -147,7 +148,6 @@ Partial Class Form55
         Me.Name = "Form55"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "個人情報一覧"
         Me.ResumeLayout(False)
 
     End Sub

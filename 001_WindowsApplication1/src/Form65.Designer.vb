@@ -94,6 +94,7 @@ Partial Class Form65
         '
         'Form65
         '
+        Me.Text = "履歴"
         Me.ClientSize = New System.Drawing.Size(800, 560)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox1)
@@ -106,7 +107,6 @@ Partial Class Form65
         Me.Name = "Form65"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "履歴"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

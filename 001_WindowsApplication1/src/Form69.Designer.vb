@@ -165,6 +165,7 @@ Partial Class Form69
         '
         'Form69
         '
+        Me.Text = "メッセージ録音・再生"
         Me.ClientSize = New System.Drawing.Size(640, 520)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -186,7 +187,6 @@ Partial Class Form69
         Me.Name = "Form69"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "メッセージ録音・再生"
         Me.ResumeLayout(False)
 
     End Sub

@@ -97,6 +97,7 @@ Partial Class Form70
         '
         'Form70
         '
+        Me.Text = "人数制限"
         Me.ClientSize = New System.Drawing.Size(320, 168)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -113,7 +114,6 @@ Partial Class Form70
         Me.Name = "Form70"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "人数制限"
         Me.ResumeLayout(False)
 
     End Sub

@@ -170,6 +170,7 @@ Partial Class Form72
         '
         'Form72
         '
+        Me.Text = "ポケベルデータ登録"
         Me.ClientSize = New System.Drawing.Size(760, 520)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
@@ -191,7 +192,6 @@ Partial Class Form72
         Me.Name = "Form72"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ポケベルデータ登録"
         Me.ResumeLayout(False)
 
     End Sub

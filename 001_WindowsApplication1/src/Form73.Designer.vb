@@ -189,6 +189,7 @@ Partial Class Form73
         '
         'Form73
         '
+        Me.Text = "メールデータ登録"
         Me.ClientSize = New System.Drawing.Size(760, 600)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
@@ -212,7 +213,6 @@ Partial Class Form73
         Me.Name = "Form73"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "メールデータ登録"
         Me.ResumeLayout(False)
 
     End Sub

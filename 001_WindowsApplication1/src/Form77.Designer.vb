@@ -77,6 +77,7 @@ Partial Class Form77
         '
         'Form77
         '
+        Me.Text = "グループ検索"
         Me.ClientSize = New System.Drawing.Size(352, 168)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -91,7 +92,6 @@ Partial Class Form77
         Me.Name = "Form77"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "グループ検索"
         Me.ResumeLayout(False)
 
     End Sub

@@ -824,6 +824,7 @@ Partial Class Form8
         'Form8
         '
         Me.BackColor = System.Drawing.Color.OldLace
+        Me.Text = "PC用パスワード設定"
         Me.ClientSize = New System.Drawing.Size(850, 367)
         Me.ControlBox = False
         Me.Controls.Add(Me.PictureBox7)
@@ -874,7 +875,6 @@ Partial Class Form8
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "PC用パスワード設定"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.PictureBox10, System.ComponentModel.ISupportInitialize).EndInit()

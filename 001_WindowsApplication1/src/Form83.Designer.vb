@@ -66,6 +66,7 @@ Partial Class Form83
         'Form83
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.Text = "挿入"
         Me.ClientSize = New System.Drawing.Size(266, 143)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -74,7 +75,6 @@ Partial Class Form83
         Me.Controls.Add(Me.TextBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "Form83"
-        Me.Text = "挿入"
         Me.ResumeLayout(False)
 
     End Sub

@@ -42,6 +42,7 @@ Partial Class Form88
         'Form88
         '
         Me.BackColor = System.Drawing.Color.Honeydew
+        Me.Text = "通知設定確認"
         Me.ClientSize = New System.Drawing.Size(386, 104)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -51,7 +52,6 @@ Partial Class Form88
         Me.Name = "Form88"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "通知設定確認"
         Me.ResumeLayout(False)
 
     End Sub

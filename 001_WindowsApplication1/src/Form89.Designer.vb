@@ -162,6 +162,7 @@ Partial Class Form89
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Text = "メール本文一覧"
         Me.ClientSize = New System.Drawing.Size(1002, 543)
         Me.ControlBox = False
         Me.Controls.Add(Me.TextBox1)
@@ -175,7 +176,6 @@ Partial Class Form89
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "Form89"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "メール本文一覧"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -211,6 +211,7 @@ Partial Class Form91
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.CancelButton = Me.Button2
+        Me.Text = "ワンタッチ登録"
         Me.ClientSize = New System.Drawing.Size(480, 610)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
@@ -218,7 +219,6 @@ Partial Class Form91
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ListView1)
         Me.Name = "Form91"
-        Me.Text = "ワンタッチ登録"
         CType(Me.ワンタッチ内容DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ワンタッチ_グループDataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

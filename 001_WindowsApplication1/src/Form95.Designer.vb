@@ -264,6 +264,7 @@ Partial Class Form95
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.Text = "Excel形式 <出力形式選択>"
         Me.ClientSize = New System.Drawing.Size(450, 407)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
@@ -275,7 +276,6 @@ Partial Class Form95
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "Form95"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Excel形式 <出力形式選択>"
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

@@ -310,6 +310,7 @@ Partial Class Form26
         'Form26
         '
         Me.BackColor = System.Drawing.Color.LightBlue
+        Me.Text = "ファイル"
         Me.ClientSize = New System.Drawing.Size(650, 559)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox3)
@@ -325,7 +326,6 @@ Partial Class Form26
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ファイル"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
