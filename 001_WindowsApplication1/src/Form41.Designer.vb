@@ -20,6 +20,24 @@ Partial Class Form41
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.Button11 = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
         Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection()
         Me.テストAdapter1 = New System.Data.OleDb.OleDbDataAdapter()
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand()
@@ -28,6 +46,7 @@ Partial Class Form41
         Me.OleDbDeleteCommand1 = New System.Data.OleDb.OleDbCommand()
         Me.Test_DataSet = New WindowsApplication1.DataSet32()
         CType(Me.Test_DataSet, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
         'Button2
@@ -35,12 +54,184 @@ Partial Class Form41
         Me.Button2.BackColor = System.Drawing.Color.LightGray
         Me.Button2.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button2.Location = New System.Drawing.Point(24, 24)
+        Me.Button2.Location = New System.Drawing.Point(608, 428)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(80, 32)
-        Me.Button2.TabIndex = 0
+        Me.Button2.TabIndex = 4
         Me.Button2.Text = "戻る"
         Me.Button2.UseVisualStyleBackColor = False
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.ComboBox1)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label6)
+        Me.GroupBox1.Controls.Add(Me.Label7)
+        Me.GroupBox1.Controls.Add(Me.Label8)
+        Me.GroupBox1.Controls.Add(Me.Label9)
+        Me.GroupBox1.Controls.Add(Me.Label10)
+        Me.GroupBox1.Controls.Add(Me.Label11)
+        Me.GroupBox1.Controls.Add(Me.Label12)
+        Me.GroupBox1.Controls.Add(Me.Label13)
+        Me.GroupBox1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(668, 404)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "テスト発信設定"
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 29)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(40, 16)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "装置"
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.ComboBox1.Items.AddRange(New Object() {"装置１", "装置２", "装置３"})
+        Me.ComboBox1.Location = New System.Drawing.Point(56, 26)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(100, 21)
+        Me.ComboBox1.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(12, 61)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(48, 16)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "回線"
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(60, 61)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(36, 16)
+        Me.Label3.TabIndex = 3
+        Me.Label3.Text = "発信"
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(100, 61)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(140, 16)
+        Me.Label4.TabIndex = 4
+        Me.Label4.Text = "電話番号"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(248, 61)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(48, 16)
+        Me.Label5.TabIndex = 5
+        Me.Label5.Text = "時"
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(300, 61)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(48, 16)
+        Me.Label6.TabIndex = 6
+        Me.Label6.Text = "分"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(360, 61)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(24, 16)
+        Me.Label7.TabIndex = 7
+        Me.Label7.Text = "日"
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(404, 61)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(24, 16)
+        Me.Label8.TabIndex = 8
+        Me.Label8.Text = "月"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(448, 61)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(24, 16)
+        Me.Label9.TabIndex = 9
+        Me.Label9.Text = "火"
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(492, 61)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(24, 16)
+        Me.Label10.TabIndex = 10
+        Me.Label10.Text = "水"
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(536, 61)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(24, 16)
+        Me.Label11.TabIndex = 11
+        Me.Label11.Text = "木"
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(580, 61)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(24, 16)
+        Me.Label12.TabIndex = 12
+        Me.Label12.Text = "金"
+        '
+        'Label13
+        '
+        Me.Label13.Location = New System.Drawing.Point(624, 61)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(24, 16)
+        Me.Label13.TabIndex = 13
+        Me.Label13.Text = "土"
+        '
+        'Button10
+        '
+        Me.Button10.BackColor = System.Drawing.Color.PaleTurquoise
+        Me.Button10.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button10.Location = New System.Drawing.Point(350, 428)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(80, 32)
+        Me.Button10.TabIndex = 1
+        Me.Button10.Text = "ヘルプ"
+        Me.Button10.UseVisualStyleBackColor = False
+        '
+        'Button11
+        '
+        Me.Button11.BackColor = System.Drawing.Color.PeachPuff
+        Me.Button11.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button11.Location = New System.Drawing.Point(436, 428)
+        Me.Button11.Name = "Button11"
+        Me.Button11.Size = New System.Drawing.Size(80, 32)
+        Me.Button11.TabIndex = 2
+        Me.Button11.Text = "印刷"
+        Me.Button11.UseVisualStyleBackColor = False
+        '
+        'Button7
+        '
+        Me.Button7.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.Button7.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button7.Location = New System.Drawing.Point(522, 428)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(80, 32)
+        Me.Button7.TabIndex = 3
+        Me.Button7.Text = "設定"
+        Me.Button7.UseVisualStyleBackColor = False
         '
         'OleDbConnection1
         '
@@ -93,15 +284,39 @@ Partial Class Form41
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.CancelButton = Me.Button2
-        Me.ClientSize = New System.Drawing.Size(554, 80)
+        Me.ClientSize = New System.Drawing.Size(700, 472)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.Button10)
+        Me.Controls.Add(Me.Button11)
+        Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button2)
         Me.Name = "Form41"
         Me.Text = "テスト発信設定"
         CType(Me.Test_DataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
     Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
