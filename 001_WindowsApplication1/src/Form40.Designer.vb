@@ -810,6 +810,7 @@ Partial Class Form40
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.CancelButton = Me.Button2
+        Me.Text = "メール設定"
         Me.ClientSize = New System.Drawing.Size(780, 576)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
@@ -819,7 +820,6 @@ Partial Class Form40
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button2)
         Me.Name = "Form40"
-        Me.Text = "メール設定"
         CType(Me.Mail_DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

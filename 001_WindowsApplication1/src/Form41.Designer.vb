@@ -284,6 +284,7 @@ Partial Class Form41
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.CancelButton = Me.Button2
+        Me.Text = "テスト発信設定"
         Me.ClientSize = New System.Drawing.Size(700, 472)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Button10)
@@ -291,7 +292,6 @@ Partial Class Form41
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button2)
         Me.Name = "Form41"
-        Me.Text = "テスト発信設定"
         CType(Me.Test_DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
