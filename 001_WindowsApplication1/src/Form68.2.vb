@@ -5788,8 +5788,8 @@ Partial Public Class Form68
                             For i = 0 To bytBuff2.Length - 1
                                 temp2 = ulaw2linear(bytBuff2(i))
 
-                                bytBuff(lan_wr_p + p) = CByte(temp2)
-                                bytBuff(lan_wr_p + p + 1) = CByte(temp2 >> 8)
+                                bytBuff(lan_wr_p + p) = CByte(temp2 And &HFF)
+                                bytBuff(lan_wr_p + p + 1) = CByte((temp2 >> 8) And &HFF)
 
                                 p = p + 2
                             Next
@@ -5812,8 +5812,8 @@ Partial Public Class Form68
                             For i = 0 To bytBuff2.Length - 1
                                 temp2 = ulaw2linear(bytBuff2(i))
 
-                                bytBuff1(lan_wr_p + p) = CByte(temp2)
-                                bytBuff1(lan_wr_p + p + 1) = CByte(temp2 >> 8)
+                                bytBuff1(lan_wr_p + p) = CByte(temp2 And &HFF)
+                                bytBuff1(lan_wr_p + p + 1) = CByte((temp2 >> 8) And &HFF)
 
                                 p = p + 2
                             Next

@@ -471,7 +471,8 @@ Partial Public Class Form68
         Dim id As Integer
         Dim data As String = str '送信するデータ
         '文字列をByte型配列に変換
-        bytSend = System.Text.Encoding.GetEncoding(51932).GetBytes(data)
+        ' A buffer of its own: bytSend may hold a voice chunk still waiting to go out (voice send mode).
+        Dim bytSend As Byte() = System.Text.Encoding.GetEncoding(51932).GetBytes(data)
         Try
             NStream2.Send(bytSend)
         Catch ex As Exception

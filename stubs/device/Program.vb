@@ -42,7 +42,7 @@ Module Program
             Return 2
         End Try
         Directory.CreateDirectory(Unit.DataDir)
-        Unit.LoadCatalogue()
+        Unit.ReadCatalogue()
         Try
             For Each kv As KeyValuePair(Of String, Integer) In ports
                 Listen(kv.Key, kv.Value)

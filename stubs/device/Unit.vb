@@ -25,13 +25,17 @@ Module Unit
     Private ReadOnly MsgName(93) As String
     Private ReadOnly MsgSec(93) As Integer
     Private ReadOnly LineState(36) As Integer, LineSerial(36) As Integer, LineGroup(36) As Integer
-    Private ReadOnly LineOne(36) As Integer, LineCount(36) As Integer
+    Private ReadOnly LineOne(36) As Integer, LineCount(36) As Integer, LineKind(36) As Integer
     Private Pending As Notice, Current As Notice, Last As Notice
     Private AddWidth As Integer
     Private MonLine As Integer
     Private MonRunning As Boolean
     Private ReadOnly MonAck As New AutoResetEvent(False)
     Private ResultCount As Integer
+    ' A message being recorded from the PC (20421 .. 20423): its channel and the mu-law bytes so far.
+    Private ReadOnly RecLock As New Object
+    Private RecCh As Integer, RecAcked As Integer, RecLast As DateTime
+    Private ReadOnly Rec As New MemoryStream()
     Private ReadOnly Unpacked As New Dictionary(Of String, DateTime)
 
     Private Class Notice
@@ -105,7 +109,11 @@ Module Unit
         End SyncLock
     End Sub
 
-    ''' <summary>Voice channel: the device sends the line monitor's sound here; what the PC sends is read and dropped.</summary>
+    ''' <summary>
+    ''' Voice channel: the device sends the line monitor's sound and its messages (20422) here. What
+    ''' the PC sends while it records a message (20421) is kept, each 4096 bytes acknowledged with
+    ''' 20405 on the ARS channel; anything else is read and dropped.
+    ''' </summary>
     Friend Sub VoiceLoop(ByVal c As Conn)
         SyncLock Gate
             VoiceConn = c
@@ -117,7 +125,20 @@ Module Unit
             Catch ex As SocketException
                 n = 0
             End Try
-            If n > 0 Then Log("voice > " & n & " bytes")
+            If n > 0 Then
+                SyncLock RecLock
+                    If RecCh <> 0 Then
+                        Rec.Write(buf, 0, n)
+                        RecLast = DateTime.UtcNow
+                        While Rec.Length - RecAcked >= 4096
+                            RecAcked += 4096
+                            Push("20405", "")
+                        End While
+                    Else
+                        Log("voice > " & n & " bytes")
+                    End If
+                End SyncLock
+            End If
         Loop While n > 0
         SyncLock Gate
             If VoiceConn Is c Then VoiceConn = Nothing
@@ -213,11 +234,57 @@ Module Unit
                 If ch >= 1 AndAlso ch <= 93 Then
                     MsgName(ch) = ""
                     MsgSec(ch) = 0
+                    If File.Exists(VoiceFile(ch)) Then File.Delete(VoiceFile(ch))
                 End If
+                SaveCatalogue()
+                Return "0000"
+            Case "20421"
+                ' Recording a message from the PC: its sound follows on the voice channel, 20423 ends it.
+                Dim ch As Integer = CInt(Val(body))
+                If ch < 1 OrElse ch > 93 Then Return "2401"
+                If Current IsNot Nothing Then Return "0002"
+                SyncLock RecLock
+                    Rec.SetLength(0)
+                    RecAcked = 0
+                    RecLast = DateTime.UtcNow
+                    RecCh = ch
+                End SyncLock
+                Return "0000"
+            Case "20422"
+                ' Sending a recorded message to the PC on the voice channel, then 20423 on the ARS channel.
+                Dim ch As Integer = CInt(Val(body))
+                If ch < 1 OrElse ch > 93 OrElse Not File.Exists(VoiceFile(ch)) Then Return "2401"
+                Dim b() As Byte = File.ReadAllBytes(VoiceFile(ch))
+                MonAck.Reset()
+                Dim t As New Thread(Sub() PlayRun(b))
+                t.IsBackground = True
+                t.Start()
+                Return "0000"
+            Case "20423"
+                ' The end of a recording: what came on the voice channel becomes the message.
+                Dim ch As Integer
+                SyncLock RecLock
+                    ch = RecCh
+                End SyncLock
+                If ch = 0 Then Return "0000"
+                ' The sound travels on its own connection: it is taken in until it has stopped coming.
+                Dim until As DateTime = DateTime.UtcNow.AddSeconds(2)
+                While DateTime.UtcNow < until AndAlso (DateTime.UtcNow - RecLast).TotalMilliseconds < 300
+                    Thread.Sleep(50)
+                End While
+                SyncLock RecLock
+                    RecCh = 0
+                    Directory.CreateDirectory(Path.GetDirectoryName(VoiceFile(ch)))
+                    File.WriteAllBytes(VoiceFile(ch), Rec.ToArray())
+                    MsgSec(ch) = CInt(Math.Ceiling(Rec.Length / 8000.0))
+                    Log("message " & ch & " recorded, " & Rec.Length & " bytes")
+                End SyncLock
+                SaveCatalogue()
                 Return "0000"
             Case "20406"
                 Dim ch As Integer = CInt(Val(Left(body, 2)))
                 If ch >= 1 AndAlso ch <= 93 Then MsgName(ch) = Mid(body, 3).Trim()
+                SaveCatalogue()
                 Return "0000"
             Case "20405"
                 MonAck.Set()
@@ -406,6 +473,35 @@ Module Unit
         Return s.Append(Math.Max(0, Math.Min(9999, Capacity - used)).ToString("0000")).ToString()
     End Function
 
+    ''' <summary>The message names and lengths the device keeps across restarts ("no,name,seconds" lines).</summary>
+    Private Function CatalogueFile() As String
+        Return Path.Combine(Store, "voice", "catalogue.txt")
+    End Function
+
+    Private Sub SaveCatalogue()
+        Dim lines(92) As String
+        For i As Integer = 1 To 93
+            lines(i - 1) = i & "," & MsgName(i) & "," & MsgSec(i)
+        Next
+        Directory.CreateDirectory(Path.GetDirectoryName(CatalogueFile()))
+        File.WriteAllLines(CatalogueFile(), lines, New UTF8Encoding(False))
+    End Sub
+
+    ''' <summary>At start: the kept catalogue, or the one of the stored ongen_a.lzh.</summary>
+    Friend Sub ReadCatalogue()
+        If Not File.Exists(CatalogueFile()) Then
+            LoadCatalogue()
+            Return
+        End If
+        For Each l As String In File.ReadAllLines(CatalogueFile(), Encoding.UTF8)
+            Dim f() As String = l.Split(","c), no As Integer = CInt(Val(f(0)))
+            If f.Length >= 3 AndAlso no >= 1 AndAlso no <= 93 Then
+                MsgName(no) = f(1)
+                MsgSec(no) = CInt(Val(f(2)))
+            End If
+        Next
+    End Sub
+
     ''' <summary>Takes names and lengths from ongen_a.txt ("no,name,seconds") in the stored ongen_a.lzh.</summary>
     Friend Sub LoadCatalogue()
         Dim rows As List(Of String()) = ArchiveText("ongen_a.lzh", "ongen_a", "ongen_a.txt")
@@ -417,6 +513,23 @@ Module Unit
                 MsgSec(no) = CInt(Val(f(2)))
             End If
         Next
+        ' The sound of each message: the data chunk of ongenNNN.wav (mu-law WAVE).
+        For Each w As String In Directory.GetFiles(Path.Combine(Store, "work", "ongen_a"), "ongen*.wav")
+            Dim no As Integer = CInt(Val(Mid(Path.GetFileName(w), 6, 3)))
+            Dim b() As Byte = File.ReadAllBytes(w), p As Integer = 12
+            While no >= 1 AndAlso no <= 93 AndAlso p + 8 <= b.Length
+                Dim n As Integer = Math.Min(BitConverter.ToInt32(b, p + 4), b.Length - p - 8)
+                If Encoding.ASCII.GetString(b, p, 4) = "data" Then
+                    Dim d(n - 1) As Byte
+                    Array.Copy(b, p + 8, d, 0, n)
+                    Directory.CreateDirectory(Path.GetDirectoryName(VoiceFile(no)))
+                    File.WriteAllBytes(VoiceFile(no), d)
+                    Exit While
+                End If
+                p += 8 + n + (n And 1)
+            End While
+        Next
+        SaveCatalogue()
         Log("message catalogue read from ongen_a.lzh")
     End Sub
 
@@ -494,9 +607,12 @@ Module Unit
         Return r
     End Function
 
-    ''' <summary>40300: line, kind, state (1 idle, 5 calling, 6 talking), serial, group, one-touch, count.</summary>
+    ''' <summary>
+    ''' 40300: line, kind (phone 1-3 of the person), state (1 idle, 3 calling, 4 notifying, as
+    ''' Form131 names them), person (its record number), group, one-touch, count.
+    ''' </summary>
     Private Sub PushLine(ByVal ln As Integer)
-        Push("40300", ln.ToString("00") & If(LineState(ln) > 1, "1", "0") & Math.Max(1, LineState(ln)) &
+        Push("40300", ln.ToString("00") & LineKind(ln) & Math.Max(1, LineState(ln)) &
              (LineSerial(ln) Mod 100000).ToString("00000") & (LineGroup(ln) Mod 10000).ToString("0000") &
              (LineOne(ln) Mod 100).ToString("00") & (LineCount(ln) Mod 100).ToString("00"))
     End Sub
@@ -504,7 +620,7 @@ Module Unit
     ''' <summary>
     ''' Line monitor: 8 kHz mu-law in 4096-byte pieces on the voice channel, one each 512 ms after
     ''' the PC's 20405 for the one before: a 400 Hz ring-back while the line calls, a 1 kHz tone
-    ''' while it talks, silence while it is idle.
+    ''' while it notifies, silence while it is idle.
     ''' </summary>
     Private Sub MonitorRun()
         Dim sample As Long, nextAt As DateTime = DateTime.UtcNow
@@ -528,8 +644,8 @@ Module Unit
             For i As Integer = 0 To 4095
                 Dim t As Double = sample / 8000.0
                 Dim v As Double = 0
-                If st = 5 AndAlso (sample Mod 24000) < 8000 Then v = Math.Sin(2 * Math.PI * 400 * t)
-                If st = 6 Then v = Math.Sin(2 * Math.PI * 1000 * t)
+                If st = 3 AndAlso (sample Mod 24000) < 8000 Then v = Math.Sin(2 * Math.PI * 400 * t)
+                If st = 4 Then v = Math.Sin(2 * Math.PI * 1000 * t)
                 b(i) = ULaw(CInt(v * 8000))
                 sample += 1
             Next
@@ -538,6 +654,32 @@ Module Unit
             MonAck.WaitOne(2000)
         Loop
         Log("line monitor stopped")
+    End Sub
+
+    ''' <summary>Where the sound of message ch (mu-law, 8 kHz) is kept.</summary>
+    Private Function VoiceFile(ByVal ch As Integer) As String
+        Return Path.Combine(Store, "voice", ch.ToString("000") & ".ul")
+    End Function
+
+    ''' <summary>
+    ''' 20422: the message in 4096-byte pieces on the voice channel, each after the PC's 20405 for
+    ''' the one before, then 20423 (end of the stream) on the ARS channel.
+    ''' </summary>
+    Private Sub PlayRun(ByVal b() As Byte)
+        Dim vc As Conn
+        SyncLock Gate
+            vc = VoiceConn
+        End SyncLock
+        If vc Is Nothing Then Return
+        For i As Integer = 0 To b.Length - 1 Step 4096
+            Dim piece(Math.Min(4096, b.Length - i) - 1) As Byte
+            Array.Copy(b, i, piece, 0, piece.Length)
+            If Not vc.Send(piece) OrElse Not MonAck.WaitOne(3000) Then Exit For
+        Next
+        SyncLock Gate
+            Push("20423", "")
+        End SyncLock
+        Log("message sent, " & b.Length & " bytes")
     End Sub
 
     ''' <summary>G.711 mu-law of a 16-bit sample.</summary>
@@ -571,6 +713,8 @@ Module Unit
         If p.Targets.Count = 0 Then Return notSet
         p.StartT = DeviceSeconds()
         Current = p
+        ' The notification takes over the PC's key session (the program sends no 10403 after a start).
+        KeyMenu = 0
         Refresh()
         Dim t As New Thread(Sub() RunNotice(p))
         t.IsBackground = True
@@ -676,12 +820,13 @@ Module Unit
         Dim k As Integer = Phone(who), ml As List(Of Integer) = Mails(who)
         Dim stopped As Boolean = Val(who.F(22)) <> 0
         If Not stopped AndAlso (k >= 0 OrElse ml.Count > 0) Then
+            ' A phone call takes the line: calling, then the message (notifying); mail needs none.
             SyncLock Gate
-                SetLine(ln, 5, serial, who)
+                If k >= 0 Then SetLine(ln, 3, k + 1, who)
             End SyncLock
             Thread.Sleep(StepMs)
             SyncLock Gate
-                If Not p.StopNow Then SetLine(ln, 6, serial, who)
+                If Not p.StopNow AndAlso k >= 0 Then SetLine(ln, 4, k + 1, who)
             End SyncLock
             If Not p.StopNow Then Thread.Sleep(StepMs)
         End If
@@ -719,7 +864,7 @@ Module Unit
             End If
             p.Done += 1
             p.Rows.Add(String.Join(",", row))
-            If LineState(ln) > 1 Then SetLine(ln, 1, serial, who)
+            If LineState(ln) > 1 Then SetLine(ln, 1, 0, who)
             ' 40202: twenty counts (total, done, answered, not reached, stopped, left, ...) and eight
             ' unconfirmed counts, 5 characters each.
             Dim s As New StringBuilder()
@@ -730,12 +875,13 @@ Module Unit
         End SyncLock
     End Sub
 
-    Private Sub SetLine(ByVal ln As Integer, ByVal st As Integer, ByVal serial As Integer, ByVal who As Person)
+    Private Sub SetLine(ByVal ln As Integer, ByVal st As Integer, ByVal kind As Integer, ByVal who As Person)
         LineState(ln) = st
-        LineSerial(ln) = serial
+        LineKind(ln) = kind
+        LineSerial(ln) = If(st = 1, 0, who.No)
         LineGroup(ln) = who.Group
         LineOne(ln) = who.One
-        If st = 5 Then LineCount(ln) += 1
+        If st = 3 Then LineCount(ln) += 1
         PushLine(ln)
     End Sub
 
@@ -774,6 +920,18 @@ Module Unit
         If he Is Nothing Then Return
         Dim dir As String = Path.Combine(Store, "results", "kekka_a")
         Directory.CreateDirectory(dir)
+        ' After a restart the numbering goes on from the latest result kept (latest start in index.txt).
+        Dim idxFile As String = Path.Combine(dir, "index.txt")
+        If ResultCount = 0 AndAlso File.Exists(idxFile) Then
+            Dim latest As Long = -1
+            For Each l As String In File.ReadAllLines(idxFile)
+                Dim f() As String = l.Split(","c)
+                If f.Length = 7 AndAlso Val(f(1)) > latest Then
+                    latest = CLng(Val(f(1)))
+                    ResultCount = CInt(Val(f(0)))
+                End If
+            Next
+        End If
         ResultCount += 1
         Dim no As Integer = (ResultCount - 1) Mod 21 + 1
         Dim head As Func(Of String, String, String) =
@@ -788,7 +946,6 @@ Module Unit
         koke.Add(he(1).Replace("kojin_a.txt", "koke" & no & ".txt"))
         File.WriteAllLines(Path.Combine(dir, "koke" & no & ".txt"), koke.ToArray(), New UTF8Encoding(False))
         Dim idx As New SortedDictionary(Of Integer, String)
-        Dim idxFile As String = Path.Combine(dir, "index.txt")
         If File.Exists(idxFile) Then
             Dim old() As String = File.ReadAllLines(idxFile)
             For i As Integer = 1 To old.Length - 2
