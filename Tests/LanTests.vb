@@ -71,7 +71,13 @@ Public Class LanTests
         device = New DeviceStandIn(Password)
         delay = g_pcsoft_ini.file_upload_delay_time_bye
         g_pcsoft_ini.file_upload_delay_time_bye = 1
-        SetLanMode(1)
+        Try
+            SetLanMode(1)
+        Catch
+            g_pcsoft_ini.file_upload_delay_time_bye = delay
+            device.Dispose()
+            Throw
+        End Try
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -197,13 +203,19 @@ Public Class LanTests
         Assert.Equal(0, Post(_p_tsuuchsaki_exp))
         ManualNotificationOfGroup1()
 
+        Dim kidou As Byte = tsuchi_kidou, mode As Byte = tsuuchi_mode
         tsuchi_kidou = 0
         tsuuchi_mode = 14
         Dim f As New Form125
         Dim guard As New Timer(Sub(o) If f.IsHandleCreated Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close)), Nothing, 30000, Timeout.Infinite)
-        f.ShowDialog()
-        guard.Dispose()
-        f.Dispose()
+        Try
+            f.ShowDialog()
+        Finally
+            guard.Dispose()
+            f.Dispose()
+            tsuchi_kidou = kidou
+            tsuuchi_mode = mode
+        End Try
         Assert.Equal(0, lan_result)
         Assert.Contains("notification started, mode 14, 1 persons", device.Log)
 
