@@ -7,7 +7,7 @@ cd "$(dirname "$0")"
 dotnet build WindowsApplication1.sln
 out=Tests/bin/Debug/net48
 cp -u "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
-export MONO_IOMAP=all LD_PRELOAD="$PWD/$out/libwinpath.so" LD_LIBRARY_PATH="$PWD/$out" FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
+export MONO_IOMAP=all LD_PRELOAD="$PWD/$out/libwinpath.so" FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 if [ -n "$DISPLAY" ]; then
   mono "$out/xunit.console.exe" "$out/Tests.dll" -noshadow "$@"
 else
