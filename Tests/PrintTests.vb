@@ -41,6 +41,49 @@ Public Class PrintTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Mode 7 (Form117's 印刷): timer 3 entered with one-touch 2 is printed with its name, days, times and the
+    ''' one-touch entry's name, from the databases alone (Form117 leaves the one-touch and group holders empty).
+    ''' </summary>
+    <Fact>
+    Public Sub TimerPrintShowsTheEnteredTimer()
+        Dim cs As String = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\"
+        f41.OleDbConnection1.ConnectionString = cs & "タイマー.mdb"
+        f42.OleDbConnection1.ConnectionString = cs & "ワンタッチ.mdb"
+        f41.タイマー内容DataSet.Clear() : f41.タイマー情報内容Adapter1.Fill(f41.タイマー内容DataSet, "タイマー内容")
+        f42.ワンタッチ内容DataSet.Clear() : f42.ワンタッチ情報内容Adapter1.Fill(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+        Dim timer As DataRow = f41.タイマー内容DataSet.Tables("タイマー内容").Rows(2)
+        Dim one As DataRow = f42.ワンタッチ内容DataSet.Tables("ワンタッチ情報").Rows(1)
+        Dim saved_timer() As Object = timer.ItemArray, saved_one() As Object = one.ItemArray
+        Try
+            timer("タイマー名") = "朝の点呼" : timer("ワンタッチ設定数") = 1 : timer("曜日指定") = "0,1,1,1,1,1,0"
+            timer("開始時刻") = "8,30" : timer("終了時刻") = "9,0" : timer("ワンタッチ情報１") = "2"
+            f41.タイマー情報内容Adapter1.Update(f41.タイマー内容DataSet, "タイマー内容")
+            one("ワンタッチ名") = "夜間連絡"
+            f42.ワンタッチ情報内容Adapter1.Update(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+            f41.タイマー内容DataSet.Clear() : f42.ワンタッチ内容DataSet.Clear() : f42.ワンタッチ_グループDataSet.Clear()
+            f27.グループ内容DataSet.Clear()
+
+            f57.txt_sakusei(7)
+            Assert.Equal("timer_.txt", print_file_name)
+            Dim list As String = PrintText(print_file_name)
+            Assert.Contains("【 タイマー番号　：　3 】", list)
+            Assert.Contains("タイマー名　： 朝の点呼", list)
+            Assert.Contains("月曜日　　：　指定あり", list)
+            Assert.Contains("開始時刻　：　8時30分", list)
+            Assert.Contains("02　名前　：　夜間連絡", list)
+            Assert.DoesNotContain("タイマー番号　：　1 】", list)
+        Finally
+            f41.タイマー内容DataSet.Clear() : f41.タイマー情報内容Adapter1.Fill(f41.タイマー内容DataSet, "タイマー内容")
+            f41.タイマー内容DataSet.Tables("タイマー内容").Rows(2).ItemArray = saved_timer
+            f41.タイマー情報内容Adapter1.Update(f41.タイマー内容DataSet, "タイマー内容")
+            f42.ワンタッチ内容DataSet.Clear() : f42.ワンタッチ情報内容Adapter1.Fill(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+            f42.ワンタッチ内容DataSet.Tables("ワンタッチ情報").Rows(1).ItemArray = saved_one
+            f42.ワンタッチ情報内容Adapter1.Update(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+            f41.タイマー内容DataSet.Clear() : f42.ワンタッチ内容DataSet.Clear() : f42.ワンタッチ_グループDataSet.Clear()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CommonSettingsDialBoxesDropRefusedCharacters()
         Dim box As TextBox = f28.TextBox2

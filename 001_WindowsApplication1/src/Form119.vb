@@ -322,6 +322,7 @@ Public Class Form119
             row("個人停止数") = teisi
             row("人数制限　RQ") = grp_seigen(i)
             grp_list_set(i)
+            If i = grp_sel Then grp_dsp(i)
         Next
         f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
         f45.個人_グループAdapter.Update(f45.個人_グループDataSet, "個人_グループ")

@@ -361,7 +361,7 @@ Partial Public Class Form3
         Try
             ' SelectedIndices(0) throws when nothing is selected, which is how a missing selection
             ' is detected.
-            kojin_a = ListView3.SelectedIndices(0)
+            kojin_a = Val(ListView3.Items(ListView3.SelectedIndices(0)).SubItems(0).Text) - 1
         Catch ex As Exception
             Dim result As DialogResult = MessageBox.Show("挿入する箇所を一覧より選択してください。", _
             "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -417,7 +417,7 @@ Partial Public Class Form3
                 i1 = kojin_a + 1
 
                 ' Offsets are 1-based list positions. Every row at or after the insert point moves
-                ' down one to open a slot, e.g. with the third row selected (kojin_a = 2), offsets
+                ' down one to open a slot, e.g. with No. 3 selected (kojin_a = 2), offsets
                 ' 3, 4, 5 become 4, 5, 6 and the new row takes 3. This must run before the new row
                 ' is added, or the new row would be shifted too.
                 For d = 0 To f2.個人情報DataSet.個人情報.Count - 1

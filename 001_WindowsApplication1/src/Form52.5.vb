@@ -8,9 +8,9 @@ Partial Public Class Form52
     ''' rows 0 to 9 are read by index.
     ''' </summary>
     Public Sub timer_txt()
-        Dim i, kitei, sd, suu, ws As Integer
+        Dim i, kitei, sd, suu As Integer
         Dim hani() As String
-        Dim moji_retu, yobi, maru, fnc_set, bikou As String
+        Dim moji_retu, yobi, maru, fnc_set As String
 
         Dim sw As System.IO.StreamWriter
 
@@ -20,6 +20,7 @@ Partial Public Class Form52
 
         f42.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\ワンタッチ.mdb"
         f42.ワンタッチ情報内容Adapter1.Fill(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+        f42.ワンタッチ情報内容Adapter2.Fill(f42.ワンタッチ_グループDataSet, "ワンタッチ_グループ情報")
 
         sw = New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\timer_.txt", False, System.Text.Encoding.Default)         'txt用のファイル作成
         sw.WriteLine("<< 通知先登録 >>　タイマー設定")
@@ -137,11 +138,7 @@ Partial Public Class Form52
             For sd = 0 To suu
                 maru = f42.ワンタッチ内容DataSet.Tables("ワンタッチ情報").Rows(Val(hani(sd)) - 1)("ワンタッチ名") & ""
                 fnc_set = f50.moji_string_henkan(hani(sd), 2, 2)
-                ' Entries are 1-based numbers, so entry n reads row n-1.
-                ws = Val(hani(sd)) - 1
-                maru = f27.グループ内容DataSet.グループ設定.Rows(ws)("グループ名") & ""
-                bikou = f50.moji_string_henkan(hani(sd), 4, 2)
-                sw.WriteLine("　　　" & bikou & "　名前　：　" & maru)
+                sw.WriteLine("　　　" & fnc_set & "　名前　：　" & maru)
             Next
 
             sw.WriteLine("")
