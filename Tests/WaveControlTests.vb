@@ -1,4 +1,6 @@
+Imports System.IO
 Imports AxWaveInterfaceLib
+Imports WindowsApplication1
 
 Public Class WaveControlTests
 
@@ -51,6 +53,50 @@ Public Class WaveControlTests
         ctl.SamplesPerSec = WaveInterfaceLib.SamplesPerSecConstants.wifSPS11kHz
         Assert.Equal(4S, ctl.BlockAlign)
         Assert.Equal(44100, ctl.AvgBytesPerSec)
+    End Sub
+
+End Class
+
+<Collection("Program")>
+Public Class MessagePlaybackTests
+
+    Public Sub New(program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub PlayingAMessageSendsItsMuLawToTheSoundCardInBlocks()
+        ' Message 1 of 本人確認, kept as 録音 keeps it: 5000 samples of full scale up, full scale down and silence.
+        Dim wave As String = Path.Combine(Application.StartupPath, app_message_w1, w_honnin_name_file & "1.wav")
+        Dim played As String = Path.GetTempFileName()
+        Dim pcm(9999) As Byte
+        For i As Integer = 0 To 4999
+            BitConverter.GetBytes({Short.MaxValue, Short.MinValue, 0S}(i Mod 3)).CopyTo(pcm, i * 2)
+        Next
+        Form69.wave_kakikomi(wave, pcm, pcm.Length)
+        Environment.SetEnvironmentVariable("WAVE_OUT_FILE", played)
+        Dim screen As New Form69
+        Try
+            screen.Show()
+            screen.ListView1.Items(0).Selected = True
+            screen.Button7.PerformClick()
+            Dim limit As Date = Now.AddSeconds(10)
+            While screen.Timer1.Enabled And Now < limit
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+        Finally
+            screen.Close()
+            screen.Dispose()
+            Environment.SetEnvironmentVariable("WAVE_OUT_FILE", Nothing)
+            File.Delete(wave)
+        End Try
+        ' G.711 μ-law: 0x80, 0x00, 0xFF; the second 4096-byte block is filled up with silence.
+        Dim expected(8191) As Byte
+        For i As Integer = 0 To 8191
+            expected(i) = If(i < 5000, {&H80, &H0, &HFF}(i Mod 3), &HFF)
+        Next
+        Assert.Equal(expected, File.ReadAllBytes(played))
+        File.Delete(played)
     End Sub
 
 End Class

@@ -46,6 +46,8 @@ Partial Class Form44
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
@@ -112,6 +114,8 @@ Partial Class Form44
         Me.Button5 = New System.Windows.Forms.Button
         Me.Button8 = New System.Windows.Forms.Button
         Me.Button9 = New System.Windows.Forms.Button
+        Me.Button10 = New System.Windows.Forms.Button
+        Me.Button13 = New System.Windows.Forms.Button
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Label10 = New System.Windows.Forms.Label
         Me.CheckBox10 = New System.Windows.Forms.CheckBox
@@ -538,6 +542,28 @@ Partial Class Form44
         Me.Button9.Text = "　印刷"
         Me.Button9.UseVisualStyleBackColor = False
         '
+        'Button10
+        '
+        Me.Button10.BackColor = System.Drawing.Color.MistyRose
+        Me.Button10.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button10.Location = New System.Drawing.Point(240, 392)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(96, 28)
+        Me.Button10.TabIndex = 15
+        Me.Button10.Text = "フォント設定"
+        Me.Button10.UseVisualStyleBackColor = False
+        '
+        'Button13
+        '
+        Me.Button13.BackColor = System.Drawing.Color.MistyRose
+        Me.Button13.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button13.Location = New System.Drawing.Point(138, 392)
+        Me.Button13.Name = "Button13"
+        Me.Button13.Size = New System.Drawing.Size(96, 28)
+        Me.Button13.TabIndex = 14
+        Me.Button13.Text = "ページ設定"
+        Me.Button13.UseVisualStyleBackColor = False
+        '
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.Label10)
@@ -843,6 +869,8 @@ Partial Class Form44
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.GroupBox20)
+        Me.Controls.Add(Me.Button13)
+        Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button8)
         Me.Controls.Add(Me.Label5)

@@ -528,11 +528,16 @@ Public Class Form44
         frm52.Dispose()
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        ' The text of this screen's print (mode 2, as Button9) is read for the page setup.
+        print_mode = 2
         f57.txt_sakusei(print_mode)
 
         Dim str As String = ""
         Dim margin1 As Integer
+        ' The Windows dialog reads the margins as tenths of a millimetre; Mono's converts them itself.
+        Dim dlg_unit As Drawing.Printing.PrinterUnit = Drawing.Printing.PrinterUnit.TenthsOfAMillimeter
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then dlg_unit = Drawing.Printing.PrinterUnit.Display
         Dim javaファイル As System.IO.StreamReader
 
         javaファイル = New StreamReader(Application.StartupPath & "\Ars800V1\print\" & print_file_name, System.Text.Encoding.Default)
@@ -564,22 +569,22 @@ Public Class Form44
 
         margin1 = f57.PrintDocument2.DefaultPageSettings.Margins.Top
         margin1 = Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.Display, _
-                    Drawing.Printing.PrinterUnit.TenthsOfAMillimeter)
+                    dlg_unit)
         f57.PageSetupDialog1.PageSettings.Margins.Top = CInt(Math.Floor(margin1))
 
         margin1 = f57.PrintDocument2.DefaultPageSettings.Margins.Bottom
         margin1 = Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.Display, _
-                    Drawing.Printing.PrinterUnit.TenthsOfAMillimeter)
+                    dlg_unit)
         f57.PageSetupDialog1.PageSettings.Margins.Bottom = CInt(Math.Floor(margin1))
 
         margin1 = f57.PrintDocument2.DefaultPageSettings.Margins.Left
         margin1 = Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.Display, _
-                    Drawing.Printing.PrinterUnit.TenthsOfAMillimeter)
+                    dlg_unit)
         f57.PageSetupDialog1.PageSettings.Margins.Left = CInt(Math.Floor(margin1))
 
         margin1 = f57.PrintDocument2.DefaultPageSettings.Margins.Right
         margin1 = Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.Display, _
-                    Drawing.Printing.PrinterUnit.TenthsOfAMillimeter)
+                    dlg_unit)
         f57.PageSetupDialog1.PageSettings.Margins.Right = CInt(Math.Floor(margin1))
 
         Try
@@ -589,22 +594,22 @@ Public Class Form44
             Else
                 margin1 = f57.PageSetupDialog1.PageSettings.Margins.Top
                 f57.PrintDocument2.DefaultPageSettings.Margins.Top = _
-                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.TenthsOfAMillimeter, _
+                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, dlg_unit, _
                     Drawing.Printing.PrinterUnit.Display)
 
                 margin1 = f57.PageSetupDialog1.PageSettings.Margins.Bottom
                 f57.PrintDocument2.DefaultPageSettings.Margins.Bottom = _
-                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.TenthsOfAMillimeter, _
+                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, dlg_unit, _
                     Drawing.Printing.PrinterUnit.Display)
 
                 margin1 = f57.PageSetupDialog1.PageSettings.Margins.Left
                 f57.PrintDocument2.DefaultPageSettings.Margins.Left = _
-                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.TenthsOfAMillimeter, _
+                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, dlg_unit, _
                     Drawing.Printing.PrinterUnit.Display)
 
                 margin1 = f57.PageSetupDialog1.PageSettings.Margins.Right
                 f57.PrintDocument2.DefaultPageSettings.Margins.Right = _
-                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, Drawing.Printing.PrinterUnit.TenthsOfAMillimeter, _
+                    Drawing.Printing.PrinterUnitConvert.Convert(margin1, dlg_unit, _
                     Drawing.Printing.PrinterUnit.Display)
             End If
         Catch oExcept As Exception
@@ -617,7 +622,7 @@ Public Class Form44
 
     '文字の色、背景色、フォントの設定
     Private printFont As Font
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim myFontDialog As New FontDialog
         myFontDialog.Font = f57.TextBox1.Font
         myFontDialog.Color = f57.TextBox1.ForeColor

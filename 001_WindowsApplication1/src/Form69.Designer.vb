@@ -19,6 +19,7 @@ Partial Class Form69
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -35,6 +36,9 @@ Partial Class Form69
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
         'Label1
@@ -132,6 +136,26 @@ Partial Class Form69
         Me.Button4.TabIndex = 10
         Me.Button4.Text = "消去"
         '
+        'Button7
+        '
+        Me.Button7.Location = New System.Drawing.Point(456, 408)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(80, 36)
+        Me.Button7.TabIndex = 13
+        Me.Button7.Text = "再生"
+        '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(544, 408)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(80, 36)
+        Me.Button8.TabIndex = 14
+        Me.Button8.Text = "停止"
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 500
+        '
         'Button5
         '
         Me.Button5.Location = New System.Drawing.Point(408, 472)
@@ -181,6 +205,8 @@ Partial Class Form69
         Me.Controls.Add(Me.Button4)
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.Button6)
+        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.Button8)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -204,6 +230,9 @@ Partial Class Form69
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ListView1_C1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ListView1_C2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ListView1_C3 As System.Windows.Forms.ColumnHeader
