@@ -183,4 +183,69 @@ Public Class FileTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Runs save while 登録内容を保存しますか？ is answered Yes and other message boxes No; the first folder dialog
+    ''' (opened on app_filepass_form, here dir) is accepted and any later one cancelled.
+    ''' </summary>
+    Private Shared Sub SaveInto(dir As String, save As Action)
+        Dim folders = 0
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not f.Visible Then Continue For
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       f.DialogResult = If(f.Text = "確認", DialogResult.Yes, DialogResult.No)
+                                   ElseIf f.AcceptButton IsNot Nothing AndAlso f.Controls.OfType(Of TreeView).Any() Then
+                                       folders += 1
+                                       CType(If(folders = 1, f.AcceptButton, f.CancelButton), Button).PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        settei_henkou = 1
+        app_filepass_form = dir
+        t.Start()
+        Try
+            save()
+        Finally
+            t.Dispose()
+            settei_henkou = 0
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExitSaveRecordsTheChosenFolderAndItsTime()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "exitsave_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Try
+            ' 終了 → save into dir, then アプリケーションを終了しますか？ No.
+            SaveInto(dir, AddressOf form1_dsp.app_end_shori)
+            Assert.True(IO.File.Exists(IO.Path.Combine(dir, "ars_apfile.lzh")))
+            Dim name = IO.Path.GetFileName(dir)
+            Assert.Equal(name, app_filename_form)
+            Assert.Equal($"{name},{IO.Directory.GetLastWriteTime(dir)},{dir},3.1.00",
+                         IO.File.ReadAllLines(IO.Path.Combine(Startup, "Ars800V1/app_version_file.txt"))(0).TrimStart(ChrW(&HFEFF)))
+        Finally
+            f18.kousin_file_clear()
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveBeforeOpenKeepsTheVersionRecordInsideTheArchive()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "opensave_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Dim work = IO.Path.Combine(Startup, "work")
+        Try
+            ' 開く with unsaved changes: save into dir, then the 『開く』 dialog is cancelled.
+            SaveInto(dir, AddressOf f18.open_file)
+            Assert.Equal({"ars_apfile.lzh"}, IO.Directory.GetFileSystemEntries(dir).Select(AddressOf IO.Path.GetFileName))
+            Assert.Equal(1, f18.file_Decompress(IO.Path.Combine(dir, "ars_apfile.lzh"), work))
+            Assert.EndsWith(",3.1.00", IO.File.ReadAllText(IO.Path.Combine(work, "app_version_file.txt")).TrimEnd())
+        Finally
+            For Each f In IO.Directory.GetFiles(work) : IO.File.Delete(f) : Next
+            f18.kousin_file_clear()
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
 End Class

@@ -210,24 +210,17 @@ RETRY_APP_MESSAGE1:
                         app_filepass_form = tensousaki_name1
                         Dim max_len As Integer
                         Dim now_len As Integer
-                        max_len = InStrRev(tensousaki_name1, "\")
-                        now_len = Len(tensousaki_name1) - max_len
-                        ' This replaces any name taken from a network path above. For a startup
-                        ' path of C:\App the work folder is C:\App\work, so init_filename becomes
-                        ' "work".
-                        init_filename = Mid(tensousaki_name1, max_len + 1, now_len)
+                        max_len = InStrRev(tensou_folder_name, IO.Path.DirectorySeparatorChar)
+                        now_len = Len(tensou_folder_name) - max_len
+                        ' The recorded name is the chosen folder's last segment, as on the network
+                        ' path above: "D:\save" gives "save".
+                        init_filename = Mid(tensou_folder_name, max_len + 1, now_len)
 
                         If lan_mode <> 0 Then
                             If lan_log <> 0 Then
                                 f18.message_initial_set()
                             End If
                         End If
-                        'バージョンファイル書き込み要求
-                        app_filepass_form = tensou_folder_name
-                        app_filename_form = init_filename
-                        app_filecal_form = Directory.GetLastWriteTime(folder_name & "\file")
-                        f18.kousin_file_write()
-
                         Dim f106 As New Form106
                         f106.ShowDialog()
                         f106.Dispose()
@@ -238,6 +231,11 @@ RETRY_APP_MESSAGE1:
                         If f18.file_compress(tensou_folder_name & "\ars_apfile.lzh", tensousaki_name1) <> 0 Then
 RETRY_APP_MESSAGE7:
                             settei_henkou = 0
+                            'バージョンファイル書き込み要求
+                            app_filepass_form = tensou_folder_name
+                            app_filename_form = init_filename
+                            app_filecal_form = Directory.GetLastWriteTime(tensou_folder_name)
+                            f18.kousin_file_write()
 
                         Else
                             ' OK abandons. Cancel carries on to rebuild the work folder and ask

@@ -297,7 +297,7 @@ Public Class Form26
     End Function
     ''' <summary>
     ''' Starts a fresh data set. If settei_henkou is set, the user may first save into a chosen
-    ''' folder, and the archive is built from that folder's own contents. The user is then asked
+    ''' folder, as an archive built from \work. The user is then asked
     ''' whether to initialize everything. Initializing clears the file record and, in LAN mode,
     ''' sends the chosen items to the device. The databases are then compacted and the parent window
     ''' closes.
@@ -427,9 +427,9 @@ Public Class Form26
                         End If
                     Else
                         Try
-                            ' The version record is copied into the target first, so it lands
-                            ' inside the archive built from that same folder.
-                            System.IO.File.Copy(folder_name & "\app_version_file.txt", tensousaki_name1 & "\app_version_file.txt", True)
+                            ' The version record is copied into \work first, so it lands
+                            ' inside the archive built from that folder.
+                            System.IO.File.Copy(folder_name & "\app_version_file.txt", _Application_StartupPath & "\work\app_version_file.txt", True)
                         Catch ex As Exception
                             Dim KResult As DialogResult = MessageBox.Show("保存できません。", "注意", _
                                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -465,9 +465,8 @@ Public Class Form26
                         Dim fss3 As New Form106 'ファイル出力中の警告画面
                         fss3.ShowDialog()
                         fss3.Dispose()
-                        ' tensousaki_name1 equals the chosen folder here, so the archive is built
-                        ' from that folder's contents, with ars_apfile.lzh written into the same
-                        ' folder.
+                        ' Form106's file_save has set tensousaki_name1 to \work, so the archive is
+                        ' built from there and ars_apfile.lzh is written into the chosen folder.
                         If file_compress(tensou_folder_name + "\ars_apfile.lzh", tensousaki_name1) Then
                             settei_henkou = False
                             app_filepass_form = tensou_folder_name
@@ -934,7 +933,7 @@ cancel3:
                     Else
                         tensousaki_name1 = tensou_folder_name
                         Try
-                            System.IO.File.Copy(folder_name & "\app_version_file.txt", tensou_folder_name & "\app_version_file.txt", True)
+                            System.IO.File.Copy(folder_name & "\app_version_file.txt", _Application_StartupPath & "\work\app_version_file.txt", True)
                         Catch ex As Exception
                             Dim KResult As DialogResult = MessageBox.Show("保存できません。", "注意", _
                                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
