@@ -25,4 +25,24 @@ Public Class StartTests
         Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Ars800V1/message/rectime.txt")))
     End Sub
 
+    ' Under Mono another copy is named after the runtime, not the exe: a copy started from the same folder must be
+    ' found, so that its start (which would reset the databases beside the exe) is refused.
+    <Fact>
+    Public Sub SecondCopyFromTheSameFolderIsFound()
+        Assert.False(program.MainForm.PrevInstance())
+        Dim copy As Process = Process.Start("mono", """" & GetType(Form68).Assembly.Location & """")
+        Try
+            Dim found As Boolean = False
+            For i = 1 To 100
+                found = program.MainForm.PrevInstance()
+                If found Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.True(found)
+        Finally
+            copy.Kill()
+            copy.WaitForExit()
+        End Try
+    End Sub
+
 End Class

@@ -165,10 +165,19 @@ Partial Public Class Form68
         If UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)) > 0 Then
             ' UBound of the returned array is its length minus one, and the array includes this
             ' process. A value above 0 means at least two processes share this name, e.g. two
-            ' running copies give UBound 1. Only the process name is compared.
+            ' running copies give UBound 1.
             PrevInstance = True
         Else
             PrevInstance = False
+            ' Under Mono only this process is named after the exe; the other copies bear the runtime's
+            ' name (mono-sgen, this process's main module), and one of them is a copy of this program
+            ' when it has this exe mapped (/proc/<id>/maps), i.e. runs it from the same folder.
+            For Each p As Process In Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(Process.GetCurrentProcess.MainModule.FileName))
+                Try
+                    If IO.File.ReadAllText("/proc/" & p.Id & "/maps").Contains(Me.GetType.Assembly.Location) Then PrevInstance = True
+                Catch ex As Exception   ' ended meanwhile, or not readable (no /proc, another user's)
+                End Try
+            Next
         End If
     End Function
 
