@@ -271,4 +271,130 @@ Public Class LanTests
         f8.OleDbConnection1.Close()
     End Sub
 
+    <Fact>
+    Public Sub NotificationByInformationSendsTheRecipientsSettingAndGroups()
+        Assert.Equal(0, Login(Password))
+        AddPersonInGroup1()
+        Assert.Equal(0, Post(_p_tsuuchsaki_exp))
+        Information1ForGroup1()
+        jouhou_step = 1 : jouhou_1_name_field = "地震"
+        jouhou2_step(0) = 1 : jouhou_2_name_field(0) = "全員"
+        Dim f As New Form49
+        WhileNotifying(2, f, Sub() f.Button51.PerformClick())
+
+        Assert.Contains("30301 000010010000000001地震", device.Log)
+        Assert.Contains("30302 0001  < 0000", device.Log)
+        Assert.Contains("notification started, mode 2, 1 persons", device.Log)
+    End Sub
+
+    <Fact>
+    Public Sub OneTouchNotificationReachesThePersonsOfTheEntrysGroups()
+        StartOneTouch1()
+        Assert.Contains("30102 01  < 0000", device.Log)
+        Assert.Contains("notification started, mode 13, 1 persons", device.Log)
+    End Sub
+
+    <Fact>
+    Public Sub PersonSearchOnTheMonitorListsThePersonsBeingNotified()
+        Dim count As String = "", name As String = ""
+        StartOneTouch1(Sub(m)
+                           m.Button19.PerformClick()
+                           fkensaku.ComboBox1.SelectedIndex = 8
+                           fkensaku.ComboBox2.Text = "LA"
+                           fkensaku.Button3.PerformClick()
+                           count = fkensaku.TextBox1.Text
+                           If fkensaku.ListView3.Items.Count > 0 Then name = fkensaku.ListView3.Items(0).SubItems(2).Text
+                       End Sub)
+        Assert.Equal("1", count)
+        Assert.Equal("LAN", name)
+    End Sub
+
+    ''' <summary>
+    ''' Form91's one-touch entry 1 with group 1 (its person on the device), then Form31 starts it as the one-touch
+    ''' notification; look sees the monitor once it holds a result.
+    ''' </summary>
+    Private Sub StartOneTouch1(Optional look As Action(Of Form6) = Nothing)
+        Assert.Equal(0, Login(Password))
+        AddPersonInGroup1()
+        f42.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\ワンタッチ.mdb"
+        f42.ワンタッチ情報内容Adapter1.Fill(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+        f42.ワンタッチ情報内容Adapter2.Fill(f42.ワンタッチ_グループDataSet, "ワンタッチ_グループ情報")
+        f42.ワンタッチ内容DataSet.Tables("ワンタッチ情報").Rows(0).Item("グループ設定数") = 1
+        f42.ワンタッチ_グループDataSet.Tables("ワンタッチ_グループ情報").Rows(0).Item("グループ情報") = "1"
+        f42.ワンタッチ情報内容Adapter1.Update(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
+        f42.ワンタッチ情報内容Adapter2.Update(f42.ワンタッチ_グループDataSet, "ワンタッチ_グループ情報")
+        f42.ワンタッチ内容DataSet.Clear()
+        f42.ワンタッチ_グループDataSet.Clear()
+        Assert.Equal(0, Post(_p_tsuuchsaki_exp))
+        Dim f As New Form31
+        WhileNotifying(13, f, Sub()
+                                  f.ListView1.Items(0).Checked = True
+                                  f.Button1.PerformClick()
+                              End Sub, look)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a notification screen (an MDI child, as its host shows it) in mode and runs start on it. Meanwhile a
+    ''' timer on this thread waits (bounded) for the monitor Form6 to hold a result, hands it to look, then asks
+    ''' the device for the forced end, after which the monitor closes itself; a message box is closed so that a
+    ''' refused start fails the test instead of waiting.
+    ''' </summary>
+    Private Sub WhileNotifying(mode As Byte, screen As Form, start As Action, Optional look As Action(Of Form6) = Nothing)
+        Dim before As Byte = tsuuchi_mode
+        Dim limit As DateTime = DateTime.UtcNow.AddSeconds(30)
+        Dim seen As Boolean, asked As Boolean
+        Dim host As New Form With {.IsMdiContainer = True}
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick,
+            Sub()
+                Dim m As Form6 = Application.OpenForms.OfType(Of Form6)().FirstOrDefault()
+                If Not seen AndAlso m IsNot Nothing AndAlso m.通知中結果DataSet.Tables("通知中個人結果").Rows.Count > 0 Then
+                    seen = True
+                    If look IsNot Nothing Then look(m)
+                End If
+                If (seen OrElse DateTime.UtcNow > limit) AndAlso Not asked AndAlso lan_rqcommand = 0 Then
+                    asked = True
+                    lan_rqcommand = CInt(_p_tsuuch_kyousei_end)
+                End If
+                For Each b In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().DeclaringType Is GetType(MessageBox)).ToArray()
+                    b.Close()
+                Next
+            End Sub
+        ' The device's messages so far (the line states after the login) are handled first, as before a user's start.
+        While (lan_c_rd_p <> lan_c_wr_p OrElse lan_rqjusin <> 0) AndAlso DateTime.UtcNow < limit
+            Thread.Sleep(50)
+        End While
+        tsuuchi_mode = mode
+        Try
+            screen.MdiParent = host
+            host.Show()
+            screen.Show()
+            t.Start()
+            start()
+        Finally
+            t.Dispose()
+            host.Dispose()
+            tsuuchi_mode = before
+        End Try
+        Assert.True(seen, "no result on the monitor; device log:" & vbLf & device.Log)
+    End Sub
+
+    ''' <summary>
+    ''' Form93's information 1, recipient 1: group 1, phone with information message 1, which the device has
+    ''' recorded (jou_time.txt, as lan_message_inp writes it).
+    ''' </summary>
+    Private Shared Sub Information1ForGroup1()
+        f9.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\情報別.mdb"
+        f9.情報別設定Adapter1.Fill(f9.情報別設定DataSet, "情報別設定")
+        f9.情報別グループAdapter1.Fill(f9.情報別グループDataSet, "情報別グループ")
+        f9.情報別設定DataSet.Tables("情報別設定").Rows(0).Item("通知先１設定") = "1,1,0,0,1,0,0,0,1,6,71"
+        f9.情報別グループDataSet.Tables("情報別グループ").Rows(0).Item(1) = 1
+        f9.情報別グループDataSet.Tables("情報別グループ").Rows(0).Item(2) = "1"
+        f9.情報別設定Adapter1.Update(f9.情報別設定DataSet, "情報別設定")
+        f9.情報別グループAdapter1.Update(f9.情報別グループDataSet, "情報別グループ")
+        f9.情報別設定DataSet.Clear()
+        f9.情報別グループDataSet.Clear()
+        IO.File.WriteAllText(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", "2" & New String(","c, 69).Replace(",", ",0") & vbCrLf)
+    End Sub
+
 End Class

@@ -24,8 +24,11 @@ Partial Public Class Form49
         ' The connection string is set before the Fill calls. The path is _Application_StartupPath
         ' plus \情報別.mdb, so the file must sit in that folder.
         f9.情報別グループAdapter1.Fill(f9.情報別グループDataSet, "情報別グループ")
+        jouhou_2_group_field(jouhou2_step(0) - 1, 0) = f9.情報別グループDataSet.Tables("情報別グループ").Rows(jouhou_step - 1).Item(3 * jouhou2_step(0) - 1) & ""
+        jouhou_2_group_field(jouhou2_step(0) - 1, 1) = f9.情報別グループDataSet.Tables("情報別グループ").Rows(jouhou_step - 1).Item(3 * jouhou2_step(0)) & ""
 
         f9.情報別設定Adapter1.Fill(f9.情報別設定DataSet, "情報別設定")
+        jouhou_data = CStr(f9.情報別設定DataSet.Tables("情報別設定").Rows(jouhou_step - 1).Item(jouhou2_step(0)) & "").Split(","c)
 
 
         '************************************冗長 START**********************************************

@@ -105,6 +105,66 @@ Public Class Form14
         sansho_set(ワンタッチ参照DataSet.ワンタッチ参照, "ワンタッチ番号")
     End Sub
 
+    ''' <summary>
+    ''' Fills 個人結果 with the persons of the running notification from the monitor's (Form6)
+    ''' 通知中個人結果, which holds one row per contact result, 電話種別 naming the contact: 1-3 phone 1-3,
+    ''' 4 incoming, 5/6 mail address 1/2, 7 pager. Each person (管理番号) gets one row; each contact
+    ''' keeps its latest result, and the latest contact gives 最終結果 (the contact) and 最終結果内容.
+    ''' </summary>
+    Public Sub kojin_kekka_set(ByVal chuu As DataTable)
+        Dim tbl As DataTable = 個人結果DataSet.個人結果
+        Dim p As DataRow
+        Dim hit() As DataRow
+        Dim k As Integer
+        Dim s As String
+        tbl.Clear()
+        For Each r As DataRow In chuu.Select("", "シリアル番号 ASC")
+            hit = tbl.Select("管理番号 = '" & Replace(r("管理番号") & "", "'", "''") & "'")
+            If hit.Length = 0 Then
+                p = tbl.NewRow()
+                For Each col As DataColumn In tbl.Columns
+                    If col.ColumnName <> "ID" Then p(col) = If(col.DataType Is GetType(String), CObj(""), CObj(0))
+                Next
+                For Each s In New String() {"管理番号", "名前", "ID番号", "ランク", "所属名", "住所", "メモ", "グループ番号", "ワンタッチ番号"}
+                    p(s) = r(s)
+                Next
+                p("シリアル番号") = tbl.Rows.Count + 1
+                p("個人規制（共通時）") = r("個人別停止")
+                tbl.Rows.Add(p)
+            Else
+                p = hit(0)
+            End If
+            k = CInt(Val(r("電話種別") & ""))
+            p("最終結果") = CStr(k)
+            p("最終結果内容") = r("通知結果")
+            Select Case k
+                Case 1 To 4
+                    s = If(k = 4, "着信電話", "電話（優先" & Mid("１２３", k, 1) & "）")
+                    p(s) = r("電話番号")
+                    p(s & "結果") = r("通知結果")
+                    p(s & If(k = 4, "着信時刻", "通知時刻")) = r("通知時刻")
+                    p(s & "予定時刻") = r("予定時刻") & ""
+                    p(s & "回数") = r("リトライ回数")
+                    If k < 4 Then p("電話" & Mid("１２３", k, 1) & "の優先順") = k
+                Case 5, 6
+                    s = "メールアドレス" & Mid("１２", k - 4, 1)
+                    p(s) = r("メールアドレス")
+                    p(s & "送信結果") = If(Val(r("送信時刻") & "") <> 0, "1", "0")
+                    p(s & "送信時刻") = r("送信時刻")
+                    p(s & "送信回数") = r("リトライ回数")
+                    p(s & "受信結果") = r("受信結果")
+                    p(s & "受信時刻") = r("受信時刻")
+                    p(s & "予定時刻") = r("予定時刻") & ""
+                    p("最終結果内容") = r("受信結果")
+                Case 7
+                    p("ポケベル番号") = r("電話番号")
+                    p("ポケベル番号結果") = r("通知結果")
+                    p("ポケベル番号送信時刻") = r("通知時刻")
+                    p("ポケベル番号送信回数") = r("リトライ回数")
+            End Select
+        Next
+    End Sub
+
     Private Sub sansho_set(ByVal tbl As DataTable, ByVal no_column As String)
         Dim no As Integer
         Dim hit() As DataRow

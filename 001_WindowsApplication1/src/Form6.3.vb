@@ -226,6 +226,7 @@ Partial Public Class Form6
                 ' Fill the staff fields of the slot first, so the display and the printout below
                 ' see the name, rank and so on.
                 Call kojin_shuukei_dsp_2()
+                Call kojin_shuukei_dsp()
 
                 Call kekka_kojin_dsp_2(tsuuchi_buffer_read)
 

@@ -317,6 +317,7 @@ Partial Public Class Form6
         ' and it does not get focus.
         If f_kensaku_chuu = 0 Then
             f_kensaku_chuu = 1
+            f54.kojin_kekka_set(通知中結果DataSet.通知中個人結果)
             fkensaku = New Form134
             fkensaku.Show()
         End If

@@ -429,9 +429,16 @@ Partial Public Class Form6
         ' Each load makes a new thread running shuukei_dsp and puts it in tsuchi_shuukei_thread in
         ' place of any earlier one.
         tsuchi_shuukei_thread = New System.Threading.Thread(AddressOf shuukei_dsp)
-        tsuchi_shuukei_thread.Start()
 
         onoff = 0
+    End Sub
+
+    ''' <summary>
+    ''' The thread starts once the monitor is shown: its summary boxes written before (through Invoke) made
+    ''' Mono's TextBox fail when shown (NullReferenceException), which ended the program.
+    ''' </summary>
+    Private Sub Form6_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        tsuchi_shuukei_thread.Start()
     End Sub
 
     ''' <summary>

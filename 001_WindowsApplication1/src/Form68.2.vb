@@ -622,6 +622,13 @@ Partial Public Class Form68
                             lan_rqcommand = 0
                     End Select
 
+                ' 10204 is handed to the second request machine above, which stores kousei_tokei.
+                Case "10204"
+                    lan_timers1 = 60
+                    lan_counts1 = 0
+                    lan_rqcommand1 = 10204
+                    lan_rqcommand = 0
+
                 Case "10205"
                     Select Case lan_count1
 

@@ -93,6 +93,9 @@ Partial Public Class Form91
         '人数制限全数とタイマーの設定人数を計算し直す
         f51.one_all_group_kojin_keisan()
         settei_henkou = 2
+        If lan_mode <> 0 And lan_log <> 0 Then
+            app_koumoku_sel_rq(3) = 1
+        End If
 
         one_list_dsp()
         ListView1.Items(no).Selected = True

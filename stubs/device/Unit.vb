@@ -734,10 +734,10 @@ Module Unit
         For Each n As Integer In numbers
             Dim groups As New List(Of Integer)
             If width = 2 Then
-                ' touch_a: name, kana, count, 9 settings, then count group numbers.
+                ' touch_a (Form68.6): number, name, count, 11 settings, then count group numbers.
                 If n >= 1 AndAlso n <= touch.Count AndAlso touch(n - 1).Length > 2 Then
                     Dim f() As String = touch(n - 1)
-                    For k As Integer = 12 To Math.Min(f.Length - 1, 11 + CInt(Val(f(2))))
+                    For k As Integer = 14 To Math.Min(f.Length - 1, 13 + CInt(Val(f(2))))
                         groups.Add(CInt(Val(f(k))))
                     Next
                 End If
