@@ -314,6 +314,42 @@ Public Class LanTests
     ''' notification; look sees the monitor once it holds a result.
     ''' </summary>
     Private Sub StartOneTouch1(Optional look As Action(Of Form6) = Nothing)
+        OneTouch1ForGroup1()
+        Dim f As New Form31
+        WhileNotifying(13, f, Sub()
+                                  f.ListView1.Items(0).Checked = True
+                                  f.Button1.PerformClick()
+                              End Sub, look)
+    End Sub
+
+    <Fact>
+    Public Sub TimerNotificationStartsOnTheDeviceAtItsTime()
+        OneTouch1ForGroup1(Sub()
+                               ' Form117's timer 1: every day, from this minute of the device clock (the PC's), one-touch entry 1.
+                               If Date.Now.Second > 40 Then Thread.Sleep((61 - Date.Now.Second) * 1000)
+                               Dim start As Date = Date.Now
+                               f41.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\タイマー.mdb"
+                               f41.タイマー情報内容Adapter1.Fill(f41.タイマー内容DataSet, "タイマー内容")
+                               With f41.タイマー内容DataSet.Tables("タイマー内容").Rows(0)
+                                   .Item("ワンタッチ設定数") = 1 : .Item("ワンタッチ情報１") = "1" : .Item("曜日指定") = "1,1,1,1,1,1,1"
+                                   .Item("開始時刻") = start.Hour & "," & start.Minute
+                               End With
+                               f41.タイマー情報内容Adapter1.Update(f41.タイマー内容DataSet, "タイマー内容")
+                               f41.タイマー内容DataSet.Clear()
+                           End Sub)
+        timer_kakutei_no = 1
+        Assert.Equal(0, Post(_p_timer_set))
+        Dim limit As DateTime = DateTime.UtcNow.AddSeconds(10)
+        While Not device.Log.Contains("notification started") AndAlso DateTime.UtcNow < limit
+            Thread.Sleep(200)
+        End While
+        Assert.Contains("notification started, mode 3, 1 persons", device.Log)
+        Assert.Equal(0, Post(_p_tsuuch_kyousei_end))
+        Assert.Equal(0, Post(_p_timer_end))
+    End Sub
+
+    ''' <summary>Form91's one-touch entry 1 with group 1 (and what more stores), put on the device (20202).</summary>
+    Private Sub OneTouch1ForGroup1(Optional more As Action = Nothing)
         Assert.Equal(0, Login(Password))
         AddPersonInGroup1()
         f42.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\ワンタッチ.mdb"
@@ -325,12 +361,8 @@ Public Class LanTests
         f42.ワンタッチ情報内容Adapter2.Update(f42.ワンタッチ_グループDataSet, "ワンタッチ_グループ情報")
         f42.ワンタッチ内容DataSet.Clear()
         f42.ワンタッチ_グループDataSet.Clear()
+        If more IsNot Nothing Then more()
         Assert.Equal(0, Post(_p_tsuuchsaki_exp))
-        Dim f As New Form31
-        WhileNotifying(13, f, Sub()
-                                  f.ListView1.Items(0).Checked = True
-                                  f.Button1.PerformClick()
-                              End Sub, look)
     End Sub
 
     ''' <summary>

@@ -22,6 +22,7 @@ Module Unit
     Private ClockOffset As Long
     Private TimerSet As Boolean
     Private TimerNo As Integer
+    Private TimerRunning As Boolean
     Private ReadOnly MsgName(93) As String
     Private ReadOnly MsgSec(93) As Integer
     Private ReadOnly LineState(36) As Integer, LineSerial(36) As Integer, LineGroup(36) As Integer
@@ -346,6 +347,12 @@ Module Unit
                 TimerSet = True
                 TimerNo = CInt(Val(body))
                 Refresh()
+                If Not TimerRunning Then
+                    TimerRunning = True
+                    Dim t As New Thread(AddressOf TimerRun)
+                    t.IsBackground = True
+                    t.Start()
+                End If
                 Return "0000"
             Case "30402"
                 TimerSet = False
@@ -711,6 +718,11 @@ Module Unit
         Pending = Nothing
         Resolve(p, p.Numbers, p.Width)
         If p.Targets.Count = 0 Then Return notSet
+        Begin(p)
+        Return "0000"
+    End Function
+
+    Private Sub Begin(ByVal p As Notice)
         p.StartT = DeviceSeconds()
         Current = p
         ' The notification takes over the PC's key session (the program sends no 10403 after a start).
@@ -719,8 +731,40 @@ Module Unit
         Dim t As New Thread(Sub() RunNotice(p))
         t.IsBackground = True
         t.Start()
-        Return "0000"
-    End Function
+    End Sub
+
+    ''' <summary>
+    ''' While a timer is set (30401), its line of timer_a.txt (Form54.12: number, name, count, 7 day flags from
+    ''' Sunday, start hour and minute, end hour and minute, limit, persons, then count one-touch numbers) starts a
+    ''' timer notification (mode 3) of those one-touch entries on each day flagged, at the start minute of the
+    ''' device clock; afterwards the device waits for the timer again.
+    ''' </summary>
+    Private Sub TimerRun()
+        Dim fired As Long = -1
+        Do
+            Thread.Sleep(500)
+            SyncLock Gate
+                If Not TimerSet Then
+                    TimerRunning = False
+                    Exit Do
+                End If
+                Dim rows As List(Of String()) = ArchiveText("tuuch_a.lzh", "tuuch_a", "timer_a.txt")
+                Dim now As DateTime = New DateTime(1970, 1, 1).AddSeconds(DeviceSeconds())
+                Dim minute As Long = DeviceSeconds() \ 60
+                If rows Is Nothing OrElse TimerNo < 1 OrElse TimerNo > rows.Count OrElse Current IsNot Nothing OrElse minute = fired Then Continue Do
+                Dim f() As String = rows(TimerNo - 1)
+                If f.Length < 16 OrElse f(10) = "" OrElse Val(f(3 + now.DayOfWeek)) <> 1 OrElse
+                   Val(f(10)) * 60 + Val(f(11)) <> now.Hour * 60 + now.Minute Then Continue Do
+                fired = minute
+                Dim p As New Notice With {.Mode = 3, .Width = 2, .Limit = CInt(Val(f(14)))}
+                For k As Integer = 16 To Math.Min(f.Length - 1, 15 + CInt(Val(f(2))))
+                    p.Numbers.Add(CInt(Val(f(k))))
+                Next
+                Resolve(p, p.Numbers, 2)
+                If p.Targets.Count > 0 Then Begin(p)
+            End SyncLock
+        Loop
+    End Sub
 
     ''' <summary>
     ''' Adds the persons of one-touch entries (width 2) or groups (width 4) from the stored contacts
