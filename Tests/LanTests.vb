@@ -273,19 +273,36 @@ Public Class LanTests
 
     <Fact>
     Public Sub NotificationByInformationSendsTheRecipientsSettingAndGroups()
-        Assert.Equal(0, Login(Password))
-        AddPersonInGroup1()
-        Assert.Equal(0, Post(_p_tsuuchsaki_exp))
-        Information1ForGroup1()
-        jouhou_step = 1 : jouhou_1_name_field = "地震"
-        jouhou2_step(0) = 1 : jouhou_2_name_field(0) = "全員"
-        Dim f As New Form49
+        Dim f As Form49 = GroupsOfInformation1()
         WhileNotifying(2, f, Sub() f.Button51.PerformClick())
 
         Assert.Contains("30301 000010010000000001地震", device.Log)
         Assert.Contains("30302 0001  < 0000", device.Log)
         Assert.Contains("notification started, mode 2, 1 persons", device.Log)
     End Sub
+
+    <Fact>
+    Public Sub NotificationByInformationStartsWhenAGroupIsChosenAfterTheNoGroupWarning()
+        Dim f As Form49 = GroupsOfInformation1()
+        WhileNotifying(2, f, Sub()
+                                 f.Button1.PerformClick()
+                                 f.Button51.PerformClick()
+                                 f.Button1.PerformClick()
+                                 f.Button51.PerformClick()
+                             End Sub)
+        Assert.Contains("notification started, mode 2, 1 persons", device.Log)
+    End Sub
+
+    ''' <summary>Form49 for information 1 and its recipient 1, whose group 1 holds the device's person.</summary>
+    Private Function GroupsOfInformation1() As Form49
+        Assert.Equal(0, Login(Password))
+        AddPersonInGroup1()
+        Assert.Equal(0, Post(_p_tsuuchsaki_exp))
+        Information1ForGroup1()
+        jouhou_step = 1 : jouhou_1_name_field = "地震"
+        jouhou2_step(0) = 1 : jouhou_2_name_field(0) = "全員"
+        Return New Form49
+    End Function
 
     <Fact>
     Public Sub OneTouchNotificationReachesThePersonsOfTheEntrysGroups()

@@ -555,12 +555,10 @@ loop_7:
         End If
 
 
-' Common cleanup. Clearing every DataSet makes the next Fill load fresh rows, so Rows(0) again
-' means the row stored in the file.
+' Common cleanup. Clearing these DataSets makes the next Fill load fresh rows, so Rows(0) again
+' means the row stored in the file. The group table stays loaded for the group buttons while the
+' screen stays open; the send path clears it before the screen closes.
 test1:
-        f27.グループ内容DataSet.Clear()
-        f27.OleDbConnection1.Close()
-
         情報別通知DataSet.Clear()
         OleDbConnection1.Close()
 
