@@ -290,6 +290,7 @@ Public Class LanTests
                                  f.Button1.PerformClick()
                                  f.Button51.PerformClick()
                              End Sub)
+        Assert.Contains("30301 00001", device.Log)
         Assert.Contains("notification started, mode 2, 1 persons", device.Log)
     End Sub
 

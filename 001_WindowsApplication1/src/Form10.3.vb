@@ -150,6 +150,7 @@ Partial Public Class Form49
             ' The count drops only after the loop and the row removal, because the loop needs the
             ' old count to reach the last row.
             jouhou_set_group_suu = jouhou_set_group_suu - 1
+            jouhou_ninzuu_suu = jouhou_ninzuu_suu - Val(f27.グループ内容DataSet.Tables("グループ設定内容").Rows(num).Item("個人情報数"))
             grp_select(num) = 0
             ' TextBox13 always shows the current number of selected groups.
             TextBox13.Text = CStr(jouhou_set_group_suu)
