@@ -94,7 +94,7 @@ namespace WaveInterfaceLib
                 // size is the count before any removal, so 1 == size below means this sink was the
                 // last one. Example: with three sinks registered, removing one sees size 3 and
                 // keeps the connection point.
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveInEvents_SinkHelper sinkHelper = (_DWaveInEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -162,7 +162,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveInEvents_SinkHelper sinkHelper = (_DWaveInEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -222,7 +222,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveInEvents_SinkHelper sinkHelper = (_DWaveInEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -281,7 +281,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveInEvents_SinkHelper sinkHelper = (_DWaveInEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -340,7 +340,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveInEvents_SinkHelper sinkHelper = (_DWaveInEvents_SinkHelper)m_aEventSinkHelpers[i];
