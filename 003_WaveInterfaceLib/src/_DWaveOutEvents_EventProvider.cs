@@ -95,7 +95,7 @@ namespace WaveInterfaceLib
                 // size is the count before any removal, so 1 == size below means this sink was the
                 // last one. Example: with two sinks registered, removing one sees size 2 and keeps
                 // the connection point.
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveOutEvents_SinkHelper sinkHelper = (_DWaveOutEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -163,7 +163,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveOutEvents_SinkHelper sinkHelper = (_DWaveOutEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -223,7 +223,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveOutEvents_SinkHelper sinkHelper = (_DWaveOutEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -282,7 +282,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveOutEvents_SinkHelper sinkHelper = (_DWaveOutEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -341,7 +341,7 @@ namespace WaveInterfaceLib
             Monitor.Enter(this);
             try
             {
-                int size = m_aEventSinkHelpers.Count;
+                int size = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < size; i++)
                 {
                     _DWaveOutEvents_SinkHelper sinkHelper = (_DWaveOutEvents_SinkHelper)m_aEventSinkHelpers[i];
