@@ -41,7 +41,7 @@ namespace WaveInterfaceLib
             // A failed lookup surfaces as an exception before m_ConnectionPoint is assigned, so
             // the field stays null and the next add retries Init.
             m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pPoint);
-            m_ConnectionPoint = (UCOMIConnectionPoint)pPoint;
+            m_ConnectionPoint = pPoint;
             // The list is created together with the connection point, so both are null or both are
             // set; every add and remove relies on that pairing.
             m_aEventSinkHelpers = new ArrayList();
