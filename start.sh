@@ -5,7 +5,7 @@ set -e
 cd "$(dirname "$0")"
 bash print-setup.sh
 dotnet build WindowsApplication1.sln
-out=001_WindowsApplication1/src/bin/Debug/net48
+out=WindowsApplication1/src/bin/Debug/net48
 export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 mono stubs/device/bin/Debug/net48/Device.exe --store "${DEVICE_STORE:-/tmp/device_store}" > /tmp/device.log 2>&1 &
 device=$!
