@@ -14,8 +14,8 @@ Public Class CFunction
                     Case 0
                         ret = "Ｗｉｎｄｏｗｓ　９５"
                     Case 10
-                        Select Case os.Version.Revision.ToString()
-                            Case "2222A"
+                        Select Case os.Version.Build
+                            Case 2222
                                 ret = "Ｗｉｎｄｏｗｓ　９８　Ｓｅｃｏｎｄ　Ｅｄｉｔｉｏｎ"
                             Case Else
                                 ret = "Ｗｉｎｄｏｗｓ　９８"
