@@ -46,7 +46,7 @@ RETRY_APP_MESSAGEF:
                                         Dim f106 As New Form106
                                         f106.ShowDialog()
                                         f106.Dispose()
-                                        GoTo APP_END_MESSAGE
+                                        GoTo APP_END_KAKUNIN
                                     End If
                                 Else
 RETRY_APP_MESSAGES:
@@ -191,12 +191,12 @@ RETRY_APP_MESSAGE1:
                         'FileSystemObject生成
                         shell = CreateObject("Scripting.FileSystemObject")
                         'ドライブ名取得
-                        drv_nme = shell.GetDriveName(tensousaki_name1)
+                        drv_nme = shell.GetDriveName(tensou_folder_name)
                         'ドライブオブジェクト取得
                         '空き容量を取得し単位（byte)に変換
                         ds_freesize = Format(shell.Getdrive(drv_nme).freespace)
 
-                        ' Free space is read for the drive holding the work folder. Format turns
+                        ' Free space is read for the drive holding the chosen folder. Format turns
                         ' it into a string, and Val parses it back to a number for this
                         ' comparison.
                         If app_filesize > Val(ds_freesize) Then
@@ -399,16 +399,22 @@ END_APP_SHORI:
     End Sub
 
     Private Sub PictureBox6_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseDown
+        Dim old_img6 As Drawing.Image = PictureBox6.Image
         PictureBox6.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\通知ON.bmp")
+        If old_img6 IsNot Nothing Then old_img6.Dispose()
 
     End Sub
 
     Private Sub PictureBox9_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox9.MouseDown
+        Dim old_img9 As Drawing.Image = PictureBox9.Image
         PictureBox9.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\ファイル管理 押下 淵なし.bmp")
+        If old_img9 IsNot Nothing Then old_img9.Dispose()
     End Sub
 
     Private Sub PictureBox9_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox9.MouseUp
+        Dim old_img9u As Drawing.Image = PictureBox9.Image
         PictureBox9.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\ファイル管理 淵なし.bmp")
+        If old_img9u IsNot Nothing Then old_img9u.Dispose()
         Dim s_result As DialogResult
 
         ' A MessageBox with only an OK button always returns OK, so this loop repeats until Form29
