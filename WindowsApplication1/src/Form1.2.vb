@@ -14,7 +14,7 @@ Partial Public Class Form1
 
         ' The button is redrawn unpressed before any check, so it looks released even when the
         ' action is refused.
-        Me.PictureBox8.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\設定・登録 淵なし.bmp")
+        set_pic_image(PictureBox8, _Application_StartupPath & "\bmp\設定・登録 淵なし.bmp")
 
         ' Without LAN there is no device to ask, so every state check and the device request are
         ' skipped.
@@ -153,14 +153,14 @@ jump2:
 
     '結果　・　集計 ボタン   (押)
     Private Sub PictureBox7_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseDown
-        Me.PictureBox7.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\結果・集計 押下 淵なしver2.bmp")
+        set_pic_image(PictureBox7, _Application_StartupPath & "\bmp\結果・集計 押下 淵なしver2.bmp")
     End Sub
 
     '結果　・　集計　ボタン
     Private Sub PictureBox7_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseUp
         Dim ans As DialogResult
         '集計メニュー-------------------------------------------
-        Me.PictureBox7.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\結果・集計 淵なしver2.bmp")
+        set_pic_image(PictureBox7, _Application_StartupPath & "\bmp\結果・集計 淵なしver2.bmp")
 
         ' Form29 is shown again until security_kekka is True or cancel_rq is nonzero; there is no
         ' limit on attempts.
@@ -302,14 +302,14 @@ jump2:
 
     '終了 ボタン (押)
     Private Sub PictureBox10_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox10.MouseDown
-        Me.PictureBox10.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\終了 押下 淵なし.bmp")
+        set_pic_image(PictureBox10, _Application_StartupPath & "\bmp\終了 押下 淵なし.bmp")
     End Sub
 
     '終了 ボタン   
     Private Sub PictureBox10_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox10.MouseUp
 
         Dim ans As DialogResult
-        Me.PictureBox10.Image = System.Drawing.Image.FromFile(_Application_StartupPath & "\bmp\終了 淵なし.bmp")
+        set_pic_image(PictureBox10, _Application_StartupPath & "\bmp\終了 淵なし.bmp")
 
         ' Same password loop as results, using security_pc_end; an accepted password falls through
         ' the empty branch.

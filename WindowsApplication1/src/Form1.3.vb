@@ -399,22 +399,16 @@ END_APP_SHORI:
     End Sub
 
     Private Sub PictureBox6_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseDown
-        Dim old_img6 As Drawing.Image = PictureBox6.Image
-        PictureBox6.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\通知ON.bmp")
-        If old_img6 IsNot Nothing Then old_img6.Dispose()
+        set_pic_image(PictureBox6, _Application_StartupPath & "\bmp\通知ON.bmp")
 
     End Sub
 
     Private Sub PictureBox9_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox9.MouseDown
-        Dim old_img9 As Drawing.Image = PictureBox9.Image
-        PictureBox9.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\ファイル管理 押下 淵なし.bmp")
-        If old_img9 IsNot Nothing Then old_img9.Dispose()
+        set_pic_image(PictureBox9, _Application_StartupPath & "\bmp\ファイル管理 押下 淵なし.bmp")
     End Sub
 
     Private Sub PictureBox9_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox9.MouseUp
-        Dim old_img9u As Drawing.Image = PictureBox9.Image
-        PictureBox9.Image = Drawing.Bitmap.FromFile(_Application_StartupPath & "\bmp\ファイル管理 淵なし.bmp")
-        If old_img9u IsNot Nothing Then old_img9u.Dispose()
+        set_pic_image(PictureBox9, _Application_StartupPath & "\bmp\ファイル管理 淵なし.bmp")
         Dim s_result As DialogResult
 
         ' A MessageBox with only an OK button always returns OK, so this loop repeats until Form29

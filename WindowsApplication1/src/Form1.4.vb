@@ -17,7 +17,7 @@ Partial Public Class Form1
     Private Sub PictureBox6_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseUp
         ' Image.FromFile throws if the bitmap is missing from the bmp folder under the startup
         ' path.
-        PictureBox6.Image = Image.FromFile(_Application_StartupPath & "\bmp\通知OFF.bmp")
+        set_pic_image(PictureBox6, _Application_StartupPath & "\bmp\通知OFF.bmp")
         If pc_tsuuchi_sel = True Then                           ' PC通知選択有
                 ' Shows Form29 again until security_tsuuchi is True. A nonzero cancel_rq ends the
                 ' handler with nothing started.
@@ -538,12 +538,12 @@ Partial Public Class Form1
                 TextBox4.Visible = True 'lanログインログアウト
                 PictureBox6.Enabled = True
                 PictureBox4.Enabled = True
-                PictureBox6.Image = Image.FromFile(_Application_StartupPath & "\bmp\通知OFF.bmp")
-                PictureBox4.Image = Image.FromFile(_Application_StartupPath & "\bmp\ワンタッチ録音メール有効.jpg")
-                PictureBox13.Image = Image.FromFile(_Application_StartupPath & "\bmp\接続.jpg")
+                set_pic_image(PictureBox6, _Application_StartupPath & "\bmp\通知OFF.bmp")
+                set_pic_image(PictureBox4, _Application_StartupPath & "\bmp\ワンタッチ録音メール有効.jpg")
+                set_pic_image(PictureBox13, _Application_StartupPath & "\bmp\接続.jpg")
             Else
 
-                PictureBox13.Image = Image.FromFile(_Application_StartupPath & "\bmp\オフライン.jpg")
+                set_pic_image(PictureBox13, _Application_StartupPath & "\bmp\オフライン.jpg")
                 PictureBox13.Update()
             End If
         Else
@@ -555,8 +555,8 @@ Partial Public Class Form1
         If Not (lan_mode <> 0 And lan_log <> 0) Then
             Label1.Visible = False
             TextBox4.Visible = False 'lanログインログアウト
-            PictureBox6.Image = Image.FromFile(_Application_StartupPath & "\bmp\通知無効.bmp")
-            PictureBox4.Image = Image.FromFile(_Application_StartupPath & "\bmp\ワンタッチ録音メール無効.jpg")
+            set_pic_image(PictureBox6, _Application_StartupPath & "\bmp\通知無効.bmp")
+            set_pic_image(PictureBox4, _Application_StartupPath & "\bmp\ワンタッチ録音メール無効.jpg")
             PictureBox6.Update()
             PictureBox4.Update()
             PictureBox6.Enabled = False
@@ -579,8 +579,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PictureBox4_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox4.MouseDown
-        PictureBox4.Image = Image.FromFile(_Application_StartupPath & "\bmp\ワンタッチ録音メール押下.jpg")
+        set_pic_image(PictureBox4, _Application_StartupPath & "\bmp\ワンタッチ録音メール押下.jpg")
 
+    End Sub
+
+    ' Shows a new image and releases the one it replaces, so repeated presses keep no handles.
+    Private Sub set_pic_image(ByVal pb As PictureBox, ByVal path As String)
+        Dim oldImage As Image = pb.Image
+        pb.Image = Image.FromFile(path)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class
