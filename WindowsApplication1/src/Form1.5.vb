@@ -12,7 +12,7 @@ Partial Public Class Form1
     Private Sub PictureBox4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseUp
         ' The enabled image is shown on every mouse-up, before the password and state checks, so
         ' it also appears when the operation is refused.
-        PictureBox4.Image = Image.FromFile(_Application_StartupPath & "\bmp\ワンタッチ録音メール有効.jpg")
+        set_pic_image(PictureBox4, _Application_StartupPath & "\bmp\ワンタッチ録音メール有効.jpg")
 
         If pc_tsuuchi_sel = True Then
 ' Ask for the password again until security_tsuuchi is True; a nonzero cancel_rq, or closing the
@@ -198,12 +198,12 @@ kami:
         lan_onsei_sel = 0
         lan_log = 0
         form1_dsp.Focus()
-        PictureBox13.Image = Image.FromFile(_Application_StartupPath & "\bmp\オフライン.jpg")
+        set_pic_image(PictureBox13, _Application_StartupPath & "\bmp\オフライン.jpg")
         PictureBox13.Update()
         Label1.Visible = False
         TextBox4.Visible = False
-        PictureBox6.Image = Image.FromFile(_Application_StartupPath & "\bmp\通知無効.bmp")
-        PictureBox4.Image = Image.FromFile(_Application_StartupPath & "\bmp\ワンタッチ録音メール無効.jpg")
+        set_pic_image(PictureBox6, _Application_StartupPath & "\bmp\通知無効.bmp")
+        set_pic_image(PictureBox4, _Application_StartupPath & "\bmp\ワンタッチ録音メール無効.jpg")
         PictureBox6.Update()
         PictureBox4.Update()
         ' The text boxes take the current file names before they are emptied below, so the old
@@ -231,7 +231,6 @@ kami:
         lan_settei_set()
         PictureBox6.Enabled = False
         PictureBox4.Enabled = False
-        End
     End Sub
 
     Public Sub lan_settei_set()
