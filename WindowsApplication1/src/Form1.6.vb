@@ -191,8 +191,8 @@ Partial Public Class Form1
                 Case 2
                     If key_menu_cnt > 1 Then
                         If menu_dousa_stop Then Exit Select
-                        menu_dousa_stop = 1
                         If kekka_menu_chuu Then Exit Select
+                        menu_dousa_stop = 1
                         ' While kekka_menu_chuu is nonzero, the routine LAN update block near the
                         ' top of this method is skipped on every tick, including nested ticks
                         ' during Form7.
@@ -229,7 +229,7 @@ Partial Public Class Form1
                                 Do Until lan_rqcommand = 0        'LANリクエスト要求
                                     lan_thread.Join(100)
                                 Loop
-                                GoTo kekka_pass
+                                GoTo kekka_clr
                             End If
                         End If
 ' Also reached directly when not logged in over LAN, which is why the LAN test is repeated here.
@@ -260,8 +260,8 @@ kekka_pass:
                 Case 3
                     If key_menu_cnt > 1 Then
                         If menu_dousa_stop Then Exit Select
-                        menu_dousa_stop = 1
                         If kekka_menu_chuu Then Exit Select
+                        menu_dousa_stop = 1
                         kekka_menu_chuu = 1 '2019　08/26
                         Call app_end_shori()
                         kekka_menu_chuu = 0    '  2019/08/20
