@@ -10,17 +10,17 @@ Partial Public Class Form1
         ' The pressed image depends on login state: lan_log = 0 means not logged in.
         If lan_log = 0 Then
             '**************画面作成
-            PictureBox13.Image = Image.FromFile(_Application_StartupPath + "\bmp\オフライン押下.jpg")
+            set_pic_image(PictureBox13, _Application_StartupPath + "\bmp\オフライン押下.jpg")
         Else
             '*****************
-            PictureBox13.Image = Image.FromFile(_Application_StartupPath + "\bmp\接続押下.jpg")
+            set_pic_image(PictureBox13, _Application_StartupPath + "\bmp\接続押下.jpg")
         End If
 
     End Sub
 
     Private Sub PictureBox13_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox13.MouseUp
         '登録する
-        Dim dlg As New FolderBrowserDialog
+        Dim dlg As FolderBrowserDialog
         Dim userSetting As Object
         Dim buf As String
         Dim get_buf As String
@@ -31,10 +31,10 @@ Partial Public Class Form1
         If lan_mode <> 0 Then 'オフライン時は機能しない
             If lan_log = 0 Then
                 '**************画面作成
-                PictureBox13.Image = Image.FromFile(_Application_StartupPath + "\bmp\オフライン.jpg")
+                set_pic_image(PictureBox13, _Application_StartupPath + "\bmp\オフライン.jpg")
             Else
                 '*****************
-                PictureBox13.Image = Image.FromFile(_Application_StartupPath + "\bmp\接続.jpg")
+                set_pic_image(PictureBox13, _Application_StartupPath + "\bmp\接続.jpg")
             End If
         End If
 
@@ -68,6 +68,7 @@ Partial Public Class Form1
             '*********ブート要求
             app_koumoku_sel_rq(0) = 1
             app_koumoku_sel_rq(1) = 0
+            dlg = New FolderBrowserDialog
             dlg.Description = "『保存』フォルダを指定してください。"
             ' The folder remembered from the last successful save is offered as the starting
             ' point.
@@ -77,10 +78,12 @@ Partial Public Class Form1
                 dlg.RootFolder = Environment.SpecialFolder.Desktop ' ルートフォルダ指定
             End If
             If dlg.ShowDialog(Me) <> System.Windows.Forms.DialogResult.OK Then
+                dlg.Dispose()
                 Exit Sub
             End If
 
             tensou_folder_name = dlg.SelectedPath ' ユーザーが選択したフォルダのフルパス情報を受け取る
+            dlg.Dispose()
 
             Try
                 ' Listing the folder is only a readability probe; an exception here means the
