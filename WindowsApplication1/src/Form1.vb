@@ -665,7 +665,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PictureBox8_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox8.MouseDown
 
-        PictureBox8.Image = Image.FromFile(_Application_StartupPath & "\bmp\設定・登録 押下 淵なし.bmp")
+        set_pic_image(PictureBox8, _Application_StartupPath & "\bmp\設定・登録 押下 淵なし.bmp")
 
     End Sub
 
