@@ -200,8 +200,8 @@ Partial Public Class Form108
 
             ' Reads the headcount limit from the first row of 通知設定(1) in 設定.mdb under the startup
             ' folder. It then clears Tsuchi1_DataSet so the next Fill starts from an empty table.
-            ' Within this form, only this branch sets ninzuu_set_menu, and CheckBox80_Click and
-            ' TextBox11's Enter handling rely on it.
+            ' CheckBox80_Click reads ninzuu_set_menu the same way, and TextBox11's Enter handling
+            ' relies on it.
             f5.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
             f5.通知１Adapter1.Fill(f5.Tsuchi1_DataSet, "通知設定(1)")
             ninzuu_set_menu = f5.Tsuchi1_DataSet.Tables("通知設定(1)").Rows(0).Item("人数制限")
@@ -377,7 +377,7 @@ Partial Public Class Form108
     End Sub
     Private Sub CheckBox80_Click(sender As Object, e As EventArgs) Handles CheckBox80.Click
         ' Re-applies the load-time rules when the YES/NO box is clicked. The answer-target check
-        ' boxes follow the headcount limit read at load, not a fresh read.
+        ' boxes follow a fresh read of the headcount limit.
         If CheckBox80.Checked = True Then
             ComboBox28.Enabled = True
             TextBox73.Enabled = True
@@ -405,8 +405,11 @@ Partial Public Class Form108
             TextBox8.Enabled = True
             ComboBox180.Enabled = True
             TextBox14.Enabled = True
-            ' ninzuu_set_menu still holds whatever value it had when kyoutsu_load skipped the
-            ' headcount read because YES/NO was off.
+            ' Reads the headcount limit here too, since kyoutsu_load skips it when YES/NO is off.
+            f5.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
+            f5.通知１Adapter1.Fill(f5.Tsuchi1_DataSet, "通知設定(1)")
+            ninzuu_set_menu = f5.Tsuchi1_DataSet.Tables("通知設定(1)").Rows(0).Item("人数制限")
+            f5.Tsuchi1_DataSet.Clear()
             If ninzuu_set_menu <> 0 Then
                 CheckBox53.Enabled = True
                 CheckBox54.Enabled = True
