@@ -106,15 +106,23 @@ Public Class Form129
                 i = 0
                 ' Each save has its own Try, so the person-group save runs even when this one
                 ' fails.
+                Dim failed As Boolean = False
                 Try
                     f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
                 Catch ex As Exception
+                    Timer1.Enabled = False
+                    System.Windows.Forms.MessageBox.Show(ex.Message)
+                    failed = True
                 End Try
                 i = 0
                 Try
                     f45.個人_グループAdapter.Update(f45.個人_グループDataSet, "個人_グループ")
                 Catch ex As Exception
+                    Timer1.Enabled = False
+                    System.Windows.Forms.MessageBox.Show(ex.Message)
+                    failed = True
                 End Try
+                If failed Then GoTo kousin_err
             Case 6
                 '個人情報テーブルの修正
                 j = f2.個人情報DataSet.個人情報.Rows(kojin)("オフセット値")
@@ -133,7 +141,9 @@ Public Class Form129
                 Try
                     f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
                 Catch ex As Exception
-
+                    Timer1.Enabled = False
+                    System.Windows.Forms.MessageBox.Show(ex.Message)
+                    GoTo kousin_err
                 End Try
             Case 8
                 'データーセットクリアー
@@ -153,6 +163,15 @@ Public Class Form129
                 Me.Close()
         End Select
         init_cnt = init_cnt + 1
+        Exit Sub
+' A failed save stops the deletion. The timer is stopped before the message, so no tick runs
+' the step again behind it; the data sets are cleared as step 8 does, so the next fill starts
+' clean.
+kousin_err:
+        f27.グループ内容DataSet.Clear()
+        f45.個人_グループDataSet.Clear()
+        f2.個人情報DataSet.Clear()
+        Me.Close()
     End Sub
 
     ' -------------------------------------------------------
