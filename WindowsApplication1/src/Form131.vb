@@ -536,7 +536,7 @@ Public Class Form131
         ' Matches the exact item strings, including the leading full-width space. Renaming an item
         ' in the combo lists breaks the mapping and yields 0. Result range: 1 to 36, or 0 when
         ' nothing matches.
-        If Me.ComboBox2.Text = "　装置１" Then
+        If Me.ComboBox2.SelectedItem = "　装置１" Then
             If Me.ComboBox1.SelectedItem = "　回線　１" Then
                 kaisen_select = 1
 
@@ -577,7 +577,7 @@ Public Class Form131
                 kaisen_select = 0
 
             End If
-        ElseIf Me.ComboBox2.Text = "　装置２" Then
+        ElseIf Me.ComboBox2.SelectedItem = "　装置２" Then
             If Me.ComboBox1.SelectedItem = "　回線　１" Then
                 kaisen_select = 13
 
@@ -618,7 +618,7 @@ Public Class Form131
                 kaisen_select = 0
 
             End If
-        ElseIf Me.ComboBox2.Text = "　装置３" Then
+        ElseIf Me.ComboBox2.SelectedItem = "　装置３" Then
             If Me.ComboBox1.SelectedItem = "　回線　１" Then
                 kaisen_select = 25
 
@@ -766,7 +766,7 @@ Public Class Form131
                                 If waveOutGetNumDevs() Then
                                     ' master_dwVolume receives the current volume of the open
                                     ' device. The stop path writes it back when monitoring ends.
-                                    If waveOutGetVolume(WavOutHandle(), master_dwVolume) Then
+                                    If waveOutGetVolume(WavOutHandle(), master_dwVolume) = 0 Then
                                         Dim result As DialogResult
                                         result = MessageBox.Show("マスターボリュームが変更されます。よろしいですか？", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                                         Select Case result
@@ -1829,7 +1829,7 @@ KAISEN_IRST:    .SubItems(2).Text = ""
         Me.ComboBox1.Items.Clear()
 
         sentaku_check = 0
-        If Me.ComboBox2.Text = "　装置１" Then
+        If Me.ComboBox2.SelectedItem = "　装置１" Then
             If (souchi_select_menu(0, 0) <> 0) Or (souchi_select_menu(0, 1) <> 0) Or (souchi_select_menu(0, 2) <> 0) Then
                 If (souchi_select_menu(0, 0) <> 0) Then
                     Me.ComboBox1.Items.Add("　回線　１")
@@ -1865,7 +1865,7 @@ KAISEN_IRST:    .SubItems(2).Text = ""
                 End If
             End If
 
-        ElseIf Me.ComboBox2.Text = "　装置２" Then
+        ElseIf Me.ComboBox2.SelectedItem = "　装置２" Then
             If (souchi_select_menu(1, 0) <> 0) Then
                 Me.ComboBox1.Items.Add("　回線　１")
                 Me.ComboBox1.Items.Add("　回線　２")
@@ -1897,7 +1897,7 @@ KAISEN_IRST:    .SubItems(2).Text = ""
                 End If
             End If
 
-        ElseIf Me.ComboBox2.Text = "　装置３" Then
+        ElseIf Me.ComboBox2.SelectedItem = "　装置３" Then
             If (souchi_select_menu(2, 0) <> 0) Then
                 Me.ComboBox1.Items.Add("　回線　１")
                 Me.ComboBox1.Items.Add("　回線　２")
