@@ -24,8 +24,8 @@ Public Class Form132
         Dim S As String = ""
         Dim I As Integer
         ListView2.Items.Clear()
-        ' Exactly 100 rows are read: a shorter table throws and extra rows are not listed.
-        For I = 0 To 99
+        ' Every row in the table is read.
+        For I = 0 To f16.ポケベル内容_DataSet.Tables("ポケベル").Rows.Count - 1
 
             Dim LSTITM1 As New ListViewItem("")
             S = "   " & CStr(f16.ポケベル内容_DataSet.Tables("ポケベル").Rows(I).Item("ポケベル番号"))
