@@ -601,10 +601,10 @@ Public Class Form16
                         ' leaves 12.
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
                         pos = Len(fl_na)
-                        tar_no = pos - 6
+                        tar_no = Math.Max(pos - 6, 0)
                         tar = Microsoft.VisualBasic.Right(fl_na, tar_no)
                         pos = Len(tar)
-                        tar = Microsoft.VisualBasic.Left(tar, pos - 4)
+                        tar = Microsoft.VisualBasic.Left(tar, Math.Max(pos - 4, 0))
                         ' Val ignores leading zeros, so honnin01.wav also matches item 1. The
                         ' first match ends the scan for this item.
                         If fl_name = "honnin" And Val(tar) = i + 1 Then
@@ -652,10 +652,10 @@ Public Class Form16
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
                         pos = Len(fl_na)
-                        tar_no = pos - 6
+                        tar_no = Math.Max(pos - 6, 0)
                         tar = Microsoft.VisualBasic.Right(fl_na, tar_no)
                         pos = Len(tar)
-                        tar = Microsoft.VisualBasic.Left(tar, pos - 4)
+                        tar = Microsoft.VisualBasic.Left(tar, Math.Max(pos - 4, 0))
                         ' Unlike the honnin block, the scan continues after a match. jouhou12.wav
                         ' and jouhou012.wav would both be copied, each under its own name.
                         If fl_name = "jouhou" And Val(tar) = i + 1 Then
@@ -694,10 +694,10 @@ Public Class Form16
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
                         pos = Len(fl_na)
-                        tar_no = pos - 6
+                        tar_no = Math.Max(pos - 6, 0)
                         tar = Microsoft.VisualBasic.Right(fl_na, tar_no)
                         pos = Len(tar)
-                        tar = Microsoft.VisualBasic.Left(tar, pos - 4)
+                        tar = Microsoft.VisualBasic.Left(tar, Math.Max(pos - 4, 0))
                         If fl_name = "kaitou" And Val(tar) = i + 1 Then
                             File.Copy(tensou_moto & "\" & fl_na, folder & "\" & fl_na)
                             file_cnt = 1
@@ -736,10 +736,10 @@ Public Class Form16
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
                         pos = Len(fl_na)
-                        tar_no = pos - 6
+                        tar_no = Math.Max(pos - 6, 0)
                         tar = Microsoft.VisualBasic.Right(fl_na, tar_no)
                         pos = Len(tar)
-                        tar = Microsoft.VisualBasic.Left(tar, pos - 4)
+                        tar = Microsoft.VisualBasic.Left(tar, Math.Max(pos - 4, 0))
                         If fl_name = "gaidns" And Val(tar) = i + 1 Then
                             File.Copy(tensou_moto & "\" & fl_na, folder & "\" & fl_na)
                             file_cnt = 1
@@ -776,10 +776,10 @@ Public Class Form16
                         fl_na = Microsoft.VisualBasic.Right(fl_na, pos)
                         Dim fl_name As String = Microsoft.VisualBasic.Left(fl_na, 6)
                         pos = Len(fl_na)
-                        tar_no = pos - 6
+                        tar_no = Math.Max(pos - 6, 0)
                         tar = Microsoft.VisualBasic.Right(fl_na, tar_no)
                         pos = Len(tar)
-                        tar = Microsoft.VisualBasic.Left(tar, pos - 4)
+                        tar = Microsoft.VisualBasic.Left(tar, Math.Max(pos - 4, 0))
                         If fl_name = "tsthsn" And Val(tar) = i + 1 Then
                             File.Copy(tensou_moto & "\" & fl_na, folder & "\" & fl_na)
                             file_cnt = 1
