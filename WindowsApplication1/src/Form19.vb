@@ -11,6 +11,7 @@ Public Class Form19
     Dim col_select_md As Integer
     Dim shft_key_in_chuu As Integer '1:割付中　0:割付なし
     Dim shft_key_ofs_ichi As Integer
+    Dim list3_width_kihon As Integer
     Dim listViewItemSorter As ListViewItemComparer
 
     Private Sub Form19_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -172,6 +173,7 @@ Public Class Form19
         If hab < 624 Then
             ListView3.Width = hab + 5
         End If
+        list3_width_kihon = ListView3.Width
     End Sub
 
     Private Sub ListView2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.Click
@@ -657,11 +659,12 @@ L0:
                 End If
             Next p
             '拡大
-            If ListView3.Width < 624 Then
+            If list3_width_kihon < 624 Then
                 ' kojin_jinzuu counts table rows read, including skipped duplicates. If the list
-                ' was narrowed below 624 and more than 28 rows were read, it widens by 18 pixels.
+                ' was narrowed below 624 and more than 28 rows were read, it is 18 pixels wider
+                ' than its base width.
                 If kojin_jinzuu > 28 Then
-                    kaisi_fp = ListView3.Width
+                    kaisi_fp = list3_width_kihon
                     ListView3.Width = kaisi_fp + 18
                 End If
             End If
