@@ -107,12 +107,18 @@ Public Class Form27
         ' Each file's first line is a comma list. A time field other than 0 marks that slot as
         ' recorded, and every time field must be numeric for the comparison.
         reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
-        message_name_r = reader.ReadLine.Split(","c)
-        reader.Close()
+        Try
+            message_name_r = reader.ReadLine.Split(","c)
+        Finally
+            reader.Close()
+        End Try
 
         reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
-        message_time_r = reader.ReadLine.Split(","c)
-        reader.Close()
+        Try
+            message_time_r = reader.ReadLine.Split(","c)
+        Finally
+            reader.Close()
+        End Try
 
         ' There are five identity slots. A name is listed under its 1-based slot number.
         For n = 0 To 4
@@ -160,12 +166,18 @@ Public Class Form27
 
         '発信　情報メッセージ
         reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_name.txt", System.Text.Encoding.Default)
-        message_name_r = reader.ReadLine.Split(","c)
-        reader.Close()
+        Try
+            message_name_r = reader.ReadLine.Split(","c)
+        Finally
+            reader.Close()
+        End Try
 
         reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", System.Text.Encoding.Default)
-        message_time_r = reader.ReadLine.Split(","c)
-        reader.Close()
+        Try
+            message_time_r = reader.ReadLine.Split(","c)
+        Finally
+            reader.Close()
+        End Try
 
         ' The ElseIf uses And, which evaluates both sides, so the time line needs at least 70
         ' fields even though only slots 1 to 68 are listed. Slots 1 to 9 get two leading spaces
@@ -183,8 +195,8 @@ Public Class Form27
         Next
         If ComboBox12.Items.Count <> 0 Then
             ComboBox12.Text = ComboBox12.Items(0)
-            If ComboBox2.Items.Count < 20 Then
-                ComboBox12.Height = 14 * ComboBox2.Items.Count
+            If ComboBox12.Items.Count < 20 Then
+                ComboBox12.Height = 14 * ComboBox12.Items.Count
             Else
                 ComboBox12.Height = 14 * 20
             End If
@@ -303,12 +315,18 @@ Public Class Form27
             If one_rec_honnin_sel Then
 
                 reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
-                message_name_r = reader.ReadLine.Split(","c)
-                reader.Close()
+                Try
+                    message_name_r = reader.ReadLine.Split(","c)
+                Finally
+                    reader.Close()
+                End Try
 
                 reader = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
-                message_time_r = reader.ReadLine.Split(","c)
-                reader.Close()
+                Try
+                    message_time_r = reader.ReadLine.Split(","c)
+                Finally
+                    reader.Close()
+                End Try
 
                 ' One-touch settings come from row 0 of 通知設定(1). A stored number n refers to slot
                 ' n and is read at index n - 1. Zero means none is set.
