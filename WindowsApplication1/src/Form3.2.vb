@@ -27,7 +27,7 @@ Partial Public Class Form3
             Next
 
         Else
-            ComboBox6.Items.Add(ComboBox6.Text)
+            If ComboBox6.Text <> "" Then ComboBox6.Items.Add(ComboBox6.Text)
             data_fg = 1
         End If
         ' A new department name goes to the top of the list. The loop only sets data_fg, so a
@@ -460,8 +460,8 @@ Partial Public Class Form3
         Dim offset As String
 
 
-        ' Any exception, including a click with nothing selected, is swallowed, and the
-        ' buttons keep their previous state.
+        ' A click with nothing selected is ignored. Any other failure clears the entry,
+        ' reports the error and disables buttons 3 and 4.
         Try
             index = ListView3.SelectedIndices(0)
 
@@ -470,7 +470,7 @@ Partial Public Class Form3
             kojin = kojin_ofset + Val(offset) - 1
 
 
-            Call 個人_1list_load(kojin)
+            Call 個人_1list_load(kojin - kojin_ofset)
             Button16.Enabled = True
             Button3.Enabled = True
             Button4.Enabled = True
@@ -479,6 +479,12 @@ Partial Public Class Form3
 
 
         Catch ex As Exception
+            If ListView3.SelectedIndices.Count <> 0 Then
+                個人_1list_clr()
+                Button3.Enabled = False
+                Button4.Enabled = False
+                MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
 
 
