@@ -295,7 +295,8 @@ Partial Public Class Form3
                         Try
                             f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
                         Catch ex As Exception
-
+                            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
                         settei_henkou = 2
@@ -386,17 +387,19 @@ Partial Public Class Form3
         Dim i As Integer
         Dim settei_str As String
         Dim strs2() As String
+        Dim grp_rows() As DataRow
 
         f45.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\個人グループ.mdb" 'DBに接続
         ' Clearing first keeps rows from an earlier fill from being duplicated.
         f45.個人_グループDataSet.Clear()
         f45.個人_グループAdapter.Fill(f45.個人_グループDataSet, "個人_グループ") 'DataSetへの読み込み
-        ' The loop covers as many leading rows as there are rows with a nonzero 個人情報.
-        For i = 0 To f45.個人_グループDataSet.個人_グループ.Select("個人情報 <> 0").Length - 1
-            If kojin = f45.個人_グループDataSet.個人_グループ.Rows(i)("個人情報") Then
+        ' The loop covers every row with a nonzero 個人情報.
+        grp_rows = f45.個人_グループDataSet.個人_グループ.Select("個人情報 <> 0")
+        For i = 0 To grp_rows.Length - 1
+            If kojin = grp_rows(i)("個人情報") Then
                 ' 個人設定 must hold at least six comma-separated fields, and slots past index 5 are
                 ' kept. For example, "0,0,1,0,0,0" with setting 0 newly on becomes "1,0,1,0,0,0".
-                strs2 = f45.個人_グループDataSet.個人_グループ.Rows(i)("個人設定").Split(","c)
+                strs2 = grp_rows(i)("個人設定").Split(","c)
                 If kojin_settei_jouhou_before(0) = 0 And kojin_settei_jouhou(0) <> 0 Then
                     strs2(0) = "1"
                 End If
@@ -416,15 +419,15 @@ Partial Public Class Form3
                     strs2(5) = "1"
                 End If
                 settei_str = Join(strs2, ",")
-                f45.個人_グループDataSet.個人_グループ.Rows(i)("個人設定") = settei_str
+                grp_rows(i)("個人設定") = settei_str
             End If
         Next
 
-        ' Update errors are ignored. The function returns 0 because no value is assigned.
+        ' Update errors are shown in a message box. The function returns 0 because no value is assigned.
         Try
             f45.個人_グループAdapter.Update(f45.個人_グループDataSet.個人_グループ)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
