@@ -287,6 +287,8 @@ Partial Public Class Form3
 			Try
 				f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
 			Catch ex As Exception
+				MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				GoTo owari_process
 
 			End Try
 
@@ -437,6 +439,7 @@ owari_process:
 		Try
 			f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
 		Catch ex As Exception
+			MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 		' Both datasets are emptied so the next call's Fill starts from nothing, and
 		' Rows(group_num) again means the group_num-th stored row.
