@@ -73,8 +73,8 @@ Partial Public Class Form3
         ss = Microsoft.VisualBasic.Right(txt.Text, 1)
         byteLength = System.Text.Encoding.GetEncoding(932).GetByteCount(ss)
         If byteLength = 1 Then
-            ' A single-byte character triggers the removal only when it is the whole text.
-            If txt.Text = "'" Or txt.Text = "," Then
+            ' A single-byte character triggers the removal only when it is a quote or comma.
+            If ss = "'" Or ss = "," Then
                 moji_1_del(txt)
             End If
         ElseIf byteLength = 2 Then
