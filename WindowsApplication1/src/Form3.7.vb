@@ -455,7 +455,7 @@ Partial Public Class Form3
                     newRow("呼出ランク") = 6
                 End If
                 If TextBox5.Text <> "" Then
-                    newRow("ＩＤ(認証番号)") = TextBox5.Text
+                    newRow("ＩＤ（認証番号）") = TextBox5.Text
                 End If
 
                 newRow("電話番号１") = TextBox7.Text
@@ -622,12 +622,16 @@ Partial Public Class Form3
                             Exit Sub
                         End If
 
+                        ' kojin_kanrino_chk has set kojin_a to the matched row's 1-based offset.
                         個人_1list_store(kojin_a)
 
                         Try
                             f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
 
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message, _
+                            "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
                         settei_henkou = 2
                         If lan_mode <> 0 Then
