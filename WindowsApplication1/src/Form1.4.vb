@@ -338,10 +338,6 @@ Partial Public Class Form1
 
         chakusin_set_menu = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信設定")
         c_primsg_set_menu = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信設定　本人確認メッセージ使用")
-        ' This copies t_yesno_set_menu before 共通設定 is read further down, so c_yesno_set_menu gets
-        ' the value from the previous load, or the variable's initial value on the first call.
-        ' Moving this line below the 共通設定 read changes what it receives.
-        c_yesno_set_menu = t_yesno_set_menu
         f6.Chakusin_DataSet.Clear()
         f6.OleDbConnection1.Close()
 
@@ -350,6 +346,7 @@ Partial Public Class Form1
         f28.共通Adapter1.Fill(f28.Kyoutsu_DataSet, "共通設定")
 
         t_yesno_set_menu = f28.Kyoutsu_DataSet.Tables("共通設定").Rows(0).Item("通知　ＹＥＳ／ＮＯ判定")
+        c_yesno_set_menu = t_yesno_set_menu
         f28.Kyoutsu_DataSet.Clear()
         f28.OleDbConnection1.Close()
     End Sub

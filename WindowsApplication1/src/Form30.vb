@@ -198,7 +198,6 @@ Public Class Form30
 
         chakusin_set_menu = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信設定")
         c_primsg_set_menu = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信設定　本人確認メッセージ使用")
-        c_yesno_set_menu = t_yesno_set_menu
 
         ' Fill loads into the existing table rather than replacing it, so each DataSet is emptied
         ' after its values are read.
@@ -211,6 +210,7 @@ Public Class Form30
         f28.共通Adapter1.Fill(f28.Kyoutsu_DataSet, "共通設定")
 
         t_yesno_set_menu = f28.Kyoutsu_DataSet.Tables("共通設定").Rows(0).Item("通知　ＹＥＳ／ＮＯ判定")
+        c_yesno_set_menu = t_yesno_set_menu
 
         f28.Kyoutsu_DataSet.Clear()
         f28.OleDbConnection1.Close()
@@ -930,7 +930,7 @@ Public Class Form30
                     ' Field 8 holds the total, and field 7 is compared with it.
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -963,7 +963,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(2).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -996,7 +996,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(3).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1029,7 +1029,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(4).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1062,7 +1062,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(5).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1095,7 +1095,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(6).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1128,7 +1128,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(7).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1161,7 +1161,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(8).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1194,7 +1194,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(9).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -1228,7 +1228,7 @@ Public Class Form30
                     jouhou_ = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(10).Split(CChar(","))
                     jouhou_(8) = CStr(kojin_suu)
 
-                    If (jouhou_(7) > jouhou_(8)) Then
+                    If (CDbl(jouhou_(7)) > CDbl(jouhou_(8))) Then
                         jouhou_(7) = jouhou_(8)
                     End If
                     temp = Join(jouhou_, ",")
@@ -2136,7 +2136,7 @@ L_Sel_exit:
 
         Dim i, j, k, l, all As Integer
         Dim suu, suu1 As Integer
-        Dim all_group(50) As String
+        Dim all_group(100) As String
         Dim temp() As String
 
         Dim jouhou_one_group_ As String
@@ -2220,7 +2220,7 @@ L_Sel_exit:
                         ' with the removal, so the settings string must have at least nine fields.
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(1).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2298,7 +2298,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(2).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2375,7 +2375,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(3).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2452,7 +2452,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(4).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2529,7 +2529,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(5).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2606,7 +2606,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(6).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2683,7 +2683,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(7).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2759,7 +2759,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(8).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2836,7 +2836,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(9).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
@@ -2913,7 +2913,7 @@ L_Sel_exit:
                     If (suu) Then
                         temp = f9.情報別設定DataSet.Tables("情報別設定").Rows(i).Item(10).Split(CChar(","))
                         temp(8) = CStr(CDbl(temp(8)) - ninzu)
-                        If (temp(7) > temp(8)) Then
+                        If (CDbl(temp(7)) > CDbl(temp(8))) Then
                             temp(7) = temp(8)
                         End If
                         jouhou_one_group_ = Join(temp, ",")
