@@ -521,9 +521,9 @@ L0:
             End If
         Next rec
 
-        ' This runs on every group display, so while the width is under 584 it grows by 18 each
-        ' time.
-        If ListView3.Width < 584 Then
+        ' This runs on the first group display only, so while the width is under 584 it grows by
+        ' 18 once.
+        If ListView3.Width < 584 And dsp_ofset_taihi = 0 Then
             If kojin_pc_adress = 0 Then
                 ListView3.Width = ListView3.Width + 18
             Else
