@@ -470,10 +470,9 @@ Partial Public Class Form34
       If 情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(1) <> 0 Then
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(2 + j)).Split(CChar(","))
-          ' An empty list ends the whole scan here with result 0. Later lists, blocks and rows are
-          ' not looked at, even if they hold the group.
+          ' An empty list is skipped, and the scan goes on with the next list, block and row.
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             ' Val reads the leading number of each entry. For example, "3,12" splits into 3 and
@@ -490,7 +489,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(5 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -505,7 +504,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(8 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -520,7 +519,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(11 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -535,7 +534,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(14 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -550,7 +549,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(17 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -565,7 +564,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(20 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -580,7 +579,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(23 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -595,7 +594,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(26 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
@@ -610,7 +609,7 @@ Partial Public Class Form34
         For j = 0 To 1
           ki = (情報別グループDataSet.Tables("情報別グループ").Rows(i).Item(29 + j)).Split(CChar(","))
           If ki(0) = "" Then
-            GoTo chk_ok
+            Continue For
           End If
           For k = 0 To UBound(ki)
             If Val(ki(k)) = group Then
