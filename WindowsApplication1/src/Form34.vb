@@ -74,11 +74,17 @@ Partial Public Class Form34
         ' Only the first line is read. An empty file makes ReadLine return Nothing, so Split
         ' throws.
         Sr = New System.IO.StreamReader(message_folder & "\" & message_file, System.Text.Encoding.Default)
-        read_buffz = Sr.ReadLine.Split(",")
-        Sr.Close()
+        Try
+            read_buffz = Sr.ReadLine.Split(",")
+        Finally
+            Sr.Close()
+        End Try
         Sr = New System.IO.StreamReader(message_folder & "\" & message_time, System.Text.Encoding.Default)
-        read_timez = Sr.ReadLine.Split(",")
-        Sr.Close()
+        Try
+            read_timez = Sr.ReadLine.Split(",")
+        Finally
+            Sr.Close()
+        End Try
 
         For i = 0 To 5 - 1
             ' A time of 0 marks the slot as not recorded. The time entry is compared as a number,
@@ -108,11 +114,17 @@ Partial Public Class Form34
         message_file = "jou_name.txt"
         message_time = "jou_time.txt"
         Sr = New System.IO.StreamReader(message_folder & "\" & message_file, System.Text.Encoding.Default)
-        read_buffz = Sr.ReadLine.Split(",")
-        Sr.Close()
+        Try
+            read_buffz = Sr.ReadLine.Split(",")
+        Finally
+            Sr.Close()
+        End Try
         Sr = New System.IO.StreamReader(message_folder & "\" & message_time, System.Text.Encoding.Default)
-        read_timez = Sr.ReadLine.Split(",")
-        Sr.Close()
+        Try
+            read_timez = Sr.ReadLine.Split(",")
+        Finally
+            Sr.Close()
+        End Try
         ' Items are added only while i is below 68, so the list holds 68 messages (indexes 0 to
         ' 67) and the time file needs at least 68 entries.
         For i = 0 To 70 - 1
@@ -507,9 +519,8 @@ Partial Public Class Form34
             upper = UBound(read_strz)
             i1 = 0
             Do While i1 <= upper '上限以下
-                ' The first column restarts at 1 for each group field, while the load list numbers
-                ' the rows continuously.
-                it = New System.Windows.Forms.ListViewItem(i1 + 1)
+                ' The first column numbers the rows continuously, as the load list does.
+                it = New System.Windows.Forms.ListViewItem(jouhou_set_group_suu + 1)
                 objArrays = f27.グループ内容DataSet.Tables("グループ設定").Rows(Val(read_strz(i1)) - 1).ItemArray
                 it.SubItems.Add(objArrays(0))
                 it.SubItems.Add(objArrays(1))
