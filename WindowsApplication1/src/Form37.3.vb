@@ -235,8 +235,8 @@ Partial Public Class Form37
                 End If
             End If
             ' The character check has already passed, so Val reads the whole digit string. A digit
-            ' string too large for Integer makes CInt throw before the range test.
-            sa = CInt(Val(TextBox72.Text))
+            ' string too large for Integer is capped at 61 before CInt, so it fails the range test.
+            sa = CInt(Math.Min(Val(TextBox72.Text), 61))
             ' The accepted range is 10 to 60 inclusive. For example, "10" and "60" pass, but "9"
             ' and "61" do not.
             If sa > 9 And sa < 61 Then
@@ -437,9 +437,10 @@ Partial Public Class Form37
 
     End Sub
     Public Sub pdf_file_open(ByVal FileNameFullPath As String)
-        ' A missing file throws, and Button10_Click does not catch the exception.
+        ' A missing file is reported here, so none of the help buttons that call this needs a Catch.
         If System.IO.File.Exists(FileNameFullPath) = False Then
-            Throw New System.Exception("指定したファイルは存在しません。")
+            MessageBox.Show("指定したファイルは存在しません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End If
         ' The value 1 is SW_SHOWNORMAL. A return of 32 or less is a ShellExecute error, such as no
         ' program being associated with .pdf.
