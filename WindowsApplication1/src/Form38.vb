@@ -257,11 +257,12 @@ Partial Public Class Form38
             End If
         End If
 
-        ' An error while writing the group table is caught and dropped, so Button7_Click still
+        ' An error while writing the group table is caught and shown, and Button7_Click still
         ' goes on to close the window.
         Try
             f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
         ' Cleared so that the next Fill of these tables starts empty instead of adding to these
@@ -471,16 +472,24 @@ Partial Public Class Form38
         ' file makes ReadLine return Nothing, and Split then fails. Encoding.Default is the system
         ' ANSI code page.
         Dim Reader As New System.IO.StreamReader((message_folder & "\" + message_file), System.Text.Encoding.Default)
-        Dim Contxt As String = Reader.ReadLine
-        Dim ListYomu() = Contxt.Split(",")
-        Reader.Close()
+        Dim ListYomu() As String
+        Try
+            Dim Contxt As String = Reader.ReadLine
+            ListYomu = Contxt.Split(",")
+        Finally
+            Reader.Close()
+        End Try
 
 
         '------------------------------------------------
         Dim Reader_time As New System.IO.StreamReader((message_folder & "\" + message_time), System.Text.Encoding.Default)
-        Dim Contxt_time As String = Reader_time.ReadLine
-        Dim ListYomu_time() = Contxt_time.Split(",")
-        Reader_time.Close()
+        Dim ListYomu_time() As String
+        Try
+            Dim Contxt_time As String = Reader_time.ReadLine
+            ListYomu_time = Contxt_time.Split(",")
+        Finally
+            Reader_time.Close()
+        End Try
 
         ComboBox5.Items.Clear()
 
@@ -534,8 +543,8 @@ Partial Public Class Form38
         ComboBox7.Items.Clear()
         ' Same layout as the pager list, and the mail table must also have 100 rows.
         For i = 0 To 99
-            str = f17.メール内容_DataSet.Tables("メール").Rows(i).Item("メール名")
-            str9 = f17.メール内容_DataSet.Tables("メール").Rows(i).Item("メール内容")
+            str = f17.メール内容_DataSet.Tables("メール").Rows(i).Item("メール名") & ""
+            str9 = f17.メール内容_DataSet.Tables("メール").Rows(i).Item("メール内容") & ""
             If (i < 9) Then
                 If (str <> "") Or (str9 <> "") Then
                     ComboBox7.Items.Add("  " & i + 1 & " : " & str)
