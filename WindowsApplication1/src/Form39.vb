@@ -322,7 +322,9 @@ goto_no:
         End If
         Password_DataSet.パスワード.Rows(0).Item("マスターパスワード") = Trim(TextBox42.Text)
         Password_DataSet.パスワード.Rows(0).Item("オペレータパスワード") = Trim(TextBox1.Text)
-        Password_DataSet.パスワード.Rows(0).Item("ログインパスワード") = Trim(TextBox2.Text)
+        If lan_mode <> 0 Then
+            Password_DataSet.パスワード.Rows(0).Item("ログインパスワード") = Trim(TextBox2.Text)
+        End If
 
         If CheckBox19.Enabled = True Then
             If CheckBox19.Checked = True Then           '通知起動操作
