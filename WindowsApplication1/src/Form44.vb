@@ -544,7 +544,7 @@ Public Class Form44
 
         Dim moziretu As String
         moziretu = javaファイル.ReadLine()
-        While javaファイル.Peek <> -1
+        While moziretu IsNot Nothing
             str = str & moziretu & vbCrLf
             moziretu = javaファイル.ReadLine()
         End While
