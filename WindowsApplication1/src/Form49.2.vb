@@ -60,15 +60,21 @@ Partial Public Class Form49
                 ' mes_time(2).
                 Dim week(0) As String
                 Dim mes_time() As String
-                week = sr_1.ReadLine().Split(",")
+                Try
+                    week = sr_1.ReadLine().Split(",")
+                Finally
+                    sr_1.Close()
+                End Try
                 mes_time = week
-                sr_1.Close()
                 Dim sr_2 As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", Encoding.Default)
                 Dim week_2(0) As String
                 Dim jou_time() As String
-                week_2 = sr_2.ReadLine().Split(",")
+                Try
+                    week_2 = sr_2.ReadLine().Split(",")
+                Finally
+                    sr_2.Close()
+                End Try
                 jou_time = week_2
-                sr_2.Close()
 
                 ' Val(...) <> Nothing compares against 0, so this means the identity-call target
                 ' flag is set.
@@ -224,6 +230,8 @@ Partial Public Class Form49
                         情報別通知DataSet.情報別通知.Rows(0).Item("発信　ポケベル番号") = 0
                         result = MessageBox.Show("ポケベルデータ番号の設定がありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         If result = DialogResult.OK Then
+                            f16.ポケベル内容_DataSet.Clear()
+                            f16.OleDbConnection1.Close()
                             GoTo test1
                         End If
                     End If
@@ -251,9 +259,12 @@ Partial Public Class Form49
                         Dim sr_1 As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", Encoding.Default)
                         Dim week(0) As String
                         Dim mes_time() As String
-                        week = sr_1.ReadLine().Split(",")
+                        Try
+                            week = sr_1.ReadLine().Split(",")
+                        Finally
+                            sr_1.Close()
+                        End Try
                         mes_time = week
-                        sr_1.Close()
 
                         sei = f5.Tsuchi1_DataSet.Tables("通知設定(1)").Rows(0).Item("ワンタッチ録音　本人確認メッセージ番号")
 
