@@ -607,7 +607,13 @@ Partial Public Class Form5
                                     ' Any archive left at the destination from an earlier export
                                     ' is removed before compressing.
                                     If File.Exists(tensou_folder_name & "\ARSDAT\ongen_a.lzh") = True Then
-                                        Kill(tensou_folder_name & "\ARSDAT\ongen_a.lzh")
+                                        Try
+                                            Kill(tensou_folder_name & "\ARSDAT\ongen_a.lzh")
+                                        Catch ex As Exception
+                                            MessageBox.Show("保存できませんでした。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                            MdiParent.Close()
+                                            Return
+                                        End Try
                                     End If
 
                                     Try
@@ -782,6 +788,12 @@ Partial Public Class Form5
                             ' new object each time.
                             Do
                                 objDrv = objFso.GetDrive(cp_name)
+                                If objDrv.IsReady = False Then
+                                    If MessageBox.Show("ドライブの準備ができていません。", "確認", MessageBoxButtons.RetryCancel, MessageBoxIcon.Information) = DialogResult.Cancel Then
+                                        MdiParent.Close()
+                                        Return
+                                    End If
+                                End If
                             Loop While objDrv.IsReady = False 'フロッピーへの書込み完了確認
                             Select Case MessageBox.Show("ファイルの転送が終了しました。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 Case DialogResult.OK
