@@ -540,7 +540,16 @@ Partial Public Class Form5
                                     ' already exists, so any earlier copy of the same name is
                                     ' deleted first.
                                     If (System.IO.File.Exists(tensou_folder_name & "\" & ftemp)) Then
-                                        System.IO.File.Delete(tensou_folder_name & "\" & ftemp)
+                                        Try
+                                            System.IO.File.Delete(tensou_folder_name & "\" & ftemp)
+                                        Catch ex As Exception
+                                            Dim result18 As DialogResult
+                                            result18 = MessageBox.Show("通知結果ファイルの転送ができませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                            If result18 = DialogResult.OK Then
+                                                MdiParent.Close()
+                                                Exit Sub
+                                            End If
+                                        End Try
                                     End If
 
                                     Try
@@ -561,9 +570,17 @@ Partial Public Class Form5
                             FSO = CreateObject("Scripting.FileSystemObject")
                             OBJDRV = FSO.GetDriveName(tensou_folder_name)
                             ' Polls the destination drive until it reports ready again after the
-                            ' copies, and only then shows the completion message.
+                            ' copies, and only then shows the completion message. The user can
+                            ' retry or cancel while it is not ready.
                             Do
                                 DRV = FSO.GetDrive(OBJDRV)
+                                If DRV.IsReady = False Then
+                                    result = MessageBox.Show("ドライブの準備ができていません。", "確認", MessageBoxButtons.RetryCancel, MessageBoxIcon.Asterisk)
+                                    If result = DialogResult.Cancel Then
+                                        MdiParent.Close()
+                                        Exit Sub
+                                    End If
+                                End If
                             Loop While DRV.IsReady = False
 
                             '------------------------------------------------------------------'2019/01/23 追加 From
@@ -603,7 +620,7 @@ Partial Public Class Form5
             End If
         End If
 
-        MdiParent.Close()
+        If MdiParent IsNot Nothing AndAlso Not MdiParent.IsDisposed Then MdiParent.Close()
 ' The GoTo jumps land here and skip MdiParent.Close, so the dialog stays open and the user can
 ' change the selection and try again.
 Form5Delete:
