@@ -434,9 +434,16 @@ pass2:
                             fs = CreateObject("Scripting.FileSystemObject")
                             txtdrv = fs.GetDriveName(tensou_folder_name)
                             ' Polls until the destination drive reports ready again before the
-                            ' completion message is shown.
+                            ' completion message is shown. The user can retry or cancel while it
+                            ' is not ready.
                             Do
                                 drv = fs.GetDrive(txtdrv)
+                                If drv.IsReady = False Then
+                                    If MessageBox.Show("ドライブの準備ができていません。", "確認", MessageBoxButtons.RetryCancel, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Cancel Then
+                                        MdiParent.Close()
+                                        Exit Sub
+                                    End If
+                                End If
                             Loop While drv.IsReady = False
                             buf = MessageBox.Show("ファイルの転送が終了しました。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             If buf = Windows.Forms.DialogResult.OK Then
@@ -464,6 +471,7 @@ pass2:
                 buf = MessageBox.Show("ファイル作成できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             MdiParent.Close()
+            Exit Sub
         Else
             buf = MessageBox.Show("項目が選択されていません。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If buf = Windows.Forms.DialogResult.OK Then GoTo pass1
