@@ -430,7 +430,7 @@ re_turn:
                         If line_no <> 0 And t_primsg_set_menu <> 0 Then
                             If honnin_msg_rec(line_no - 1) = 0 Then
                                 ret = 1
-                                Exit For
+                                GoTo re_turn
                             End If
                         End If
                         line_no = Val(dataline(1))
@@ -438,7 +438,7 @@ re_turn:
                         If line_no <> 0 Then
                             If jouhou_msg_rec(line_no - 1) = 0 Then
                                 ret = 2
-                                Exit For
+                                GoTo re_turn
                             End If
                         End If
                         '着信設定
@@ -448,7 +448,7 @@ re_turn:
                             If line_no <> 0 And line_no <= 5 And c_primsg_set_menu <> 0 Then
                                 If honnin_msg_rec(line_no - 1) = 0 Then
                                     ret = 3
-                                    Exit For
+                                    GoTo re_turn
                                 End If
                             End If
                             line_no = Val(dataline(10))
@@ -456,7 +456,7 @@ re_turn:
                             If line_no <> 0 And line_no <= 70 Then
                                 If jouhou_msg_rec(line_no - 1) = 0 Then
                                     ret = 4
-                                    Exit For
+                                    GoTo re_turn
                                 End If
                             End If
                         End If
@@ -464,6 +464,7 @@ re_turn:
                 End If
             Next no2
         Next no1
+re_turn:
         f9.情報別設定DataSet.Clear()
         f9.OleDbConnection1.Close()
 
