@@ -201,7 +201,7 @@ Partial Public Class Form5
         test_nmb = UBound(test_a)
         fs5.Close()
 
-        For I1 As Integer = 0 To test_nmb
+        For I1 As Integer = 0 To Math.Min(test_nmb, CheckedListBox5.Items.Count - 1)
             CheckedListBox5.Items.Item(I1) = CStr(I1 + 1) & "：" & test_a(I1)
         Next
 
@@ -665,6 +665,7 @@ Partial Public Class Form5
 
         ' The output file must not exist here, because Binary mode does not truncate an existing
         ' file. A shorter result would otherwise keep the old file's trailing bytes.
+        Try
         writer_h = FreeFile()
         FileOpen(writer_h, ulow_file, OpenMode.Binary, OpenAccess.Write)
         ' FreeFile is called again only after the first FileOpen, since it returns the same free
@@ -790,9 +791,11 @@ Partial Public Class Form5
         ' file_size_data receives the output sample byte count, not the file size including the
         ' header.
         file_size_data = len_data
+        Finally
         ' Closing
-        FileClose(writer_h)
-        FileClose(reader_h)
+        If writer_h <> 0 Then FileClose(writer_h)
+        If reader_h <> 0 Then FileClose(reader_h)
+        End Try
 
     End Sub
 End Class
