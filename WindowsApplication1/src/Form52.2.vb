@@ -16,6 +16,7 @@ Partial Public Class Form52
         ' table is read. If a later Fill or read throws, the previous report is already gone.
         ' Encoding.Default is the system ANSI code page.
         Dim sw As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\pc_shoki_.txt", False, System.Text.Encoding.Default)
+        Try
 
         sw.WriteLine("<< ＰＣ設定 >> ")
         sw.WriteLine("")
@@ -316,7 +317,9 @@ Partial Public Class Form52
         End If
         ' Close flushes the buffered text to disk. Without it, the file can be left empty or cut
         ' short.
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
 
     End Sub
 
@@ -341,6 +344,7 @@ Partial Public Class Form52
         f27.グループ情報内容Adapter1.Fill(f27.グループ内容DataSet, "グループ設定内容")
 
         Dim sw As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\group_.txt", False, System.Text.Encoding.Default)
+        Try
 
         sw.WriteLine("<< 通知先登録 >>　グループ登録")
         sw.WriteLine("")
@@ -387,7 +391,9 @@ Partial Public Class Form52
                 End If
             End If
         Next
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
 
     End Sub
 
