@@ -28,6 +28,7 @@ Partial Public Class Form52
         ' False overwrites any earlier report. Encoding.Default writes in the system ANSI code
         ' page, not UTF-8.
         f1 = New StreamWriter(_Application_StartupPath + "\Ars800V1\print\kogrp_.txt", False, System.Text.Encoding.Default)
+        Try
 
         myString = "<< 通知先登録 >>" & "　グループごとの個人情報"
         f1.WriteLine(myString)
@@ -182,6 +183,8 @@ Partial Public Class Form52
                 End If
             End If
         Next
-        f1.Close()
+        Finally
+            f1.Close()
+        End Try
     End Sub
 End Class
