@@ -33,6 +33,7 @@ Partial Public Class Form52
         ' False overwrites any earlier report, and Encoding.Default writes in the system ANSI code
         ' page. The print folder must already exist.
         Dim t1 As New IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\touch_.txt", False, System.Text.Encoding.Default)
+        Try
         '見出し行を書く
         t1.WriteLine("<< 通知先登録 >>　ワンタッチ登録")
         t1.WriteLine("")
@@ -418,8 +419,10 @@ jump:
             End If
         Next i
 
-        ' Close flushes the buffered text, so the file may be incomplete until this runs.
-        t1.Close()
+        Finally
+            ' Close flushes the buffered text, so the file may be incomplete until this runs.
+            t1.Close()
+        End Try
     End Sub
 
 End Class
