@@ -24,6 +24,7 @@ Partial Public Class Form52
         ' ANSI code page, so the Japanese text is not written as UTF-8. The Ars800V1\print folder
         ' must already exist, because StreamWriter does not create directories.
         Dim sw As New StreamWriter(_Application_StartupPath & "\Ars800V1\print\jouho_.txt", False, System.Text.Encoding.Default)
+        Try
 
         ' The connection string can only be changed while the connection is closed. The path is
         ' built from the startup folder, so the .mdb files must sit beside the executable.
@@ -846,7 +847,9 @@ Partial Public Class Form52
         Loop Until i = 6
         ' Close flushes the buffered text to the file. Without it, the end of the report may never
         ' reach the file and the file stays open.
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
     End Sub
 
 #End Region
