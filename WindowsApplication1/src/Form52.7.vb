@@ -21,6 +21,7 @@ Partial Public Class Form52
         ' False overwrites any earlier messg_.txt. Encoding.Default is the system ANSI code page,
         ' the same one used to read the source files.
         Dim fs As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\messg_.txt", False, System.Text.Encoding.Default)
+        Try
 
         fs.WriteLine("<< 通知内容 >>　メッセージ")
         fs.WriteLine("")
@@ -28,17 +29,17 @@ Partial Public Class Form52
 
         Dim sr As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
         strTemp = sr.ReadLine()
+        sr.Close()
         ItemArray = strTemp.Split(","c)
 
         tmp = ItemArray.Length
-        sr.Close()
 
         Dim sr2 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
         strTemp = sr2.ReadLine()
+        sr2.Close()
         DailArray = strTemp.Split(","c)
 
         tmp = DailArray.Length
-        sr2.Close()
 
         fs.WriteLine(" 【 本人確認メッセージ 】")
         fs.WriteLine("")
@@ -77,17 +78,17 @@ Partial Public Class Form52
 
         Dim sr_1 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_name.txt", System.Text.Encoding.Default)
         strTemp = sr_1.ReadLine()
+        sr_1.Close()
         ItemArray = strTemp.Split(","c)
 
         tmp = ItemArray.Length
-        sr_1.Close()
 
         Dim sr2_1 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", System.Text.Encoding.Default)
         strTemp = sr2_1.ReadLine()
+        sr2_1.Close()
         DailArray = strTemp.Split(","c)
 
         tmp = DailArray.Length
-        sr2_1.Close()
 
         fs.WriteLine(" 【 情報メッセージ 】")
         fs.WriteLine("")
@@ -126,17 +127,17 @@ Partial Public Class Form52
 
         Dim sr_2 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_name.txt", System.Text.Encoding.Default)
         strTemp = sr_2.ReadLine()
+        sr_2.Close()
         ItemArray = strTemp.Split(","c)
 
         tmp = ItemArray.Length
-        sr_2.Close()
 
         Dim sr2_2 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_time.txt", System.Text.Encoding.Default)
         strTemp = sr2_2.ReadLine()
+        sr2_2.Close()
         DailArray = strTemp.Split(","c)
 
         tmp = DailArray.Length
-        sr2_2.Close()
 
         fs.WriteLine(" 【 回答メッセージ 】")
         fs.WriteLine("")
@@ -167,17 +168,17 @@ Partial Public Class Form52
 
         Dim sr_3 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_name.txt", System.Text.Encoding.Default)
         strTemp = sr_3.ReadLine()
+        sr_3.Close()
         ItemArray = strTemp.Split(","c)
 
         tmp = ItemArray.Length
-        sr_3.Close()
 
         Dim sr2_3 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_time.txt", System.Text.Encoding.Default)
         strTemp = sr2_3.ReadLine()
+        sr2_3.Close()
         DailArray = strTemp.Split(","c)
 
         tmp = DailArray.Length
-        sr2_3.Close()
 
         fs.WriteLine(" 【 ガイダンスメッセージ 】")
         fs.WriteLine("")
@@ -208,17 +209,17 @@ Partial Public Class Form52
 
         Dim sr_4 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\test\tst_name.txt", System.Text.Encoding.Default)
         strTemp = sr_4.ReadLine()
+        sr_4.Close()
         ItemArray = strTemp.Split(","c)
 
         tmp = ItemArray.Length
-        sr_4.Close()
 
         Dim sr2_4 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\test\tst_time.txt", System.Text.Encoding.Default)
         strTemp = sr2_4.ReadLine()
+        sr2_4.Close()
         DailArray = strTemp.Split(","c)
 
         tmp = DailArray.Length
-        sr2_4.Close()
 
         fs.WriteLine(" 【 テスト発信メッセージ 】")
         fs.WriteLine("")
@@ -254,9 +255,9 @@ Partial Public Class Form52
         ' Both go through the same scaling as the message times.
         Dim sr_5 As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\rectime.txt", System.Text.Encoding.Default)
         strTemp = sr_5.ReadLine()
+        sr_5.Close()
         ItemArray = strTemp.Split(","c)
 
-        sr_5.Close()
 
         M = Val(ItemArray(0))
         If lan_mode <> 0 And lan_log <> 0 Then
@@ -288,7 +289,9 @@ Partial Public Class Form52
         fs.WriteLine("　録音残量時間　：　" & strTemp)
         fs.WriteLine("")
 
+        Finally
         fs.Close()
+        End Try
 
     End Sub
 
@@ -309,6 +312,7 @@ Partial Public Class Form52
         Dim i As Integer
 
         Dim fs As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\pbell_.txt", False, System.Text.Encoding.Default)
+        Try
 
         fs.WriteLine("<< 通知内容 >>　ポケベルデータ")
         fs.WriteLine("")
@@ -348,7 +352,9 @@ Partial Public Class Form52
             End If
         Next
 
+        Finally
         fs.Close()
+        End Try
 
     End Sub
 
@@ -367,6 +373,7 @@ Partial Public Class Form52
         Dim i As Integer
 
         Dim fs As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\print\mails_.txt", False, System.Text.Encoding.Default)
+        Try
 
         fs.WriteLine("<< 通知内容 >>　メールデータ")
         fs.WriteLine("")
@@ -415,7 +422,9 @@ Partial Public Class Form52
             End If
         Next
 
+        Finally
         fs.Close()
+        End Try
 
     End Sub
 
@@ -460,6 +469,7 @@ Partial Public Class Form52
         fs.WriteLine("")
         fs.WriteLine("")
         Dim sr_get As New System.IO.StreamReader(strWorkPath, System.Text.Encoding.Default)
+        Try
         load_data = sr_get.ReadLine()
         folder_select_no = 0
         ' A line equal to this text, compared as a whole line, ends the list; any lines after it
@@ -574,8 +584,10 @@ Partial Public Class Form52
             folder_select_no = folder_select_no + 1
             load_data = sr_get.ReadLine()
         End While
+        Finally
         sr_get.Close()
         fs.Close()
+        End Try
 
     End Sub
 
