@@ -17,7 +17,7 @@ Partial Public Class Form52
 
         ' The report file is overwritten on each run and written in the system's default ANSI code
         ' page, the same as the file being read.
-        Dim fs2 As New System.IO.StreamWriter(Module1._Application_StartupPath & "\Ars800V1\print\tst_k_.txt", False, System.Text.Encoding.Default)
+        Using fs2 As New System.IO.StreamWriter(Module1._Application_StartupPath & "\Ars800V1\print\tst_k_.txt", False, System.Text.Encoding.Default)
         fs2.WriteLine("<< 結果 >>　テスト発信結果")
         fs2.WriteLine("")
         fs2.WriteLine("")
@@ -131,6 +131,7 @@ Partial Public Class Form52
         fs2.WriteLine("")
 
         fs2.Close()
+        End Using
 
 
     End Sub
