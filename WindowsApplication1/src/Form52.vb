@@ -8,7 +8,7 @@ Partial Public Class Form52
     ''' Writes the stored settings to a text file for printing. print_select_mode picks what is
     ''' written: 0 writes every section, and 1 to 8 write only the matching section. Any other value
     ''' leaves the file with only the header. Every section reads row 0, or fixed row numbers, of
-    ''' its table, so an empty or short table throws before the file is closed.
+    ''' its table, so an empty or short table throws, though the file is still closed first.
     ''' </summary>
     Public Sub shoki_txt()
         Dim wstr As String
@@ -27,6 +27,7 @@ Partial Public Class Form52
         ' only where that code page can hold them. The print folder under the startup path must
         ' already exist, or the constructor throws.
         sw = New StreamWriter(_Application_StartupPath & "\Ars800V1\print\shoki_.txt", False, Encoding.Default)
+        Try
         'ファイルへの書込み
         sw.WriteLine("<< 初期設定 >> ")
         sw.WriteLine("")
@@ -532,9 +533,9 @@ Partial Public Class Form52
                     wint = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信　ＩＤ種別")
                     If wint <> 0 Then
                         sw.WriteLine("　　　　共通ＩＤ　 ： する")
-                        ' This read does not append "", so the column must not be Null when the
-                        ' shared ID is on.
-                        wstr = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信　不特定ＩＤ番号設定")
+                        ' Appending "" prints an empty number for a Null column instead of
+                        ' throwing.
+                        wstr = f6.Chakusin_DataSet.Tables("着信設定").Rows(0).Item("着信　不特定ＩＤ番号設定") & ""
                         sw.WriteLine("　　　　ＩＤ番号　 ： " & wstr)
                     Else
                         sw.WriteLine("　　　　共通ＩＤ　 ： しない")
@@ -685,9 +686,9 @@ Partial Public Class Form52
 
                 sw.WriteLine("　　回答１")
                 sw.WriteLine("")
-                ' Unlike answers 2 to 4, this read does not append "", so this column must not be
-                ' Null.
-                wstr = f28.Kyoutsu_DataSet.Tables("共通設定").Rows(0).Item("回答１　ダイヤル値")
+                ' As with answers 2 to 4, this read appends "", so a Null column prints an empty
+                ' value.
+                wstr = f28.Kyoutsu_DataSet.Tables("共通設定").Rows(0).Item("回答１　ダイヤル値") & ""
                 sw.WriteLine("　　　　回答ダイヤル ： " & wstr)
 
                 wint = f28.Kyoutsu_DataSet.Tables("共通設定").Rows(0).Item("回答１　メッセージ")
@@ -1639,7 +1640,9 @@ Partial Public Class Form52
             sw.WriteLine("")
         End If
 
-        'ファイルを閉じる
-        sw.Close()
+        Finally
+            'ファイルを閉じる
+            sw.Close()
+        End Try
     End Sub
 End Class
