@@ -46,6 +46,12 @@ Partial Friend Class Form54
                 Exit Sub
             End If
         End Try
+        If oExcel IsNot Nothing Then
+            oExcel.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+            oExcel = Nothing
+        End If
+        Try
         thread_id = 17          'form dispメッセージ
         ' Invoke runs the delegate on the form's thread and waits for it to return, so thread_str
         ' and thread_int1 set by the form can be read right after each call.
@@ -119,7 +125,7 @@ Partial Friend Class Form54
                 Do Until strReader Is Nothing
                     kekka_data = strReader.Split(",")
                     If pattern = 0 Then         '《通知結果リスト》の検索
-                        If kekka_data(0) = "ARS-800 " And _
+                        If kekka_data.Length > 1 AndAlso kekka_data(0) = "ARS-800 " AndAlso _
                            kekka_data(1) = "DATA_INDEX  " Then
                             pattern = 1
                             oSheet.Cells(line, 1) = "《通知結果リスト》"
@@ -306,7 +312,7 @@ Partial Friend Class Form54
                     ret = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", _
                                           "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     If ret = DialogResult.OK Then
-                        Exit Try
+                        Exit Do
                     End If
                 End Try
                 oExcel.Visible = False
@@ -329,10 +335,12 @@ Partial Friend Class Form54
                 Dim oReadStream As New StreamReader(_Application_StartupPath & "\Ars800V1\kekka\test_a.txt", System.Text.Encoding.Default)
                 'データを読み出す
                 Dim sLine As String = oReadStream.ReadLine()
-                data = sLine.Split(",")
-                ' If the first field is not the header text, the first line is treated as data.
-                If data(0) = "ARS-800 " Then
-                    sLine = oReadStream.ReadLine()
+                If sLine IsNot Nothing Then
+                    data = sLine.Split(",")
+                    ' If the first field is not the header text, the first line is treated as data.
+                    If data(0) = "ARS-800 " Then
+                        sLine = oReadStream.ReadLine()
+                    End If
                 End If
                 excel_sheet_name = "Fentebex Ars-800 file name : test_a.txt  end"
                 Do Until sLine Is Nothing
@@ -394,6 +402,14 @@ Partial Friend Class Form54
 
             count = count + 1
         Loop
+        Finally
+            ' After an error the open workbook is discarded and its Excel instance ended.
+            If oExcel IsNot Nothing Then
+                If oBook IsNot Nothing Then oBook.Close(False)
+                oExcel.Quit()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+            End If
+        End Try
         ' Runs after the loop ends, whether it finished or was cancelled. The three DataSets
         ' filled at the start are cleared here.
         file_select(6) = 0
