@@ -37,6 +37,7 @@ Partial Class Form54
                 System.IO.Directory.CreateDirectory(_Application_StartupPath & "\Ars800V1\file\ars\shoki_a\shoki_a")
                 writer1 = New StreamWriter(_Application_StartupPath & "\Ars800V1\file\ars\shoki_a\shoki_a\shoki_a.txt", False, Encoding.Default)
         End Select
+        Try
 
 
 
@@ -510,12 +511,14 @@ Partial Class Form54
 
         ' From here on, the method only finishes up. It writes the end header, closes the writer,
         ' resets shared state and sends the last progress call. Close flushes any buffered text,
-        ' so the file is complete on disk only after it. An exception anywhere before Close leaves
-        ' the writer open and the file holding only the lines written so far.
+        ' so the file is complete on disk only after it. An exception anywhere before Close still
+        ' closes the writer, but leaves the file holding only the lines written so far.
         file_count(0) = 0
         Call header_end_table_set(1)
         writer1.WriteLine(header)
+        Finally
         writer1.Close()
+        End Try
         file_select(0) = 0
 
         ' The last progress call comes after Close, so by the time it runs the file on disk is
