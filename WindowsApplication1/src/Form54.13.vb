@@ -93,6 +93,7 @@ Partial Friend Class Form54
             r = New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\file\ars\mails_a.txt", False, System.Text.Encoding.Default)
         Else
             'テキストファイルを開く
+            System.IO.Directory.CreateDirectory(_Application_StartupPath & "\Ars800V1\file\ars\mailpb_a\mailpb_a")
             r = New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\file\ars\mailpb_a\mailpb_a\mails_a.txt", False, System.Text.Encoding.Default)
 
         End If
