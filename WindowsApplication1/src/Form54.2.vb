@@ -24,6 +24,7 @@ Partial Class Form54
         ' ANSI code page, so the file must be read back with that same code page or the Japanese
         ' text will not match.
         Dim sw As New System.IO.StreamWriter(_Application_StartupPath + "\Ars800V1\file\csv\shoki_.txt", False, System.Text.Encoding.Default)
+        Try
         '---------------------------------------------------------------------------   ' BCK 14/12/08
         '                       < 回線設定 >
         '---------------------------------------------------------------------------   ' BCK 14/12/08
@@ -322,6 +323,7 @@ Partial Class Form54
                 buffer = f15.Test_DataSet.テスト発信設定.Rows(i).Item("土曜日").ToString
                 msg_line6.Append(buffer)
                 sw.WriteLine(msg_line6)
+                msg_line6.Length = 0
                 cnt = 0
             End If
             i += 1
@@ -374,5 +376,8 @@ Partial Class Form54
         ' Completion is reported only after the file has been closed, so the dialog does not show
         ' the backup as saved while data is still unflushed.
         thread_id = 23 : Invoke(thread_form_dlg, thread_id)
+        Finally
+            sw.Close()
+        End Try
     End Sub
 End Class
