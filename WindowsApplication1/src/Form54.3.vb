@@ -971,7 +971,7 @@ Partial Friend Class Form54
             kabu = f27.グループ内容DataSet.グループ設定.Rows(i)("個人情報数")
 
             If kabu <> 0 Then
-                sw3.WriteLine("グループ番号" & (i + 1), CStr(kabu))
+                sw3.WriteLine("グループ番号" & (i + 1) & ",{0}", CStr(kabu))
                 ' グループ番号 is compared with the group number in quotes. Members come back sorted by
                 ' シリアル番号 ascending, so a group's member lines follow serial order.
                 kjinn_grp_rows = f45.個人_グループDataSet.個人_グループ.Select("グループ番号 ='" & (i + 1) & "'", "シリアル番号 ASC")
