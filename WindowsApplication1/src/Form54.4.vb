@@ -21,6 +21,7 @@ Partial Class Form54
 
         ' False overwrites any earlier file. Encoding.Default writes in the system ANSI code page.
         Dim fwr1 As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\file\csv\pbell_.txt", False, System.Text.Encoding.Default)
+        Try
 
         j = 0
         ' Always reads exactly rows 0 to 99. Fewer than 100 rows raises an error, and rows past 99
@@ -36,7 +37,9 @@ Partial Class Form54
             j = j + 1
         Loop Until j >= 100
 
-        fwr1.Close()
+        Finally
+            fwr1.Close()
+        End Try
 
         ' Fill adds to what the table already holds, so the table is emptied so that the next
         ' export starts from an empty table.
@@ -64,6 +67,7 @@ Partial Class Form54
         f17.メール内容Adapter1.Fill(f17.メール内容_DataSet, "メール")            ' データセットに取得
 
         Dim fwr1 As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\file\csv\mails_.txt", False, System.Text.Encoding.Default)
+        Try
 
         j = 0
         Do
@@ -92,7 +96,9 @@ Partial Class Form54
             j = j + 1
         Loop Until j >= 100
 
-        fwr1.Close()
+        Finally
+            fwr1.Close()
+        End Try
 
         f17.メール内容_DataSet.Clear()                             'データセット初期化
         f17.OleDbConnection1.Close()                             'データベースを閉じる
@@ -414,6 +420,7 @@ Partial Class Form54
         file_count(2) = 0
 
         Dim fwr1 As New System.IO.StreamWriter(_Application_StartupPath & "\Ars800V1\message\uLow\messg_.txt", False, System.Text.Encoding.Default)
+        Try
         fwr1.WriteLine("≪メッセージの録音時間、名前≫")
         fwr1.WriteLine("")
 
@@ -551,7 +558,9 @@ Partial Class Form54
         fwr1.WriteLine(join_dat)
 
 
-        fwr1.Close()
+        Finally
+            fwr1.Close()
+        End Try
 
         ' Cleared only after the summary is written. An error in any step above leaves it set.
         file_select(2) = 0
