@@ -76,7 +76,7 @@ Partial Class Form54
 
                 Dim objFr As New StreamReader(file_j_name, System.Text.Encoding.Default)
                 Dim filein As String = objFr.ReadLine()
-                iarray = filein.Split(",")
+                iarray = (filein & "").Split(",")
                 ' The first field must be "ARS-800 " with its trailing space. The output file is
                 ' only created when it matches.
                 If (iarray(0) = "ARS-800 ") Then
@@ -89,7 +89,7 @@ Partial Class Form54
                         If (ii = 0) Then
                             ' The header also needs "DATA_INDEX  " with two trailing spaces.
                             ' Otherwise nothing is read and the output stays empty.
-                            If (iarray(0) = "ARS-800 " And iarray(1) = "DATA_INDEX  ") Then
+                            If (iarray.Length > 1 AndAlso iarray(0) = "ARS-800 " AndAlso iarray(1) = "DATA_INDEX  ") Then
                                 ii = 1
                             Else
                                 Exit Do
@@ -123,7 +123,7 @@ Partial Class Form54
                                 strBuff22 = iarray(2)
                                 objFs.Write("," & strBuff22)
 
-                                ' An empty field still writes two empty columns so later columns
+                                ' An empty field still writes three empty columns so later columns
                                 ' keep their positions, and the stored time becomes 0.
                                 If (iarray(3) <> "") Then
                                     strBuff22 = "着信終了時刻"
@@ -134,7 +134,7 @@ Partial Class Form54
                                     strBuff22 = iarray(3)
                                     objFs.Write("," & strBuff22)
                                 Else
-                                    objFs.Write(",,")
+                                    objFs.Write(",,,")
                                     kekka_chakusin_end_jikoku = 0
                                 End If
 
@@ -229,7 +229,7 @@ Partial Class Form54
                 Dim objFr As New StreamReader(_Application_StartupPath & "\Ars800V1\kekka\test_a.txt", System.Text.Encoding.Default)
                 Dim filein As String
                 filein = objFr.ReadLine()
-                iarray = filein.Split(",")
+                iarray = (filein & "").Split(",")
                 ' The first line is skipped only when it is the "ARS-800 " header. Otherwise it is
                 ' treated as data.
                 If (iarray(0) = "ARS-800 ") Then
