@@ -45,6 +45,7 @@ Partial Friend Class Form54
             End If
         End Try
 
+        Try
         ' Excel stays hidden while the sheet is written through COM calls.
         exl.Visible = False
         book = exl.Workbooks.Add
@@ -1326,6 +1327,7 @@ Partial Friend Class Form54
         ' missing folders, so that folder must already exist.
         book.SaveAs(Filename:=_Application_StartupPath & "\Ars800V1\file\xls\" & shoki_file_xls)
 
+        Finally
         ' 解放
         If Not IsNothing(cell) Then
             ' COM references are released child first (cell, sheet, book), with the application
@@ -1340,8 +1342,8 @@ Partial Friend Class Form54
         End If
 
         If Not IsNothing(book) Then
-            ' Close(False) discards changes without prompting, since SaveAs has already written
-            ' the file. A prompt from the hidden Excel instance would have no visible window to
+            ' Close(False) discards changes without prompting, since on success SaveAs has already
+            ' written the file. A prompt from the hidden Excel instance would have no visible window to
             ' answer it.
             book.Close(False)
             System.Runtime.InteropServices.Marshal.ReleaseComObject(book)
@@ -1361,6 +1363,7 @@ Partial Friend Class Form54
         End If
         ' ガベージコレクション
         System.GC.Collect()
+        End Try
 
         Application.DoEvents()
 
