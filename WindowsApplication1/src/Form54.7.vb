@@ -50,6 +50,7 @@ Partial Class Form54
             End If
         End Try
 
+        Try
         ' Excel runs hidden for the whole export.
         APP.Visible = False
         myBook = APP.Workbooks.Add
@@ -128,10 +129,10 @@ Partial Class Form54
         mySheet.Range("W3", "W" & dataRows.Length + 2).NumberFormatLocal = "@"
         mySheet.Range("X3", "X" & dataRows.Length + 2).NumberFormatLocal = "@"
 
-        ' The loop is bounded by the count of filtered rows, but values come from the table by
-        ' position 0 to Length - 1, not from dataRows.
+        ' The loop is bounded by the count of filtered rows, and values come from dataRows by
+        ' position 0 to Length - 1.
         For intCount1 = 0 To dataRows.Length - 1
-            syo = f2.個人情報DataSet.個人情報.Rows(intCount1).ItemArray
+            syo = dataRows(intCount1).ItemArray
 
             ' The whole row is read as a 1-based array, filled, and written back in a single call,
             ' which saves one COM call per cell. Index (1, n) is column n, so OBJECT_WORK(1, 4) is
@@ -1004,6 +1005,14 @@ Partial Class Form54
         End If
         GC.Collect()
         Application.DoEvents()
+        Finally
+            ' After an error the open workbook is discarded and its Excel instance ended.
+            If APP IsNot Nothing Then
+                If myBook IsNot Nothing Then myBook.Close(False)
+                APP.Quit()
+                Marshal.ReleaseComObject(APP)
+            End If
+        End Try
 
         f9.情報別グループDataSet.Clear()
         f9.情報別設定DataSet.Clear()
