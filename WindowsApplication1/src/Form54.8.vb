@@ -44,6 +44,7 @@ Partial Friend Class Form54
                 Return
             End If
         End Try
+        Try
         app.Visible = False               'Excel は非表示
         book = CType(app.Workbooks.Add, Excel.Workbook)
         sheet = CType(book.Worksheets(1), Excel.Worksheet)
@@ -96,9 +97,11 @@ Partial Friend Class Form54
         Loop While Key <= 99
 
 
+        If IsNothing(myRange) = False Then Marshal.ReleaseComObject(myRange)
         myRange = Nothing
 
         book.SaveAs(_Application_StartupPath & "\Ars800V1\file\xls\" & pokebell_file_xls)
+        Finally
         If IsNothing(myRange) = False Then
             Marshal.ReleaseComObject(myRange)
             myRange = Nothing
@@ -108,7 +111,7 @@ Partial Friend Class Form54
             sheet = Nothing
         End If
         If IsNothing(book) = False Then
-            ' The workbook is already saved, so it is closed without a save prompt.
+            ' On success the workbook is already saved, so it is closed without a save prompt.
             book.Close(False)
             Marshal.ReleaseComObject(book)
             book = Nothing
@@ -119,6 +122,7 @@ Partial Friend Class Form54
             Marshal.ReleaseComObject(app)
             app = Nothing
         End If
+        End Try
 
         ' Forces the remaining runtime wrappers to be released so the Excel process can exit.
         GC.Collect()
@@ -172,6 +176,7 @@ Partial Friend Class Form54
                 Return
             End If
         End Try
+        Try
         app.Visible = False               'Excel は非表示
         book = CType(app.Workbooks.Add, Excel.Workbook)
         sheet = CType(book.Worksheets(1), Excel.Worksheet)
@@ -230,9 +235,11 @@ Partial Friend Class Form54
         Loop While Key <= 99
 
 
+        If IsNothing(myRange) = False Then Marshal.ReleaseComObject(myRange)
         myRange = Nothing
 
         book.SaveAs(_Application_StartupPath & "\Ars800V1\file\xls\" & mails_file_xls)
+        Finally
         If IsNothing(myRange) = False Then
             Marshal.ReleaseComObject(myRange)
             myRange = Nothing
@@ -252,6 +259,7 @@ Partial Friend Class Form54
             Marshal.ReleaseComObject(app)
             app = Nothing
         End If
+        End Try
 
         GC.Collect()
 
