@@ -22,8 +22,8 @@ Partial Class Form54
         Dim msg_name(), msg_tim() As Object
         Dim i2 As Integer
         Dim i, j, i0, i1 As Integer
-        Dim msg_stream_name As StreamReader
-        Dim msg_stream_tim As StreamReader
+        Dim msg_stream_name As StreamReader = Nothing
+        Dim msg_stream_tim As StreamReader = Nothing
         Dim mb_Result As DialogResult
 
         Try
@@ -51,6 +51,7 @@ Partial Class Form54
             End If
         End Try
 
+        Try
         thread_id = 26
         Invoke(thread_form_dlg, thread_id)
 
@@ -562,10 +563,13 @@ Partial Class Form54
         thread_id = 1
         Invoke(thread_form_dlg, thread_id)
 
-        ' The workbook is saved before cleanup, so wb.Close(False) below discards nothing.
+        ' On success the workbook is saved before cleanup, so wb.Close(False) below discards nothing.
         wb.SaveAs(_Application_StartupPath & "\Ars800V1\message\uLow\" & message_file_xls)
 
+        Finally
         '後始末
+        If (msg_stream_name IsNot Nothing) Then msg_stream_name.Close()
+        If (msg_stream_tim IsNot Nothing) Then msg_stream_tim.Close()
         If (Not IsNothing(rg)) Then
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rg)
             rg = Nothing
@@ -586,6 +590,7 @@ Partial Class Form54
         End If
         System.GC.Collect()
         Application.DoEvents()
+        End Try
 
         ' Only slot 2 is reset, and only after a successful save. The other slots keep their
         ' state.
