@@ -489,7 +489,7 @@ Partial Public Class Form6
                         ' タイマー内容 changes what is listed. Column 9 is appended only when it is
                         ' non-empty. Column 8 is used unchecked, so it must hold at least one
                         ' valid one-touch number.
-                        txt2 = f41.タイマー内容DataSet.Tables("タイマー内容").Rows(timer_no - 1)(9)
+                        txt2 = f41.タイマー内容DataSet.Tables("タイマー内容").Rows(timer_no - 1)(9) & ""
                         If txt2 <> "" Then
                             data = data + "," + txt2
                         End If
