@@ -6,6 +6,7 @@ Partial Public Class Form6
     Dim thread_form_dlg As thread_form_delegate = AddressOf dataset_form
     Dim thread_label_text As String
     Dim thread_listview_width As Integer
+    Private Shared ReadOnly lan_rq_lock As New Object
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
@@ -14,13 +15,18 @@ Partial Public Class Form6
             ' Wait until no LAN command is pending and no inhibit request is set before issuing
             ' the stop. lan_rqcommand is set to a command and the LAN thread returns it to 0 when
             ' done.
-            While lan_rqcommand <> 0 Or msg_lan_kinsi_rq1 <> 0
-                lan_thread.Join(100)
-            End While
-            ' Kept at 1 only while the stop command runs, and reset below whatever the result.
-            tsuuchi_kaisen_onoff = 1
+            Do
+                SyncLock lan_rq_lock
+                    If lan_rqcommand = 0 And msg_lan_kinsi_rq1 = 0 Then
+                        ' Kept at 1 only while the stop command runs, and reset below whatever the result.
+                        tsuuchi_kaisen_onoff = 1
 
-            lan_rqcommand = "30702"
+                        lan_rqcommand = "30702"
+                        Exit Do
+                    End If
+                End SyncLock
+                lan_thread.Join(100)
+            Loop
             While lan_rqcommand <> 0
                 lan_thread.Join(100)
             End While
@@ -67,10 +73,12 @@ Partial Public Class Form6
 
                         ' Return without a message if the LAN thread is busy or a group add is
                         ' already being processed.
-                        If lan_rqcommand <> 0 Or f_moni_onoff Then
-                            Exit Sub
-                        End If
-                        lan_rqcommand = "40503"
+                        SyncLock lan_rq_lock
+                            If lan_rqcommand <> 0 Or f_moni_onoff Then
+                                Exit Sub
+                            End If
+                            lan_rqcommand = "40503"
+                        End SyncLock
                         While lan_rqcommand <> 0
                             lan_thread.Join(100)
                         End While
@@ -137,11 +145,15 @@ Partial Public Class Form6
                         one_set_suu = one_set_suu + 1
                     Next
 
-                    While lan_rqcommand <> 0
+                    Do
+                        SyncLock lan_rq_lock
+                            If lan_rqcommand = 0 Then
+                                lan_rqcommand = "40100"
+                                Exit Do
+                            End If
+                        End SyncLock
                         lan_thread.Join(100)
-                    End While
-
-                    lan_rqcommand = "40100"
+                    Loop
                     While lan_rqcommand <> 0
                         lan_thread.Join(100)
                     End While
@@ -270,13 +282,19 @@ Partial Public Class Form6
                     ' Only refresh when no group add is pending, no other action is running and
                     ' the LAN thread is idle. Otherwise the 40100 request would collide with
                     ' theirs.
-                    If one_tuika_rq = 0 And tsuuchi_dousa_onoff = 0 And lan_rqcommand = 0 Then
+                    Dim rq_posted As Boolean = False
+                    SyncLock lan_rq_lock
+                        If one_tuika_rq = 0 And tsuuchi_dousa_onoff = 0 And lan_rqcommand = 0 Then
+                            lan_rqcommand = "40100"
+                            rq_posted = True
+                        End If
+                    End SyncLock
+                    If rq_posted Then
                         ' Set the same text the comparison above checks for, so later passes take
                         ' the other branch instead of sending 40100 again.
                         thread_str = "着信中"
                         thread_id = 4
                         Me.Invoke(thread_form_dlg, thread_id)
-                        lan_rqcommand = "40100"
                         While lan_rqcommand <> 0
                             ' Poll in 10 ms steps instead of 100 ms so the worker loop stays
                             ' responsive.

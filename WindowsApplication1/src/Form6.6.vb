@@ -339,13 +339,18 @@ Partial Public Class Form6
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
-        While (lan_rqcommand <> 0)
-            lan_thread.Join(100)
-        End While
         ' Wait for any pending device request to clear before posting this one, then wait again.
         ' The monitor is stopped and the data released only after the request has been consumed.
         ' Join(100) polls in 100 ms steps.
-        lan_rqcommand = CInt("30704")
+        Do
+            SyncLock lan_rq_lock
+                If lan_rqcommand = 0 Then
+                    lan_rqcommand = CInt("30704")
+                    Exit Do
+                End If
+            End SyncLock
+            lan_thread.Join(100)
+        Loop
         While (lan_rqcommand <> 0)
             lan_thread.Join(100)
         End While
