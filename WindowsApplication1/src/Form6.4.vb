@@ -370,7 +370,7 @@ Partial Public Class Form6
 				If f57.heikou_print(kojin_n, 0) = 0 Then kojin_n = ""
 				print_dt_cnt = 0
 			End If
-			s = CStr(hairetsu(0)("メールアドレス")) & ""
+			s = hairetsu(0)("メールアドレス") & ""
 			If s.Length > 20 Then s = Strings.Left(s, 20)
 			s = f50.moji_string_henkan(s, 20, 1)
 			' The address goes straight into kojin_n, and the rest of the line is built in s_r.
