@@ -221,7 +221,7 @@ Partial Public Class Form6
                 End If
                 jikoku_mail_str = CType(tsuuchi_buf(read_no).group_, String)
                 .Add(jikoku_mail_str)
-                jikoku_mail_str = CType(tsuuchi_buf(tsuuchi_buffer_read).one_tch_, String)
+                jikoku_mail_str = CType(tsuuchi_buf(read_no).one_tch_, String)
                 If jikoku_mail_str <> "" And jikoku_mail_str <> "0" Then
                     .Add(jikoku_mail_str)
                 Else
@@ -457,6 +457,7 @@ Partial Public Class Form6
             End If
         End If
         ' クリックされたカラムをソート キーとして取得します
+        listViewItemSorter = DirectCast(Me.ListView1.ListViewItemSorter, Module1.ListViewItemComparer)
         listViewItemSorter.Column = e.Column
         ' ソート
         Me.ListView1.Sort()
@@ -488,6 +489,7 @@ Partial Public Class Form6
             End If
         End If
         ' クリックされたカラムをソート キーとして取得します
+        listViewItemSorter = DirectCast(Me.ListView3.ListViewItemSorter, Module1.ListViewItemComparer)
         listViewItemSorter.Column = e.Column
         ' ソート
         Me.ListView3.Sort()
@@ -612,9 +614,9 @@ Partial Public Class Form6
                 Label59.Visible = True
                 Label58.Visible = False
                 Label57.Visible = True
-                Label60.ForeColor = Color.Black
-                Label58.ForeColor = Color.Black
-                Label58.Text = "認証中"
+                Label59.ForeColor = Color.Black
+                Label57.ForeColor = Color.Black
+                Label57.Text = "認証中"
             Case 6
                 Label60.Visible = True
                 Label59.Visible = True
