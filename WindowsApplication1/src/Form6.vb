@@ -150,7 +150,7 @@ Partial Public Class Form6
             Case Is = 5             '通知（マニュアル通知）
                 wk_jikoku = "マニュアル通知"
                 ListView3.Columns(12).Width = 0
-                ListView1.Columns(10).Width = 0
+                ListView1.Columns(11).Width = 0
                 tsuuchi_kidou = 1
             Case Is = 6             '通知（リモコン）
                 wk_jikoku = "リモコン通知"
