@@ -21,6 +21,7 @@ Partial Public Class Form68
         ' An empty file makes ReadLine return Nothing and Split throws. A header with only one
         ' field throws on texts(1).
         fp1 = New StreamReader(folder_name & "\pbell_a.txt", System.Text.Encoding.Default)
+        Try
         a_line = fp1.ReadLine
         texts = a_line.Split(",")
         ' Header fields are compared exactly, padding included. The first must be "ARS-800 " with
@@ -56,9 +57,12 @@ Partial Public Class Form68
             file_select(3) = 0
             'Update end
         End If
-        fp1.Close()
+        Finally
+            fp1.Close()
+        End Try
 
         fp2 = New StreamReader(folder_name & "\mails_a.txt", System.Text.Encoding.Default)
+        Try
         a_line = fp2.ReadLine
         texts = a_line.Split(",")                                                   'Update  2005/08/12
         If (texts(0) = "ARS-800 ") And (texts(1) = "DATA_MAILS  ") Then                 'Update 2005/08/10
@@ -116,7 +120,9 @@ Partial Public Class Form68
             file_select(4) = 0
             'Update end
         End If
-        fp2.Close()
+        Finally
+            fp2.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Stages .wav files from folder_name into the uLow folders, renamed by message number. Each is
@@ -252,8 +258,9 @@ Partial Public Class Form68
             ' earlier passes wrote. The line must hold at least as many comma fields as the
             ' highest message number staged in this folder.
             Dim fp As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
-            ary2_hon = fp.ReadLine().Split(",")
+            Dim aaa As String = fp.ReadLine()
             fp.Close()
+            ary2_hon = aaa.Split(",")
             ' The time file does not exist from this delete until the rewrite below, so an
             ' exception in the conversion or in the index step leaves it missing.
             If System.IO.File.Exists(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt") Then
@@ -293,8 +300,8 @@ Partial Public Class Form68
             FileType = _Application_StartupPath & "\Ars800V1\message\uLow"
             Dim fp As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_time.txt", System.Text.Encoding.Default)
             Dim aaa As String = fp.ReadLine()
-            Dim ary2_kai1() As String = aaa.Split(",")
             fp.Close()
+            Dim ary2_kai1() As String = aaa.Split(",")
             If System.IO.File.Exists(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_time.txt") Then
                 System.IO.File.Delete(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_time.txt")
             End If
@@ -322,8 +329,8 @@ Partial Public Class Form68
             FileType = _Application_StartupPath & "\Ars800V1\message\uLow"
             Dim fp As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", System.Text.Encoding.Default)
             Dim aaa As String = fp.ReadLine()
-            Dim ary2_jou1() As String = aaa.Split(",")
             fp.Close()
+            Dim ary2_jou1() As String = aaa.Split(",")
             If System.IO.File.Exists(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt") Then
                 System.IO.File.Delete(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt")
             End If
@@ -351,8 +358,8 @@ Partial Public Class Form68
             FileType = _Application_StartupPath & "\Ars800V1\message\uLow"
             Dim fp As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_time.txt", System.Text.Encoding.Default)
             Dim aaa As String = fp.ReadLine()
-            Dim ary2_gad1() As String = aaa.Split(",")
             fp.Close()
+            Dim ary2_gad1() As String = aaa.Split(",")
             If System.IO.File.Exists(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_time.txt") Then
                 System.IO.File.Delete(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_time.txt")
             End If
@@ -380,8 +387,8 @@ Partial Public Class Form68
             FileType = _Application_StartupPath & "\Ars800V1\message\uLow"
             Dim fp As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\test\tst_time.txt", System.Text.Encoding.Default)
             Dim aaa As String = fp.ReadLine()
-            Dim ary2_tst1() As String = aaa.Split(",")
             fp.Close()
+            Dim ary2_tst1() As String = aaa.Split(",")
             If System.IO.File.Exists(_Application_StartupPath & "\Ars800V1\message\test\tst_time.txt") Then
                 System.IO.File.Delete(_Application_StartupPath & "\Ars800V1\message\test\tst_time.txt")
             End If
@@ -402,6 +409,7 @@ Partial Public Class Form68
         '20170330
         If System.IO.File.Exists(folder_name & "\ongen_a.txt") Then '20170330
             Dim FP5Reader As StreamReader = New StreamReader(folder_name & "\ongen_a.txt", System.Text.Encoding.Default)
+            Try
             Dim XXX As String = FP5Reader.ReadLine
             Dim ary As String() = XXX.Split(",")
             ' Unlike the pager and mail files, the first line here is handled as data, not skipped
@@ -419,8 +427,8 @@ Partial Public Class Form68
                         ' must already have a field for every number used.
                         Dim FP1Reader As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
                         Dim XXX1 As String = FP1Reader.ReadLine
-                        Dim ary1 As String() = XXX1.Split(",")
                         FP1Reader.Close()
+                        Dim ary1 As String() = XXX1.Split(",")
                         ary1(Val(ary(0)) - 1) = ary(1)
                         str_message = Join(ary1, ",")
                         Dim FP1 As StreamWriter = New StreamWriter(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", False, System.Text.Encoding.Default)
@@ -429,8 +437,8 @@ Partial Public Class Form68
                     ElseIf (Val(ary(0)) < 76) Then
                         Dim FP2Reader As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_name.txt", System.Text.Encoding.Default)
                         Dim XXX2 As String = FP2Reader.ReadLine
-                        Dim ary2 As String() = XXX2.Split(",")
                         FP2Reader.Close()
+                        Dim ary2 As String() = XXX2.Split(",")
                         ary2(Val(ary(0)) - 6) = ary(1)
                         str_message = Join(ary2, ",")
                         Dim FP2 As StreamWriter = New StreamWriter(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_name.txt", False, System.Text.Encoding.Default)
@@ -446,8 +454,8 @@ Partial Public Class Form68
                         ElseIf (Val(ary(0)) < 84) Then
                             Dim FP3Reader As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_name.txt", System.Text.Encoding.Default)
                             Dim XXX3 As String = FP3Reader.ReadLine
-                            Dim ary3 As String() = XXX3.Split(",")
                             FP3Reader.Close()
+                            Dim ary3 As String() = XXX3.Split(",")
                             ary3(Val(ary(0)) - 78) = ary(1)
                             str_message = Join(ary3, ",")
                             Dim FP3 As StreamWriter = New StreamWriter(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_name.txt", False, System.Text.Encoding.Default)
@@ -456,8 +464,8 @@ Partial Public Class Form68
                         Else
                             Dim FP4Reader As StreamReader = New StreamReader(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_name.txt", System.Text.Encoding.Default)
                             Dim XXX4 As String = FP4Reader.ReadLine
-                            Dim ary4 As String() = XXX4.Split(",")
                             FP4Reader.Close()
+                            Dim ary4 As String() = XXX4.Split(",")
                             ary4(Val(ary(0)) - 84) = ary(1)
                             str_message = Join(ary4, ",")
                             Dim FP4 As StreamWriter = New StreamWriter(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_name.txt", False, System.Text.Encoding.Default)
@@ -468,7 +476,9 @@ Partial Public Class Form68
                 End If
                 XXX = FP5Reader.ReadLine
             Loop
-            FP5Reader.Close()
+            Finally
+                FP5Reader.Close()
+            End Try
         End If
         '20170404
         '20170430
@@ -510,8 +520,8 @@ Partial Public Class Form68
                 ' matches no prefix.
                 fp = New StreamReader(folder_name & "\" & kekka_title, System.Text.Encoding.Default)
                 a_line = fp.ReadLine
-                texts = a_line.Split(",")
                 fp.Close()
+                texts = a_line.Split(",")
                 ' The first four characters of the file name choose the expected tag. Names with
                 ' other prefixes are not copied, and copies overwrite any file of the same name.
                 If filename0 = "koke" Then
