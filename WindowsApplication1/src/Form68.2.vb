@@ -222,7 +222,7 @@ Partial Public Class Form68
 
                                     ' _rnkts_joutai is read from 36–37 only when this length test
                                     ' passes. Otherwise it is set to 0.
-                                    If jusin_data.Length > 31 Then
+                                    If Rev_cmd_Data.Length > 35 Then
 
                                         _rnkts_joutai = Val(Mid(Rev_cmd_Data, 36, 2))
                                     Else
@@ -1636,7 +1636,7 @@ Partial Public Class Form68
                                 System.IO.File.Copy(_Application_StartupPath + "\Ars800V1\shomei_.txt", _Application_StartupPath + "\Ars800V1\file\ars\mailpb_a\shomei_.txt", True)
                             End If
 
-                            If f18.file_compress(_Application_StartupPath + "\work\mailpb_a", _Application_StartupPath + "\Ars800V1\file\ars") Then
+                            If f18.file_compress(_Application_StartupPath + "\work\mailpb_a.lzh", _Application_StartupPath + "\Ars800V1\file\ars") Then
                                 lan_count1 = lan_count1 + 1
                             Else
                                 lan_count1 = 255
@@ -5803,7 +5803,7 @@ Partial Public Class Form68
                         Else
 
                             Try
-                                If bytBuff.Length = 2 Then
+                                If bytBuff1.Length = 2 Then
                                     ReDim bytBuff1(length - 1)
                                     Array.Clear(bytBuff1, 0, length - 1)
                                     ReDim bytBuff1(length - 1)
