@@ -4,14 +4,19 @@ Imports System.Threading
 Partial Public Class Form68
     Inherits System.Windows.Forms.Form
 
+    Private Shared ReadOnly lan_sousin_lock As New Object()
+
     Public Sub lan_sousin_cmd(ByVal paket_id_ As String, ByVal strm_no As Integer)
         ' Blocks the calling thread, polling every 100 ms, until no other command holds
-        ' dt_kansi_rq. The flag is cleared only on the last line of this method, so any path that
-        ' leaves early keeps every later call waiting here.
-        While dt_kansi_rq <> 0
-            Thread.Sleep(100)
-        End While
-        dt_kansi_rq = 1
+        ' dt_kansi_rq. The flag is cleared in the Finally at the end of this method, so a path
+        ' that leaves early also releases it.
+        SyncLock lan_sousin_lock
+            While dt_kansi_rq <> 0
+                Thread.Sleep(100)
+            End While
+            dt_kansi_rq = 1
+        End SyncLock
+        Try
 
         ' Clears all eleven fields first, so a command that fills fewer fields cannot carry values
         ' left by the previous command.
@@ -426,7 +431,9 @@ Partial Public Class Form68
         ' caller sees them already reset.
         lan_timer1 = 60
         shori_chuu_flg = 0
-        dt_kansi_rq = 0
+        Finally
+            dt_kansi_rq = 0
+        End Try
     End Sub
 
 End Class
