@@ -80,6 +80,9 @@ Partial Public Class Form68
             Try
                 NStream1.Connect(lan_ipedp1)
             Catch ex As Exception
+                NStream2.Close()
+                NStream3.Close()
+                NStream4.Close()
                 lan_result = 1
                 Exit Sub
             End Try
@@ -139,7 +142,8 @@ Partial Public Class Form68
         While True
             bytResult.Initialize()
             Dim lngReadLen As Int32 = CSocket.Receive(bytResult)
-            strResult = strResult & System.Text.Encoding.GetEncoding(932).GetString(bytResult, 0, lngReadLen)
+            If lngReadLen = 0 Then Exit While
+            strResult = strResult & System.Text.Encoding.GetEncoding(51932).GetString(bytResult, 0, lngReadLen)
             ' The final-line check runs only when nothing more is buffered, so a reply split
             ' across reads keeps accumulating.
             If CSocket.Available = 0 Then
@@ -147,7 +151,7 @@ Partial Public Class Form68
                 ' The reply ends with CRLF, so the last split element is empty and the one before
                 ' it is the final line. A space after the 3-digit code ("226 Done", not "226-...")
                 ' marks the end of a multi-line reply.
-                If strSplit(UBound(strSplit) - 1).Substring(3, 1) = " " Then
+                If UBound(strSplit) >= 1 AndAlso strSplit(UBound(strSplit) - 1).Length >= 4 AndAlso strSplit(UBound(strSplit) - 1).Substring(3, 1) = " " Then
                     Exit While
                 End If
             End If
@@ -172,7 +176,7 @@ Partial Public Class Form68
         Dim lan_ip_form = System.Net.IPAddress.Parse(lan_ip_address)
         Dim lan_ipedp1 As New System.Net.IPEndPoint(lan_ip_form, 21)
 
-        CSocket.GetSocketOption(Net.Sockets.SocketOptionLevel.Socket, Net.Sockets.SocketOptionName.ReceiveTimeout, 1000)
+        CSocket.SetSocketOption(Net.Sockets.SocketOptionLevel.Socket, Net.Sockets.SocketOptionName.ReceiveTimeout, 1000)
 
         Try
             CSocket.Connect(lan_ipedp1)
@@ -226,6 +230,7 @@ Partial Public Class Form68
         Dim ip = System.Net.IPAddress.Parse(IpAddress)
         Dim ipedp As New System.Net.IPEndPoint(ip, Port)
 
+        Dim fs As System.IO.FileStream = Nothing
         Try
             ' In passive mode the data connection is opened before RETR is sent.
             Socket2.Connect(ipedp)
@@ -238,7 +243,7 @@ Partial Public Class Form68
             End If
 
             ' Saves under the bare file name in SaveToFull, replacing any existing file.
-            Dim fs As New System.IO.FileStream(SaveToFull & "\" & System.IO.Path.GetFileName(FileName), System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            fs = New System.IO.FileStream(SaveToFull & "\" & System.IO.Path.GetFileName(FileName), System.IO.FileMode.Create, System.IO.FileAccess.Write)
             Dim data(512) As Byte
             Dim rec As Integer
             ' A Receive returning 0 means the server closed the data connection, which marks the
@@ -255,12 +260,13 @@ Partial Public Class Form68
             fs.Flush()
             fs.Close()
 
-            ' Reads the transfer-complete reply if it has already arrived.
-            If CSocket.Available Then
+            ' Reads the transfer-complete reply, waiting up to the receive timeout for it to arrive.
+            If CSocket.Available > 0 OrElse CSocket.Poll(CSocket.ReceiveTimeout * 1000, Net.Sockets.SelectMode.SelectRead) Then
                 strResult = SendReceive_Command("")
             End If
 
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             lan_result = 255
             Exit Sub
         Finally
@@ -280,8 +286,8 @@ Partial Public Class Form68
 
         Dim regex As New System.Text.RegularExpressions.Regex("(?<ip1>\d+)\,(?<ip2>\d+)\,(?<ip3>\d+)\,(?<ip4>\d+)\,(?<port1>\d+)\,(?<port2>\d+)")
 
-        SendReceive_Command("TYPE I")
-        If Val(Strings.Left(strResult, 3)) > 3 Then
+        strResult = SendReceive_Command("TYPE I")
+        If Val(Strings.Left(strResult, 1)) > 3 Then
             lan_result = 255
             Exit Sub
         End If
@@ -330,7 +336,7 @@ Partial Public Class Form68
             ' Closing the data socket tells the server the upload is complete.
             Socket2.Shutdown(Net.Sockets.SocketShutdown.Both)
             Socket2.Close()
-            If CSocket.Available Then
+            If CSocket.Available > 0 OrElse CSocket.Poll(CSocket.ReceiveTimeout * 1000, Net.Sockets.SelectMode.SelectRead) Then
                 strResult = SendReceive_Command("")
             End If
             ' Finally also runs after a failure, so CHMOD 660 is sent whichever way the transfer
@@ -363,7 +369,12 @@ Partial Public Class Form68
             Array.Clear(data, 0, data.Length)
             'ソケットを閉じる直前に呼び出している場合や非同期的にキャンセルしている場合
             'ResetExceptionが発生する
-            size = CSocket.Receive(data, data.Length, Net.Sockets.SocketFlags.None)
+            Try
+                size = CSocket.Receive(data, data.Length, Net.Sockets.SocketFlags.None)
+            Catch ex As Net.Sockets.SocketException
+                ' No reply within the receive timeout: what has come so far is the reply.
+                Exit Do
+            End Try
             outou_kekka = outou_kekka + System.Text.Encoding.GetEncoding(51932).GetString(data, 0, size)
         Loop While size >= data.Length
 
@@ -682,6 +693,7 @@ Partial Public Class Form68
         ' When lan_onsei_sel is 3 the audio block is read until at least 4096 bytes have arrived;
         ' otherwise reading stops at the first read shorter than the buffer.
         If lan_onsei_sel <> 3 Then
+            Dim total As New System.IO.MemoryStream()
 
             Do
                 Try
@@ -698,15 +710,20 @@ Partial Public Class Form68
 
                 End Try
                 onsei_Receive = onsei_Receive + System.Text.Encoding.GetEncoding(51932).GetString(bytread, 0, size)
+                total.Write(bytread, 0, size)
             Loop While size >= bytread.Length
+            bytread = total.ToArray()
+            size = bytread.Length
         Else
+            Dim rec As Integer
 
             Do
                 Try
                     ' Each read asks for 4096 bytes at offset size, and size is below 4096 before
                     ' every read, so at most 8191 bytes are used and the 8192-byte buffer is never
                     ' overrun.
-                    size = size + NStream3.Receive(bytread, size, 4096, Net.Sockets.SocketFlags.None)
+                    rec = NStream3.Receive(bytread, size, 4096, Net.Sockets.SocketFlags.None)
+                    size = size + rec
                 Catch ioEx As IO.IOException
                     MessageBox.Show(ioEx.Message)
                     message_end_rq = 1
@@ -716,7 +733,8 @@ Partial Public Class Form68
                     message_end_rq = 1
                     Return ""
                 End Try
-                onsei_Receive = onsei_Receive + System.Text.Encoding.GetEncoding(51932).GetString(bytread, 0, size)
+                onsei_Receive = System.Text.Encoding.GetEncoding(51932).GetString(bytread, 0, size)
+                If rec = 0 Then Exit Do
             Loop While size < 4096 '4096は1024の整数倍でないとNG
 
         End If
