@@ -22,6 +22,7 @@ Partial Public Class Form68
         Dim i As Integer
         '
         Dim file = New System.IO.StreamWriter(folder_name & "\shoki_a.txt", False, System.Text.Encoding.Default)
+        Try
 
         ' Every layout branch below tests this value. With 3, the notification row has 31 fields,
         ' the password row 23 and the mail row 24. Version 0 gives 29, 22 and 8.
@@ -362,7 +363,9 @@ Partial Public Class Form68
         file.WriteLine(header)
         ' Closing flushes the buffered writer. Without it, the end of the file, including the
         ' closing header, may never be written.
-        file.Close()
+        Finally
+            file.Close()
+        End Try
     End Sub
 
 End Class
