@@ -33,6 +33,7 @@ Partial Public Class Form68
         Dim email2 As Integer
         Dim k As Integer
         Dim w_cnt As Integer
+        Try
 
         ' version_sel is set to 2 before each header call, the same for all six files. The line
         ' written is whatever header holds after the call, so WriteLine must follow it. Table
@@ -969,8 +970,7 @@ Partial Public Class Form68
                     Dim tel3 As Integer = CInt(f2.個人情報DataSet.個人情報.Rows(w_koj_num - 1).Item("電話番号３　使用"))
                     Dim email_check As Integer = CInt(f2.個人情報DataSet.個人情報.Rows(w_koj_num - 1).Item("メールアドレス　選択"))
                     ' Values 1, 2 and 3 select the first address, the second, or both. Any other
-                    ' value leaves email1 and email2 as they were for the previous member written,
-                    ' or 0 for the first one, because both are declared for the whole method.
+                    ' value sets email1 and email2 to 0.
                     If email_check = 1 Then
                         email1 = 1
                         email2 = 0
@@ -980,6 +980,9 @@ Partial Public Class Form68
                     ElseIf email_check = 3 Then
                         email1 = 1
                         email2 = 1
+                    Else
+                        email1 = 0
+                        email2 = 0
                     End If
                     Dim pokeberu As Integer = CInt(f2.個人情報DataSet.個人情報.Rows(w_koj_num - 1).Item("ポケベル使用"))
                     w_str = CStr(kogrp_row(k).Item("個人設定"))
@@ -1901,5 +1904,8 @@ dest10_end:
         f9.OleDbConnection1.Close()
 
         '-----------------------------------------------------------------------------------------------------------
+        Finally
+            mFileStream.Close()
+        End Try
     End Sub
 End Class
