@@ -15,6 +15,7 @@ Partial Public Class Form68
         pok_sw.WriteLine(header)
         Dim s_rec_co As Integer
         Dim item As Object()
+        Try
         ' Exactly 100 rows are read. A table with fewer rows throws, and a null field fails in
         ' CStr.
         For s_rec_co = 0 To 99
@@ -25,7 +26,9 @@ Partial Public Class Form68
         Next s_rec_co
         f47.header_end_table_set(9)
         pok_sw.WriteLine(header)
-        pok_sw.Close()
+        Finally
+            pok_sw.Close()
+        End Try
         f16.ポケベル内容_DataSet.Clear()
         f16.OleDbConnection1.Close()
 
@@ -35,6 +38,7 @@ Partial Public Class Form68
         version_sel = 2
         f47.header_table_set(10)
         pok_sw.WriteLine(header)
+        Try
 
         For s_rec_co = 0 To 99
             Dim m_bango As Integer = CInt(f17.メール内容_DataSet.メール.Rows(s_rec_co).Item("メール番号"))
@@ -60,7 +64,9 @@ Partial Public Class Form68
         Next s_rec_co
         f47.header_end_table_set(10)
         pok_sw.WriteLine(header)
-        pok_sw.Close()
+        Finally
+            pok_sw.Close()
+        End Try
 
         f17.メール内容_DataSet.Clear()
         f17.OleDbConnection1.Close()
@@ -308,16 +314,19 @@ Partial Public Class Form68
         End While
         '各メッセージの使用分類とメッセージ長
         msg_sw = New System.IO.StreamWriter(folder_name & "\ongen_a.txt", False, System.Text.Encoding.Default)
+        Dim str_file As System.IO.StreamReader = Nothing
+        Dim str2_file As System.IO.StreamReader = Nothing
+        Try
         version_sel = 2
         f47.header_table_set(8)
         msg_sw.WriteLine(header)
-        Dim str_file As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
+        str_file = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", System.Text.Encoding.Default)
         ' Only the first line of each name and length file is used, split on commas. It must hold
         ' at least as many fields as the loop reads: 5, 70, 1, 6 and 10 for the five folders.
         Dim str_data() As String = str_file.ReadLine().Split(CChar(","))
         Dim str2_data() As String
         str_file.Close()
-        Dim str2_file As New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
+        str2_file = New System.IO.StreamReader(_Application_StartupPath & "\Ars800V1\message\honnin\hon_time.txt", System.Text.Encoding.Default)
         str2_data = str2_file.ReadLine().Split(CChar(","))
         str2_file.Close()
         ' With a selection, a line is written only for selected messages with a nonzero length.
@@ -427,7 +436,11 @@ Partial Public Class Form68
 
         f47.header_end_table_set(8)
         msg_sw.WriteLine(header)
-        msg_sw.Close()
+        Finally
+            If str_file IsNot Nothing Then str_file.Close()
+            If str2_file IsNot Nothing Then str2_file.Close()
+            msg_sw.Close()
+        End Try
 
     End Sub
 End Class
