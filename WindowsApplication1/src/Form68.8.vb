@@ -20,7 +20,7 @@ Partial Public Class Form68
         version_sel = 3
         ' Encoding.Default is the system ANSI code page, so the file must be saved in that code
         ' page for the Japanese text to read back unchanged.
-        Dim sr2 As New System.IO.StreamReader(folder_name & "\shoki_a.txt", System.Text.Encoding.Default)
+        Using sr2 As New System.IO.StreamReader(folder_name & "\shoki_a.txt", System.Text.Encoding.Default)
 
         ' ReadLine returns Nothing once the file runs out, and the Split that follows then throws
         ' NullReferenceException, so a short file stops the import at that section.
@@ -359,6 +359,7 @@ Partial Public Class Form68
         f14.OleDbConnection1.Close()
 
         sr2.Close()
+        End Using
     End Sub
 
 End Class
