@@ -24,7 +24,7 @@ Partial Public Class Form68
         Dim array_data As Array
         Dim Str As String
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\kojin_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\kojin_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine()
         data1 = line.Split(","c)
         ' The header is skipped only when both tokens match exactly, including trailing spaces.
@@ -117,6 +117,7 @@ Partial Public Class Form68
         f2.OleDbConnection1.Close()
         f18.kojin_database_initial_set()
         sr.Close()
+        End Using
         ' The department file is overwritten on every import, not appended to.
         Dim sw As New StreamWriter(_Application_StartupPath & "\Ars800V1\shozoku_.txt", False, Encoding.Default)
         For i = 0 To ComboBox1.Items.Count - 1
@@ -143,7 +144,7 @@ Partial Public Class Form68
         Dim array_data As Array
         Dim Group_No(1000) As Integer
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\kogrp_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\kogrp_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine()
         data = line.Split(","c)
         If data(0) = "ARS-800 " And data(1) = "DATA_KO_GRP " Then
@@ -194,6 +195,7 @@ Partial Public Class Form68
         f45.OleDbConnection1.Close()
         f18.ko_grp_database_initial_set()
         sr.Close()
+        End Using
 
     End Sub
 #End Region
@@ -211,7 +213,7 @@ Partial Public Class Form68
         Dim data() As String
         Dim array_data As Array
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\group_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\group_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine()
         data = line.Split(","c)
         If data(0) = "ARS-800 " And data(1) = "DATA_GROUP  " Then
@@ -235,6 +237,7 @@ Partial Public Class Form68
             line = sr.ReadLine()
         End While
         sr.Close()
+        End Using
         f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
         f27.グループ内容DataSet.Clear()
         f27.OleDbConnection1.Close()
@@ -255,7 +258,7 @@ Partial Public Class Form68
         Dim data() As String
         Dim array_data As Array
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\touch_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\touch_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine()
         data = line.Split(","c)
         If data(0) = "ARS-800 " And data(1) = "DATA_WANTACH" Then
@@ -325,6 +328,7 @@ Partial Public Class Form68
             line = sr.ReadLine()
         End While
         sr.Close()
+        End Using
 
         f42.ワンタッチ情報内容Adapter1.Update(f42.ワンタッチ内容DataSet, "ワンタッチ情報")
         f42.ワンタッチ情報内容Adapter2.Update(f42.ワンタッチ_グループDataSet, "ワンタッチ_グループ情報")
@@ -348,7 +352,7 @@ Partial Public Class Form68
         Dim data() As String
         Dim array_data As Array
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\timer_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\timer_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine() '１行読出
         data = line.Split(","c)
         If data(0) = "ARS-800 " And data(1) = "DATA_TIMER  " Then
@@ -363,7 +367,7 @@ Partial Public Class Form68
         m = 0
         While Not line Is Nothing
             data = line.Split(","c)
-            If data.Length > 13 Then
+            If data.Length > 15 Then
                 ' Row m must already exist; timer rows are overwritten, not added.
                 f41.タイマー内容DataSet.Tables("タイマー内容").Rows(m).Item("タイマー番号") = Val(data(0))
                 f41.タイマー内容DataSet.Tables("タイマー内容").Rows(m).Item("タイマー名") = data(1)
@@ -428,13 +432,14 @@ Partial Public Class Form68
                     num1 += 1
                 End While
             End If
-            ' m advances for every line, including lines skipped for having 13 fields or fewer, so
+            ' m advances for every line, including lines skipped for having 15 fields or fewer, so
             ' the timer row written always matches the line's position after the header.
             m += 1
             line = sr.ReadLine() '１行読出
         End While
 
         sr.Close() 'ファイルﾘｰﾄﾞｸﾛｰｽﾞ
+        End Using
         f41.タイマー情報内容Adapter1.Update(f41.タイマー内容DataSet, "タイマー内容")
         f41.タイマー内容DataSet.Clear()
         f41.OleDbConnection1.Close()
@@ -455,7 +460,7 @@ Partial Public Class Form68
         Dim data() As String
         Dim array_data As Array
 
-        Dim sr As New System.IO.StreamReader(folder_name & "\jouho_a.txt", System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(folder_name & "\jouho_a.txt", System.Text.Encoding.Default)
         Dim line As String = sr.ReadLine()
         data = line.Split(","c)
         If data(0) = "ARS-800 " And data(1) = "DATA_JOUHOU " Then
@@ -689,6 +694,7 @@ Partial Public Class Form68
         End While
 
         sr.Close() 'ファイルﾘｰﾄﾞｸﾛｰｽﾞ
+        End Using
 
         f9.情報別名Adapter1.Update(f9.情報別名DataSet, "情報別名")
         f9.情報別設定Adapter1.Update(f9.情報別設定DataSet, "情報別設定")
