@@ -29,7 +29,7 @@ Public Class Form8
         b_pass2 = Trim(TextBox41.Text)                           ' 　　　　　　〃　        （2回目）
 
         If b_pass1 = "" Then GoTo FOCUS_SET                     ' パスワードが入っているか確認
-        b_pass2 = b_pass1
+        If b_pass1 <> b_pass2 Then GoTo FOCUS_SET               ' 1回目と2回目が一致しているか確認
 
         If f28.str_check(b_pass1) OrElse f2.moji_str_chk(b_pass1) OrElse f28.str_check(b_pass2) OrElse f2.moji_str_chk(b_pass2) Then
             Dim diret As DialogResult = MessageBox.Show("パスワードの入力で使用できない文字があります。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -199,9 +199,8 @@ NEXT_FOCUS:
                     new_pass2 = Trim(TextBox41.Text)
 
                     If new_pass1 <> "" And new_pass2 <> "" Then
-                        Dim pass_level As Integer
-                        pass_level = ComboBox43.SelectedIndex
-                        Password_koumoku_store(pass_level)      ' パスワードを格納する
+                        Button4_Click(Button4, e)               ' 設定ボタンと同じ確認を行いパスワードを格納する
+                        If TextBox55.Text <> new_pass2 OrElse b_pass1 <> b_pass2 Then Exit Sub
 
                     ElseIf new_pass1 <> "" And new_pass2 = "" Or new_pass1 = "" And new_pass2 <> "" Then
                         Dim diret1 As DialogResult = MessageBox.Show("パスワードを入力してください。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
