@@ -61,6 +61,7 @@ Partial Public Class Form82
             data1 = reader1.ReadLine.Split(",")
 
             reader1.Close()
+            Try
             ' From here until the writes after the loop, the lists exist only in data1 and data2.
             ' Those arrays must always be written back, or the category loses both files.
             If System.IO.File.Exists(s1 & "\hon_name.txt") = True Then
@@ -117,6 +118,7 @@ Partial Public Class Form82
                 thread_id = 14
                 Invoke(thread_form_dlg, thread_id)
             Next
+            Finally
             ' s1 is reused here for the joined line, so the writes use full paths. The next
             ' category sets s1 again.
             s1 = Join(data1, ",")
@@ -130,6 +132,7 @@ Partial Public Class Form82
             Dim writer1 As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\honnin\hon_name.txt", False, System.Text.Encoding.Default)
             writer1.WriteLine(s1)
             writer1.Close()
+            End Try
 
         End If
         thread_id = 23
@@ -160,6 +163,7 @@ Partial Public Class Form82
             data1 = reader1.ReadLine.Split(",")
 
             reader1.Close()
+            Try
             If System.IO.File.Exists(s1 & "\kai_name.txt") = True Then
                 System.IO.File.Delete(s1 & "\kai_name.txt")
             End If
@@ -200,6 +204,7 @@ Partial Public Class Form82
                 thread_id = 14
                 Invoke(thread_form_dlg, thread_id)
             Next
+            Finally
             s1 = Join(data1, ",")
             Dim writer As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_time.txt", False, System.Text.Encoding.Default)
             writer.WriteLine(s1)
@@ -209,6 +214,7 @@ Partial Public Class Form82
             Dim writer1 As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\kaitou\kai_name.txt", False, System.Text.Encoding.Default)
             writer1.WriteLine(s1)
             writer1.Close()
+            End Try
 
         End If
         thread_id = 23
@@ -237,6 +243,7 @@ Partial Public Class Form82
             data1 = reader1.ReadLine.Split(",")
 
             reader1.Close()
+            Try
             If System.IO.File.Exists(s1 & "\jou_name.txt") = True Then
                 System.IO.File.Delete(s1 & "\jou_name.txt")
             End If
@@ -286,6 +293,7 @@ Partial Public Class Form82
                 thread_id = 14
                 Invoke(thread_form_dlg, thread_id)
             Next
+            Finally
             s1 = Join(data1, ",")
             Dim writer As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_time.txt", False, System.Text.Encoding.Default)
             writer.WriteLine(s1)
@@ -295,6 +303,7 @@ Partial Public Class Form82
             Dim writer1 As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\jouhou\jou_name.txt", False, System.Text.Encoding.Default)
             writer1.WriteLine(s1)
             writer1.Close()
+            End Try
 
         End If
         thread_id = 23
@@ -323,6 +332,7 @@ Partial Public Class Form82
             data1 = reader1.ReadLine.Split(",")
 
             reader1.Close()
+            Try
             If System.IO.File.Exists(s1 & "\gad_name.txt") = True Then
                 System.IO.File.Delete(s1 & "\gad_name.txt")
             End If
@@ -363,6 +373,7 @@ Partial Public Class Form82
                 thread_id = 14
                 Invoke(thread_form_dlg, thread_id)
             Next
+            Finally
             s1 = Join(data1, ",")
             Dim writer As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_time.txt", False, System.Text.Encoding.Default)
             writer.WriteLine(s1)
@@ -372,6 +383,7 @@ Partial Public Class Form82
             Dim writer1 As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\gaidance\gad_name.txt", False, System.Text.Encoding.Default)
             writer1.WriteLine(s1)
             writer1.Close()
+            End Try
 
         End If
 
@@ -401,6 +413,7 @@ Partial Public Class Form82
             data1 = reader1.ReadLine.Split(",")
 
             reader1.Close()
+            Try
             If System.IO.File.Exists(s1 & "\tst_name.txt") = True Then
                 System.IO.File.Delete(s1 & "\tst_name.txt")
             End If
@@ -442,6 +455,7 @@ Partial Public Class Form82
                 thread_id = 14
                 Invoke(thread_form_dlg, thread_id)
             Next
+            Finally
             s1 = Join(data1, ",")
             Dim writer As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\test\tst_time.txt", False, System.Text.Encoding.Default)
             writer.WriteLine(s1)
@@ -451,6 +465,7 @@ Partial Public Class Form82
             Dim writer1 As New StreamWriter(_Application_StartupPath & "\Ars800V1\message\test\tst_name.txt", False, System.Text.Encoding.Default)
             writer1.WriteLine(s1)
             writer1.Close()
+            End Try
 
         End If
 
