@@ -201,6 +201,10 @@ Partial Public Class Form82
 
             f43.uLow_Wave_File_henkan(base_path + "\" + fl_nama, out_path + "\" + fl_nama)
 
+            If System.IO.File.Exists(base_path + "\" + fl_nama) Then
+                System.IO.File.Delete(base_path + "\" + fl_nama)
+            End If
+
             lenth = Len(fl_nama)
             mojiretu = Mid(fl_nama, 7, lenth - 6 - 4)
 
@@ -226,7 +230,7 @@ Partial Public Class Form82
             Dim rStream As StreamReader = New StreamReader(_Application_StartupPath + "\Ars800V1\message\uLow\ongen_a.txt", Encoding.Default)
             Dim temp_str As String
             temp_str = rStream.ReadLine()
-            read_str1 = temp_str.Split(",")
+            If temp_str IsNot Nothing Then read_str1 = temp_str.Split(",")
 
             While temp_str IsNot Nothing
                 read_str1 = temp_str.Split(",")
