@@ -163,8 +163,20 @@ Partial Public Class Form82
                         If (result = DialogResult.OK) Then
                             ' When the dialog returns OK, the method ends here. The rest of this
                             ' category and all later categories are skipped. The current file has
-                            ' already been moved, and the lists for this category are not written
-                            ' back.
+                            ' already been moved, and the lists for this category are written
+                            ' back as they stand.
+                            If Not app Is Nothing Then
+                                Try
+                                    app.Quit()
+                                Finally
+                                    Do
+                                        retc = System.Runtime.InteropServices.Marshal.ReleaseComObject(app)
+                                    Loop While 0 < retc
+                                    app = Nothing
+                                End Try
+                            End If
+                            System.IO.File.WriteAllText(path_honnin_dev & "\hon_time.txt", Join(fa, ",") & Environment.NewLine, System.Text.Encoding.Default)
+                            System.IO.File.WriteAllText(path_honnin_dev & "\hon_name.txt", Join(ff, ",") & Environment.NewLine, System.Text.Encoding.Default)
                             Exit Sub
                         End If
                     End Try
@@ -333,6 +345,9 @@ Partial Public Class Form82
 
                         result = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         If (result = DialogResult.OK) Then
+                            If Not app Is Nothing Then app.Quit() : System.Runtime.InteropServices.Marshal.ReleaseComObject(app) : app = Nothing
+                            System.IO.File.WriteAllText(path_honnin_dev & "\kai_time.txt", Join(fa, ",") & Environment.NewLine, System.Text.Encoding.Default)
+                            System.IO.File.WriteAllText(path_honnin_dev & "\kai_name.txt", Join(ff, ",") & Environment.NewLine, System.Text.Encoding.Default)
                             Exit Sub
                         End If
                     End Try
@@ -483,6 +498,9 @@ Partial Public Class Form82
 
                         result = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         If (result = DialogResult.OK) Then
+                            If Not app Is Nothing Then app.Quit() : System.Runtime.InteropServices.Marshal.ReleaseComObject(app) : app = Nothing
+                            System.IO.File.WriteAllText(path_honnin_dev & "\jou_time.txt", Join(fa, ",") & Environment.NewLine, System.Text.Encoding.Default)
+                            System.IO.File.WriteAllText(path_honnin_dev & "\jou_name.txt", Join(ff, ",") & Environment.NewLine, System.Text.Encoding.Default)
                             Exit Sub
                         End If
                     End Try
@@ -643,6 +661,9 @@ Partial Public Class Form82
 
                         result = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         If (result = DialogResult.OK) Then
+                            If Not app Is Nothing Then app.Quit() : System.Runtime.InteropServices.Marshal.ReleaseComObject(app) : app = Nothing
+                            System.IO.File.WriteAllText(path_honnin_dev & "\gad_time.txt", Join(fa, ",") & Environment.NewLine, System.Text.Encoding.Default)
+                            System.IO.File.WriteAllText(path_honnin_dev & "\gad_name.txt", Join(ff, ",") & Environment.NewLine, System.Text.Encoding.Default)
                             Exit Sub
                         End If
                     End Try
@@ -789,6 +810,9 @@ Partial Public Class Form82
 
                         result = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         If (result = DialogResult.OK) Then
+                            If Not app Is Nothing Then app.Quit() : System.Runtime.InteropServices.Marshal.ReleaseComObject(app) : app = Nothing
+                            System.IO.File.WriteAllText(path_honnin_dev & "\tst_time.txt", Join(fa, ",") & Environment.NewLine, System.Text.Encoding.Default)
+                            System.IO.File.WriteAllText(path_honnin_dev & "\tst_name.txt", Join(ff, ",") & Environment.NewLine, System.Text.Encoding.Default)
                             Exit Sub
                         End If
                     End Try
