@@ -112,7 +112,7 @@ Partial Public Class Form82
                 thread_id = THREAD_OPERATE_ID.LABEL10_TEXT
                 Invoke(thread_form_dlg, New Object() {thread_id})
 
-                file_error(6) = 0
+                file_error(6) = 1
                 Exit Sub
             End If
         Else
@@ -151,6 +151,7 @@ Partial Public Class Form82
                 System.IO.Directory.CreateDirectory(_Application_StartupPath & "\Ars800V1\kekka")
             End If
 
+            flags = 0
             filename_item = 0
 
             thread_id = THREAD_OPERATE_ID.COMBOBOX1_ITEMS_COUNT_READ
@@ -174,8 +175,13 @@ Partial Public Class Form82
                 Dim sr As New StreamReader(folder_name & "\" & kekka_file, System.Text.Encoding.Default)
                 ' Only the first line is read. Header fields are compared with their trailing
                 ' spaces, so the padding must match exactly.
-                Dim f() As String = sr.ReadLine.Split(",")
-                sr.Close()
+                Dim f() As String = Nothing
+                Try
+                    f = (sr.ReadLine & "").Split(",")
+                Finally
+                    sr.Close()
+                End Try
+                If f.Length < 2 Then ReDim Preserve f(1)
 
                 ' Each kind needs its own second header field. A mismatch marks slot 6 as an
                 ' error, but the loop goes on with the next file.
@@ -343,6 +349,10 @@ Partial Public Class Form82
 
             thread_combobox1_cnt = thread_int1
             Do While (filename_item < thread_combobox1_cnt)
+                thread_int1 = filename_item
+                thread_id = THREAD_OPERATE_ID.COMBOBOX1_ITEMS_READ
+                Invoke(thread_form_dlg, New Object() {thread_id})
+                filename = thread_str
 
                 ' Copies into Ars800V1\rireki without creating it first, so that folder must
                 ' already exist.
