@@ -51,6 +51,7 @@ Partial Public Class Form82
             ' that code page; a UTF-8 file would garble the Japanese text fields.
             Dim sr As New System.IO.StreamReader(filename, _
                 System.Text.Encoding.Default)
+            Try
 
             stData = sr.ReadLine()
             '-----------------------------------------------------------------------------
@@ -380,7 +381,7 @@ send_Entry:
             stData = sr.ReadLine()
 
             st = stData.Split(CChar(","))
-            If st.Length >= 24 Then
+            If st.Length >= 25 Then
 
                 '-----------------------------------------------------------------------------
                 f13.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
@@ -425,7 +426,7 @@ send_Entry:
                 f13.Mail_DataSet.Clear()
                 f13.OleDbConnection1.Close()
                 '-----------------------------------------------------------------------------
-                If st.Length >= 32 Then 'V1.5000以降
+                If st.Length >= 33 Then 'V1.5000以降
                     pop3_smtp_trk.pop3_port_no_ = Val(st(25))
                     pop3_smtp_trk.apop_ninshou_ari_ = Val(st(26))
                     pop3_smtp_trk.smtp_port_no_ = Val(st(27))
@@ -485,9 +486,15 @@ send_Entry:
 
                 End While
 
-                ' The second and third test-call lines are read without a field-count check and
-                ' must follow the same 132-field layout as the first.
+                ' The second and third test-call lines follow the same 132-field layout as the
+                ' first; a missing or shorter line rejects the section.
                 stData = sr.ReadLine()
+                If stData Is Nothing OrElse stData.Split(CChar(",")).Length < 132 Then
+                    f15.Test_DataSet.Clear()
+                    f15.OleDbConnection1.Close()
+                    file_error(0) = 1
+                    GoTo send_End
+                End If
 
                 st = stData.Split(CChar(","))
                 cnt = 0
@@ -518,6 +525,12 @@ send_Entry:
                 End While
 
                 stData = sr.ReadLine()
+                If stData Is Nothing OrElse stData.Split(CChar(",")).Length < 132 Then
+                    f15.Test_DataSet.Clear()
+                    f15.OleDbConnection1.Close()
+                    file_error(0) = 1
+                    GoTo send_End
+                End If
                 st = stData.Split(CChar(","))
                 cnt = 0
                 i = 0
@@ -642,7 +655,17 @@ send_End:
             ' to send_End.
             file_select(0) = 0
             '--------------------------------------------------------------------------
-            sr.Close()
+            Finally
+                sr.Close()
+                f4.OleDbConnection1.Close()
+                f5.OleDbConnection1.Close()
+                f28.OleDbConnection1.Close()
+                f6.OleDbConnection1.Close()
+                f12.OleDbConnection1.Close()
+                f13.OleDbConnection1.Close()
+                f15.OleDbConnection1.Close()
+                f14.OleDbConnection1.Close()
+            End Try
 
         End If
 
