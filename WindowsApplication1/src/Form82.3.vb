@@ -55,8 +55,8 @@ Partial Public Class Form82
             Dim stBuffer As String = sr.ReadLine()
             ' The header is "ARS-800 ", "DATA_TOUROKU", version. The first field must keep its
             ' trailing space to match.
-            data = stBuffer.Split(CType(",", Char))
-            If data(0) = "ARS-800 " And data(1) = "DATA_TOUROKU" Then
+            data = (stBuffer & "").Split(CType(",", Char))
+            If data(0) = "ARS-800 " AndAlso data(1) = "DATA_TOUROKU" Then
 
                 stBuffer = sr.ReadLine()
                 thread_id = 33
@@ -80,6 +80,7 @@ Partial Public Class Form82
                         thread_id = 0
                         Me.Invoke(thread_form_dlg, thread_id)
                         file_error(0) = 1
+                        sr.Close()
                         Exit Sub
                 End Select
                 ' Version 3 and anything above share the last value.
@@ -102,22 +103,22 @@ Partial Public Class Form82
                 ' adds rows. The tables must already hold the rows used: one here, 36 for the test
                 ' calls and 10 for the remote settings.
                 f4.設定Adapter1.Fill(DirectCast(f4.Kaisen_DataSet, System.Data.DataSet), "回線設定")
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' The three board lines are stored whole as raw text and need exactly 12 fields
                 ' each, like the line-settings line that follows. This table is filled before the
                 ' checks, so each failure branch below must clear and close what it opened.
                 If data.Length = 12 Then
                     f4.Kaisen_DataSet.Tables("回線設定").Rows(0).Item("ボード１") = stBuffer
                     stBuffer = sr.ReadLine()
-                    data = stBuffer.Split(CType(",", Char))
+                    data = (stBuffer & "").Split(CType(",", Char))
                     If data.Length = 12 Then
                         f4.Kaisen_DataSet.Tables("回線設定").Rows(0).Item("ボード２") = stBuffer
                         stBuffer = sr.ReadLine()
-                        data = stBuffer.Split(CType(",", Char))
+                        data = (stBuffer & "").Split(CType(",", Char))
                         If data.Length = 12 Then
                             f4.Kaisen_DataSet.Tables("回線設定").Rows(0).Item("ボード３") = stBuffer
                             stBuffer = sr.ReadLine()
-                            data = stBuffer.Split(CType(",", Char))
+                            data = (stBuffer & "").Split(CType(",", Char))
                             If data.Length = 12 Then
                                 ' Val takes the leading number and gives 0 for anything else:
                                 ' "12abc" becomes 12 and "" becomes 0. A malformed numeric field
@@ -173,7 +174,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' The oldest layout has 29 fields and the others 31. The newer layout adds 追っかけ at
                 ' 16 and タイムスタンプ at 30, and changes the order of the one-touch recording fields.
                 ' Use the branch that matches the version when moving a field.
@@ -245,7 +246,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' 35 fields: 2 leading, four answers of 6 fields each, then 9 trailing. Answer n
                 ' starts at 2 + 6(n-1); for example, answer 3 uses 14 to 19 (dial value, message,
                 ' name, target, time answer, mail answer).
@@ -303,7 +304,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 If data.Length = 12 Then
                     f6.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
                     f6.着信Adapter1.Fill(DirectCast(f6.Chakusin_DataSet, System.Data.DataSet), "着信設定")
@@ -329,7 +330,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' The oldest layout has 22 fields. Newer ones add a login password at 22, which is
                 ' written only when version_sel is not 0.
                 If (version_sel = 0 And data.Length = 22) Or (version_sel <> 0 And data.Length = 23) Then
@@ -373,7 +374,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' Field counts by version: 8 for 0, 23 for 1, 24 for 2 and 3. In the oldest
                 ' layout, 受信間隔時間 and SMTP使用 are at 6 and 7; in the newer layout those positions
                 ' hold the resend settings and SMTP使用 moves to 10.
@@ -440,7 +441,7 @@ Partial Public Class Form82
                 cnt = 0
                 cnt1 = 0
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' 396 = 36 rows × 11 fields. Row n uses fields 11n to 11n+10; for example, row 2
                 ' uses 22 to 32.
                 If data.Length = 396 Then
@@ -472,7 +473,7 @@ Partial Public Class Form82
                     GoTo L1000
                 End If
                 stBuffer = sr.ReadLine()
-                data = stBuffer.Split(CType(",", Char))
+                data = (stBuffer & "").Split(CType(",", Char))
                 ' 20 fields = 10 rows × (ＩＤ, 名前). Row k takes fields 2k and 2k+1.
                 If data.Length = 20 Then
                     f14.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
@@ -513,7 +514,7 @@ Partial Public Class Form82
                 ' read must already be the end marker.
                 stBuffer = sr.ReadLine()
                 If version_sel = 0 Then
-                    data = stBuffer.Split(CType(",", Char))
+                    data = (stBuffer & "").Split(CType(",", Char))
                     If data.Length = 4 Then
                         stBuffer = sr.ReadLine()
                     Else
@@ -558,6 +559,7 @@ L1000:
                 thread_id = 0
                 Me.Invoke(thread_form_dlg, thread_id)
                 file_error(0) = 1
+                sr.Close()
                 Exit Sub
             End If
         End If
