@@ -76,6 +76,7 @@ Partial Public Class Form82
         Invoke(thread_form_dlg, New Object() {thread_id})
 
         Dim sr2 As New System.IO.StreamReader(folder_name & "\kojin_.txt", System.Text.Encoding.Default)
+        Try
         line_data = sr2.ReadLine()
 
         f2.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\個人情報.mdb"
@@ -225,11 +226,13 @@ Partial Public Class Form82
         thread_id = 10
         Invoke(thread_form_dlg, New Object() {thread_id})
 
-        sr2.Close()
+        Finally
+            sr2.Close()
+        End Try
 
         Try
-            ' On failure, the update is retried once after the message closes. A second failure is
-            ' not caught.
+            ' On failure, the update is retried once after the message closes. A second failure
+            ' marks the import as failed.
             f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
         Catch ex As Exception
             Dim result As DialogResult
@@ -239,7 +242,11 @@ Partial Public Class Form82
                            MessageBoxIcon.Error)
 
             If result = DialogResult.OK Then
-                f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                Try
+                    f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                Catch ex2 As Exception
+                    file_error(1) = 1
+                End Try
             End If
 
         End Try
@@ -280,6 +287,7 @@ Partial Public Class Form82
             thread_id = 1
             Invoke(thread_form_dlg, New Object() {thread_id})
             file_error(1) = 1
+            file_select(1) = 0
 
             Dim result As DialogResult
             result = MessageBox.Show("個人情報ファイルの読込エラーです。", _
