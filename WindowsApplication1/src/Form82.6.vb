@@ -114,6 +114,7 @@ Partial Public Class Form82
                 thread_int1 = ko_gyou_max
                 thread_id = 11
                 Invoke(thread_form_dlg, thread_id)
+                sr_kojin_a.Close()
                 Exit Sub
             End If
 
@@ -251,7 +252,11 @@ Partial Public Class Form82
             Catch ex As Exception
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(ex.Message, "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
-                    f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                    Try
+                        f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                    Catch ex2 As Exception
+                        file_error(1) = 1
+                    End Try
                 End If
             End Try
 
@@ -290,6 +295,7 @@ Partial Public Class Form82
                 thread_id = 1
                 Invoke(thread_form_dlg, thread_id)
                 file_error(1) = 1
+                file_select(1) = 0
 
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("個人情報ファイルの読込エラーです", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
@@ -316,6 +322,7 @@ Partial Public Class Form82
                 file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("個人－グループ設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
+                    sr_kogrp_a.Close()
                     Exit Sub
                 End If
             End If
@@ -389,7 +396,11 @@ Partial Public Class Form82
             Catch ex As Exception
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(ex.Message, "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
-                    f45.個人_グループAdapter.Update(f45.個人_グループDataSet.個人_グループ)
+                    Try
+                        f45.個人_グループAdapter.Update(f45.個人_グループDataSet.個人_グループ)
+                    Catch ex2 As Exception
+                        file_error(1) = 1
+                    End Try
                 End If
             End Try
 
@@ -403,6 +414,7 @@ Partial Public Class Form82
                 thread_str = "エラー"
                 thread_id = 1
                 Invoke(thread_form_dlg, thread_id)
+                file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("個人－グループ設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
                     Exit Sub
@@ -427,6 +439,7 @@ Partial Public Class Form82
                 file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("グループ設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
+                    sr_group_a.Close()
                     Exit Sub
                 End If
             End If
@@ -507,6 +520,7 @@ Partial Public Class Form82
                 file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("ワンタッチ設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
+                    sr_touch_a.Close()
                     Exit Sub
                 End If
             End If
@@ -637,6 +651,7 @@ Partial Public Class Form82
                 file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("タイマー設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
+                    sr_timer_a.Close()
                     Exit Sub
                 End If
             End If
@@ -648,10 +663,9 @@ Partial Public Class Form82
             Do Until sLine_timer_a Is Nothing
 
                 a = sLine_timer_a.Split(",")
-                ' Only "more than 13 fields" is checked here. Fields 14 and 15 are read as well,
-                ' then one more field from 16 on for each one-touch entry. A line therefore needs
-                ' 16 fields plus the count given in field 2.
-                If a.Length > 13 Then
+                ' Fields 14 and 15 are read as well, then one more field from 16 on for each one-touch
+                ' entry given in field 2.
+                If a.Length > 15 Then
                     Dim touch_grp_cnt As Integer
                     Dim grp_cnt As Integer
                     Dim one_grp_str As String
@@ -659,8 +673,8 @@ Partial Public Class Form82
                     Dim setumei_moji As StringBuilder
 
                     ' Rows are addressed by the running line count gyou, not by the timer number
-                    ' in field 0, so lines must come in table order. A malformed line resets gyou
-                    ' to 0, and the lines after it write from row 0 again.
+                    ' in field 0, so lines must come in table order. A malformed line still takes
+                    ' its place in the count, so the lines after it keep their own rows.
                     f41.タイマー内容DataSet.Tables("タイマー内容").Rows(gyou).Item("タイマー番号") = Val(a(0))
                     f41.タイマー内容DataSet.Tables("タイマー内容").Rows(gyou).Item("タイマー名") = a(1)
 
@@ -733,7 +747,6 @@ Partial Public Class Form82
                     If "Fentebex Ars-800 file name : timer_a.txt  end" = sLine_timer_a Then
                         Exit Do
                     Else
-                        gyou = 0
                         file_error(0) = 1
                     End If
                 End If
@@ -773,6 +786,7 @@ Partial Public Class Form82
                 file_select(1) = 0
                 Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("情報別設定ファイルの読込エラーです。", "エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 If result = System.Windows.Forms.DialogResult.OK Then
+                    sr_jouho_a.Close()
                     Exit Sub
                 End If
             End If
