@@ -45,6 +45,11 @@ Partial Public Class Form82
                 ' The third argument opens the workbook read-only.
                 xls_file.Workbooks.Open(folder_name & "\" & kojin_file_xls, , True)
             Catch ex As Exception
+                If (xls_file IsNot Nothing) Then
+                    xls_file.Quit()
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(xls_file)
+                    xls_file = Nothing
+                End If
                 Dim dr As DialogResult = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If dr = System.Windows.Forms.DialogResult.OK Then
                     ' An open failure clears all seven file selections, not just this one.
@@ -128,6 +133,7 @@ Partial Public Class Form82
             xls_bk = Nothing
             xls_file = Nothing
 
+            Try
             xls_file = CreateObject("Excel.Application")
             xls_file.Workbooks.Open(folder_name & "\" & kojin_file_xls, , True)
             xls_file.Visible = False
@@ -284,6 +290,7 @@ Partial Public Class Form82
 
             thread_id = 10
             Invoke(Me.thread_form_dlg, thread_id)
+            Finally
 
             If (xls_bk IsNot Nothing) Then
                 Try
@@ -319,16 +326,21 @@ Partial Public Class Form82
             xls_sheet = Nothing
             xls_bk = Nothing
             xls_file = Nothing
+            End Try
 
 
-            ' A failed save is tried once more after the error dialog. A second failure is not
-            ' caught here.
+            ' A failed save is tried once more after the error dialog. A second failure marks the
+            ' import as failed.
             Try
                 f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
             Catch ex As Exception
                 Dim dr As DialogResult = MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If dr = System.Windows.Forms.DialogResult.OK Then
-                    f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                    Try
+                        f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+                    Catch ex2 As Exception
+                        file_error(1) = 1
+                    End Try
                 End If
             End Try
 
@@ -364,6 +376,7 @@ Partial Public Class Form82
                 thread_id = 1
                 Invoke(Me.thread_form_dlg, thread_id)
                 file_error(1) = 1
+                file_select(1) = 0
                 Dim dr As DialogResult = MessageBox.Show("個人情報ファイルの読込エラーです", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If dr = System.Windows.Forms.DialogResult.OK Then
                     Exit Sub
@@ -402,6 +415,7 @@ Partial Public Class Form82
 
         Dim strm As New StreamReader(folder_name & "\mails_.txt", _
                            System.Text.Encoding.Default)
+        Try
         ''１行目読み込み
         Dim line As String = strm.ReadLine()
         thread_id = 35
@@ -415,7 +429,7 @@ Partial Public Class Form82
         While line IsNot Nothing
             ' A line with no commas splits into one field and counts as malformed.
             Dim arraw() = line.Split(","c)
-            If arraw.Length = 5 Then
+            If arraw.Length = 5 AndAlso Val(arraw(0)) >= 1 AndAlso Val(arraw(0)) <= f17.メール内容_DataSet.Tables("メール").Rows.Count Then
                 ' Field 0 is a 1-based row number into the filled table, so "3" updates the third
                 ' existing row. No new rows are ever added.
                 f17.メール内容_DataSet.Tables("メール").Rows(Val(arraw(0)) - 1).Item("メール名") = arraw(1)
@@ -450,8 +464,9 @@ Partial Public Class Form82
                 f17.メール内容_DataSet.Tables("メール").Rows(Val(arraw(0)) - 1).Item("添付　メールアドレス") = 0
                 f17.メール内容_DataSet.Tables("メール").Rows(Val(arraw(0)) - 1).Item("添付　ＵＲＬ") = 0
             Else
-                ' A line without exactly five comma-separated fields only raises the flag, and
-                ' reading goes on. Any flagged line blocks the save below. A comma inside the
+                ' A line without exactly five comma-separated fields, or with a row number outside
+                ' the table, only raises the flag, and reading goes on. Any flagged line blocks the
+                ' save below. A comma inside the
                 ' subject or body changes the field count.
                 file_error(4) = 1
             End If
@@ -479,7 +494,9 @@ Partial Public Class Form82
         f17.メール内容_DataSet.Clear()
         f17.OleDbConnection1.Close()
         file_select(4) = 0
-        strm.Close()
+        Finally
+            strm.Close()
+        End Try
         If (flags = 0) Then
             Dim dr As DialogResult = MessageBox.Show("メール設定のファイルが見つかりませんでした", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If dr = System.Windows.Forms.DialogResult.OK Then
