@@ -22,11 +22,12 @@ Partial Public Class Form82
         End If
         flags = 2
         Dim fstream As New StreamReader(folder_name & "\mails_a.txt", System.Text.Encoding.Default)
+        Try
         ' テキストを全部読み込む
         Dim data As String = fstream.ReadLine()
-        Dim date_line() As String = data.Split(",")
+        Dim date_line() As String = If(data, "").Split(",")
         ' The header must match both fields exactly, including the trailing spaces in each.
-        If (date_line(0) = "ARS-800 " And date_line(1) = "DATA_MAILS  ") Then
+        If (date_line.Length > 1 AndAlso date_line(0) = "ARS-800 " AndAlso date_line(1) = "DATA_MAILS  ") Then
             data = fstream.ReadLine
             thread_id = 36
             Me.Invoke(Me.thread_form_dlg, thread_id)
@@ -111,7 +112,18 @@ Partial Public Class Form82
             f17.OleDbConnection1.Close()
             file_select(4) = 0
             fstream.Close()
+        Else
+            thread_str = "エラー"
+            thread_id = 5
+            Me.Invoke(Me.thread_form_dlg, thread_id)
+            file_error(4) = 1
+            file_select(4) = 0
+            thread_id = 22
+            Me.Invoke(Me.thread_form_dlg, thread_id)
         End If
+        Finally
+            fstream.Close()
+        End Try
         If flags = 0 Then
             Dim dlg_result As DialogResult = MessageBox.Show("メール設定のファイルが見つかりませんでした", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If dlg_result = Windows.Forms.DialogResult.OK Then
@@ -152,6 +164,11 @@ Partial Public Class Form82
             file_select(6) = 0
 
             file_error(4) = 1
+            If Not exl Is Nothing Then
+                exl.Quit()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(exl)
+                exl = Nothing
+            End If
             Dim dlg_result As DialogResult = MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If dlg_result = Windows.Forms.DialogResult.OK Then
                 Exit Sub
@@ -333,6 +350,7 @@ Partial Public Class Form82
         End If
         flags = 1
         Dim fstream As New StreamReader(folder_name & "\pbell_.txt", System.Text.Encoding.Default)
+        Try
         ' テキストを全部読み込む
         Dim data As String = fstream.ReadLine()
         thread_id = 37
@@ -378,6 +396,10 @@ Partial Public Class Form82
         f16.OleDbConnection1.Close()
         file_select(3) = 0
         fstream.Close()
+        Finally
+            fstream.Close()
+            f16.OleDbConnection1.Close()
+        End Try
         If flags = 0 Then
             Dim dlg_result As DialogResult = MessageBox.Show("ポケベル設定のファイルが見つかりませんでした", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
             If dlg_result = Windows.Forms.DialogResult.OK Then
@@ -403,8 +425,8 @@ Partial Public Class Form82
         Dim fstream As New StreamReader(folder_name & "\pbell_a.txt", System.Text.Encoding.Default)
         ' テキストを全部読み込む
         Dim data As String = fstream.ReadLine()
-        Dim date_line() As String = data.Split(",")
-        If (date_line(0) = "ARS-800 " And date_line(1) = "DATA_POKBELL") Then
+        Dim date_line() As String = If(data, "").Split(",")
+        If (date_line.Length > 1 AndAlso date_line(0) = "ARS-800 " AndAlso date_line(1) = "DATA_POKBELL") Then
             data = fstream.ReadLine
             thread_id = 37
             Me.Invoke(Me.thread_form_dlg, thread_id)
@@ -462,6 +484,7 @@ Partial Public Class Form82
             file_select(3) = 0
             thread_id = 20
             Me.Invoke(Me.thread_form_dlg, thread_id)
+            fstream.Close()
         End If
         If flags = 0 Then
             Dim dlg_result As DialogResult = MessageBox.Show("ポケベル設定のファイルが見つかりませんでした", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
