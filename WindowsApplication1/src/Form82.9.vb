@@ -34,6 +34,16 @@ Partial Public Class Form82
             file_select(6) = 0
             file_error(3) = 1
 
+            If Not (objComExcel Is Nothing) Then
+                Try
+                    objComExcel.Quit()
+                Catch
+                End Try
+                Do While Runtime.InteropServices.Marshal.ReleaseComObject(objComExcel) > 0
+                Loop
+                objComExcel = Nothing
+            End If
+
             Dim result As DialogResult = _
                 MessageBox.Show("Ｅｘｃｅｌのオープンエラーです。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Hand)
 
