@@ -26,7 +26,7 @@ Public Class Form83
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Val gives 0 for empty or non-numeric text, so such input falls into the invalid branch.
         ' Accepted values run from 1 to group_set_suu.
-        If Not (Val(Trim(TextBox1.Text)) = 0) Then
+        If Val(Trim(TextBox1.Text)) >= 1 AndAlso Val(Trim(TextBox1.Text)) = Int(Val(Trim(TextBox1.Text))) Then
             If group_set_suu >= Val(Trim(TextBox1.Text)) Then
                 kojin_kensaku_suu = Val(Trim(TextBox1.Text))
                 Me.Close()
