@@ -48,7 +48,7 @@ Public Class Form9
         If System.IO.File.Exists(f_name) Then
             '結果ファイル作成されていた
 
-            Dim cr As System.IO.StreamReader = New System.IO.StreamReader(f_name, System.Text.Encoding.Default)
+            Using cr As System.IO.StreamReader = New System.IO.StreamReader(f_name, System.Text.Encoding.Default)
             Dim inputstring As String = cr.ReadLine()
 
             Dim name() As String
@@ -183,6 +183,7 @@ Public Class Form9
             End While
 
             cr.Close()
+            End Using
 
             ' print_select_mode ends as 0 to 3: 1 when index.txt exists, plus 2 when test_a.txt
             ' exists, whether or not either file holds rows.
@@ -196,7 +197,7 @@ Public Class Form9
 
 
         If System.IO.File.Exists(f_name) Then
-            Dim cr As System.IO.StreamReader = New System.IO.StreamReader(f_name, System.Text.Encoding.Default)
+            Using cr As System.IO.StreamReader = New System.IO.StreamReader(f_name, System.Text.Encoding.Default)
             Dim inputstring As String = cr.ReadLine()
 
 
@@ -319,6 +320,7 @@ Public Class Form9
             End While
 
             cr.Close()
+            End Using
 
             print_select_mode = print_select_mode + 2
 
@@ -494,6 +496,9 @@ Public Class Form9
                 file_e_chk = "SYUKEI" & fname & ".TXT"
                 file_z_chk = "KOKE" & fname & ".TXT"
 
+                file_j_name = ""
+                file_s_name = ""
+                file_k_name = ""
                 For j = 0 To ComboBox1.Items.Count - 1
                     fname = ComboBox1.Items(j)
 
