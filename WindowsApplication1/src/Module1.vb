@@ -1890,17 +1890,16 @@ Module Module1
             Dim itemX As ListViewItem = DirectCast(x, ListViewItem)
             Dim itemY As ListViewItem = DirectCast(y, ListViewItem)
 
-            ' The table entry is stored into _mode, not just used for this call. After any
-            ' comparison, Mode reports the last column's table mode. A later column past the end
-            ' of the table then compares with that leftover mode, not the one given to the
-            ' constructor.
+            ' The table entry is used for this call only and does not change _mode. A column past
+            ' the end of the table compares with _mode.
+            Dim colMode As ComparerMode = _mode
             If _columnModes IsNot Nothing AndAlso _columnModes.Length > _column Then
-                _mode = _columnModes(_column)
+                colMode = _columnModes(_column)
             End If
 
             ' SubItems(_column) raises ArgumentOutOfRangeException for an item with fewer
             ' sub-items than _column + 1.
-            Select Case _mode
+            Select Case colMode
                 Case ComparerMode.String
                     ' This comparison is culture-sensitive under the current culture, not ordinal.
                     ' Empty text sorts before any other text.
