@@ -808,6 +808,8 @@ cancel3:
             DB_dst = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\new_個人情報.mdb"
             Try
                 JE.CompactDatabase(DB_src, DB_dst)
+                System.IO.File.Copy(_Application_StartupPath + "\new_個人情報.mdb", _Application_StartupPath + "\個人情報.mdb", True)
+                System.IO.File.Delete(_Application_StartupPath + "\new_個人情報.mdb")
             Catch ex As Exception
             End Try
         End If
@@ -822,6 +824,8 @@ cancel3:
             DB_dst = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\new_個人グループ.mdb"
             Try
                 JE.CompactDatabase(DB_src, DB_dst)
+                System.IO.File.Copy(_Application_StartupPath + "\new_個人グループ.mdb", _Application_StartupPath + "\個人グループ.mdb", True)
+                System.IO.File.Delete(_Application_StartupPath + "\new_個人グループ.mdb")
             Catch ex As Exception
             End Try
         End If
@@ -1222,8 +1226,8 @@ cancel3:
 
     ''' <summary>
     ''' Fills Ars800V1 from folder_name through file_load, then copies fifteen databases from
-    ''' folder_name into the startup folder. The two-argument File.Copy does not overwrite, so an
-    ''' existing database raises IOException and stops the remaining copies.
+    ''' folder_name into the startup folder. Each copy overwrites an existing database of the same
+    ''' name.
     ''' </summary>
     Public Sub file_load_1()
         System.IO.Directory.CreateDirectory(_Application_StartupPath + "\Ars800V1")
@@ -1235,67 +1239,67 @@ cancel3:
         Dim file_path1 As String
         file_path1 = folder_name + "\設定.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\設定.mdb", tensousaki_name1 + "\設定.mdb")
+            System.IO.File.Copy(folder_name + "\設定.mdb", tensousaki_name1 + "\設定.mdb", True)
         End If
 
         file_path1 = folder_name + "\個人情報.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\個人情報.mdb", tensousaki_name1 + "\個人情報.mdb")
+            System.IO.File.Copy(folder_name + "\個人情報.mdb", tensousaki_name1 + "\個人情報.mdb", True)
         End If
         file_path1 = folder_name + "\グループ設定.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\グループ設定.mdb", tensousaki_name1 + "\グループ設定.mdb")
+            System.IO.File.Copy(folder_name + "\グループ設定.mdb", tensousaki_name1 + "\グループ設定.mdb", True)
         End If
         file_path1 = folder_name + "\個人グループ.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\個人グループ.mdb", tensousaki_name1 + "\個人グループ.mdb")
+            System.IO.File.Copy(folder_name + "\個人グループ.mdb", tensousaki_name1 + "\個人グループ.mdb", True)
         End If
 
         file_path1 = folder_name + "\ワンタッチ.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\ワンタッチ.mdb", tensousaki_name1 + "\ワンタッチ.mdb")
+            System.IO.File.Copy(folder_name + "\ワンタッチ.mdb", tensousaki_name1 + "\ワンタッチ.mdb", True)
         End If
         file_path1 = folder_name + "\ワンタッチワーク.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\ワンタッチワーク.mdb", tensousaki_name1 + "\ワンタッチワーク.mdb")
+            System.IO.File.Copy(folder_name + "\ワンタッチワーク.mdb", tensousaki_name1 + "\ワンタッチワーク.mdb", True)
         End If
         file_path1 = folder_name + "\ワンタッチ通知.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\ワンタッチ通知.mdb", tensousaki_name1 + "\ワンタッチ通知.mdb")
+            System.IO.File.Copy(folder_name + "\ワンタッチ通知.mdb", tensousaki_name1 + "\ワンタッチ通知.mdb", True)
         End If
         file_path1 = folder_name + "\メール.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\メール.mdb", tensousaki_name1 + "\メール.mdb")
+            System.IO.File.Copy(folder_name + "\メール.mdb", tensousaki_name1 + "\メール.mdb", True)
         End If
         file_path1 = folder_name + "\マニュアル.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\マニュアル.mdb", tensousaki_name1 + "\マニュアル.mdb")
+            System.IO.File.Copy(folder_name + "\マニュアル.mdb", tensousaki_name1 + "\マニュアル.mdb", True)
         End If
         file_path1 = folder_name + "\ポケベル.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\ポケベル.mdb", tensousaki_name1 + "\ポケベル.mdb")
+            System.IO.File.Copy(folder_name + "\ポケベル.mdb", tensousaki_name1 + "\ポケベル.mdb", True)
         End If
         file_path1 = folder_name + "\タイマー.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\タイマー.mdb", tensousaki_name1 + "\タイマー.mdb")
+            System.IO.File.Copy(folder_name + "\タイマー.mdb", tensousaki_name1 + "\タイマー.mdb", True)
         End If
         file_path1 = folder_name + "\PC2004_00.ars"
         file_path1 = folder_name + "\ＰＣ用設定.mdb"
         file_path1 = folder_name + "\情報別.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\情報別.mdb", tensousaki_name1 + "\情報別.mdb")
+            System.IO.File.Copy(folder_name + "\情報別.mdb", tensousaki_name1 + "\情報別.mdb", True)
         End If
         file_path1 = folder_name + "\情報別通知.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\情報別通知.mdb", tensousaki_name1 + "\情報別通知.mdb")
+            System.IO.File.Copy(folder_name + "\情報別通知.mdb", tensousaki_name1 + "\情報別通知.mdb", True)
         End If
         file_path1 = folder_name + "\通知結果.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\通知結果.mdb", tensousaki_name1 + "\通知結果.mdb")
+            System.IO.File.Copy(folder_name + "\通知結果.mdb", tensousaki_name1 + "\通知結果.mdb", True)
         End If
         file_path1 = folder_name + "\履歴結果.mdb"
         If System.IO.File.Exists(file_path1) = True Then
-            System.IO.File.Copy(folder_name + "\履歴結果.mdb", tensousaki_name1 + "\履歴結果.mdb")
+            System.IO.File.Copy(folder_name + "\履歴結果.mdb", tensousaki_name1 + "\履歴結果.mdb", True)
         End If
     End Sub
     Public Sub file_load()
