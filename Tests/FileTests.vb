@@ -248,4 +248,26 @@ Public Class FileTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MessageImportPassesOverAShortWaveName()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "msgimport_" & Guid.NewGuid().ToString("N"))
+        Dim honnin = IO.Path.Combine(Startup, "Ars800V1/message/uLow/honnin")
+        IO.Directory.CreateDirectory(dir)
+        Try
+            ' Form16's CSV import of the 本人確認 messages 1 and 2; the source folder also holds a.wav.
+            For Each f In {"a.wav", "honnin1.wav", "hon_name.txt"} : IO.File.WriteAllText(IO.Path.Combine(dir, f), "") : Next
+            file_msg_menu(0) = 1 : file_msg_koumoku(0, 0) = 1 : file_msg_koumoku(0, 1) = 1 : file_form(2) = 1
+            Using f16 As New Form16
+                f16.message_fileselect(dir)
+            End Using
+            Assert.True(IO.File.Exists(IO.Path.Combine(honnin, "honnin1.wav")))
+        Finally
+            Array.Clear(file_msg_menu, 0, file_msg_menu.Length)
+            Array.Clear(file_msg_koumoku, 0, file_msg_koumoku.Length)
+            Array.Clear(file_form, 0, file_form.Length)
+            f43.message_folder_clr()
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
 End Class
