@@ -203,4 +203,52 @@ Public Class HolderTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Information 1's recipient 1 lists group 1000 of 12 members and has a limit (field 7) of 9: Form30's recount,
+    ''' as Form93 runs it after saving, sets the total (field 8) to 12 and keeps the smaller limit.
+    ''' </summary>
+    <Fact>
+    Public Sub InformationRecountKeepsALimitBelowTheNewTotal()
+        f27.OleDbConnection1.ConnectionString = Mdb("グループ設定.mdb")
+        f9.OleDbConnection1.ConnectionString = Mdb("情報別.mdb")
+        Dim group As DataRow = Nothing, saved_group() As Object = Nothing, saved_setting As Object = Nothing, saved_list() As Object = Nothing
+        Try
+            f27.グループ内容DataSet.Clear() : f27.グループ情報内容Adapter1.Fill(f27.グループ内容DataSet, "グループ設定")
+            group = f27.グループ内容DataSet.Tables("グループ設定").Rows(999)
+            saved_group = group.ItemArray
+            group("個人情報数") = 12
+            f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
+            f27.グループ内容DataSet.Clear()
+            f9.情報別設定DataSet.Clear() : f9.情報別設定Adapter1.Fill(f9.情報別設定DataSet, "情報別設定")
+            f9.情報別グループDataSet.Clear() : f9.情報別グループAdapter1.Fill(f9.情報別グループDataSet, "情報別グループ")
+            saved_setting = f9.情報別設定DataSet.Tables("情報別設定").Rows(0)("通知先１設定")
+            saved_list = f9.情報別グループDataSet.Tables("情報別グループ").Rows(0).ItemArray
+            f9.情報別設定DataSet.Tables("情報別設定").Rows(0)("通知先１設定") = "1,1,1,1,1,1,1,9,0,6,71"
+            f9.情報別グループDataSet.Tables("情報別グループ").Rows(0)("通知先１　グループ設定数") = 1
+            f9.情報別グループDataSet.Tables("情報別グループ").Rows(0)("通知先１　フィールド１") = "1000"
+            f9.情報別グループDataSet.Tables("情報別グループ").Rows(0)("通知先１　フィールド２") = ""
+            f9.情報別設定Adapter1.Update(f9.情報別設定DataSet, "情報別設定")
+            f9.情報別グループAdapter1.Update(f9.情報別グループDataSet, "情報別グループ")
+            f9.情報別設定DataSet.Clear() : f9.情報別グループDataSet.Clear()
+
+            f51.jouhou_all_group_kojin_keisan()
+            f9.情報別設定Adapter1.Fill(f9.情報別設定DataSet, "情報別設定")
+            Assert.Equal("1,1,1,1,1,1,1,9,12,6,71", f9.情報別設定DataSet.Tables("情報別設定").Rows(0)("通知先１設定"))
+        Finally
+            f9.情報別設定DataSet.Clear() : f9.情報別設定Adapter1.Fill(f9.情報別設定DataSet, "情報別設定")
+            f9.情報別グループDataSet.Clear() : f9.情報別グループAdapter1.Fill(f9.情報別グループDataSet, "情報別グループ")
+            If saved_setting IsNot Nothing Then f9.情報別設定DataSet.Tables("情報別設定").Rows(0)("通知先１設定") = saved_setting
+            If saved_list IsNot Nothing Then f9.情報別グループDataSet.Tables("情報別グループ").Rows(0).ItemArray = saved_list
+            f9.情報別設定Adapter1.Update(f9.情報別設定DataSet, "情報別設定")
+            f9.情報別グループAdapter1.Update(f9.情報別グループDataSet, "情報別グループ")
+            f9.情報別設定DataSet.Clear() : f9.情報別グループDataSet.Clear()
+            f27.グループ内容DataSet.Clear() : f27.グループ情報内容Adapter1.Fill(f27.グループ内容DataSet, "グループ設定")
+            If saved_group IsNot Nothing Then
+                f27.グループ内容DataSet.Tables("グループ設定").Rows(999).ItemArray = saved_group
+                f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
+            End If
+            f27.グループ内容DataSet.Clear()
+        End Try
+    End Sub
+
 End Class
