@@ -45,4 +45,32 @@ Public Class SettingsTests
         Assert.Equal(New Object() {"pop.example.jp", 3, "587"}, again)
     End Sub
 
+    ''' <summary>パスワード設定 (Form61 with Form39 inside) saved with LAN mode off, when the screen hides the login
+    ''' password, keeps the login password stored in 設定.mdb.</summary>
+    <Fact>
+    Public Sub PasswordSettingsSavedWithLanOffKeepTheLoginPassword()
+        Dim db As New Form39, mode As Byte = lan_mode, before As Object = Nothing
+        db.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\設定.mdb"
+        Dim table As DataTable = db.Password_DataSet.Tables("パスワード")
+        Try
+            db.ﾊﾟｽﾜｰﾄﾞAdapter1.Fill(db.Password_DataSet, "パスワード")
+            before = table.Rows(0)("ログインパスワード")
+            table.Rows(0)("ログインパスワード") = "4321"
+            db.ﾊﾟｽﾜｰﾄﾞAdapter1.Update(db.Password_DataSet, "パスワード")
+            lan_mode = 0
+            Dim host As New Form61
+            host.Show()
+            DirectCast(host.MdiChildren(0), Form39).Button5.PerformClick()
+            Assert.True(host.IsDisposed)
+            db.Password_DataSet.Clear() : db.ﾊﾟｽﾜｰﾄﾞAdapter1.Fill(db.Password_DataSet, "パスワード")
+            Assert.Equal("4321", table.Rows(0)("ログインパスワード") & "")
+        Finally
+            lan_mode = mode
+            db.Password_DataSet.Clear() : db.ﾊﾟｽﾜｰﾄﾞAdapter1.Fill(db.Password_DataSet, "パスワード")
+            If before IsNot Nothing Then table.Rows(0)("ログインパスワード") = before
+            db.ﾊﾟｽﾜｰﾄﾞAdapter1.Update(db.Password_DataSet, "パスワード")
+            db.Dispose()
+        End Try
+    End Sub
+
 End Class
