@@ -41,6 +41,24 @@ Public Class PrintTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ResultListFailingOnAShortRecordLeavesItsFilesFree()
+        Dim index As String = Path.Combine(Application.StartupPath, "Ars800V1", "kekka", "index.txt")
+        Dim head As String = "ARS-800 ,DATA_INDEX  ,x,index.txt" & vbCrLf
+        Dim selectMode As Integer = print_select_mode
+        Try
+            print_select_mode = 1
+            File.WriteAllText(index, head & "1,86400" & vbCrLf)
+            Assert.ThrowsAny(Of Exception)(Sub() f57.txt_sakusei(14))
+            File.WriteAllText(index, head & "2,86400,86460,,13,2,2" & vbCrLf)
+            f57.txt_sakusei(14)
+            Assert.Contains("通知結果番号：2", PrintText("shk_list_.txt"))
+        Finally
+            print_select_mode = selectMode
+            File.Delete(index)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Mode 7 (Form117's 印刷): timer 3 entered with one-touch 2 is printed with its name, days, times and the
     ''' one-touch entry's name, from the databases alone (Form117 leaves the one-touch and group holders empty).
