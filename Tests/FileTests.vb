@@ -101,6 +101,38 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub ExcelExportOfContactsSkipsARemovedContactBeforeThem()
+        kojin_file_xls = "kojin_.xlsx" : group_file_xls = "group_.xlsx" : ko_grp_file_xls = "kogrp_.xlsx"
+        onetouch_file_xls = "touch_.xlsx" : timer_file_xls = "timer_.xlsx" : jouhou_file_xls = "jouho_.xlsx"
+        Try
+            ' A contact with オフセット値 0 ahead of the two stored ones, as a removed contact is kept.
+            f2.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & Startup & "\個人情報.mdb"
+            f2.個人情報DataSet.Clear()
+            f2.個人_Adapter1.Fill(f2.個人情報DataSet, "個人情報")
+            f2.個人情報DataSet.Tables("個人情報").Rows.Add(New Object() {0, "0009", "削除済", "総務", 2S, "9999", "0311112222", 1S,
+                "", 0S, "", 0S, 1S, 0S, 0S, "", "", 0S, "", 0S, 0S, 0S, 0S, "", "", Nothing})
+            f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+            f2.個人情報DataSet.Clear()
+            AddContacts()
+
+            Dim xls = IO.Path.Combine(Startup, "Ars800V1/file/xls")
+            IO.Directory.CreateDirectory(xls)
+            SelectItem(1, 2)
+            Using f54 As New Form54
+                f54.ShowDialog()
+            End Using
+            Dim sheet = IO.File.ReadAllText(IO.Path.Combine(xls, "kojin_.xlsx"))
+            Assert.Contains("山田太郎", sheet)
+            Assert.Contains("鈴木花子", sheet)
+            Assert.DoesNotContain("削除済", sheet)
+        Finally
+            Array.Clear(file_select, 0, file_select.Length)
+            Array.Clear(file_form, 0, file_form.Length)
+            DeleteContacts()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MessageAudioConvertsToMuLawAndBackWithTheG711Values()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "filetests_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
