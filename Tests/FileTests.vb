@@ -133,6 +133,23 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub CsvSettingsBackupWritesTwelveTestCallsOnEachOfItsThreeLines()
+        Try
+            IO.Directory.CreateDirectory(IO.Path.Combine(Startup, "Ars800V1/file/csv"))
+            SelectItem(0, 1)
+            Using f54 As New Form54
+                f54.ShowDialog()
+            End Using
+            ' Lines 10 to 12 hold the 36 test call rows, 12 rows of 11 fields each.
+            Dim lines = IO.File.ReadAllLines(IO.Path.Combine(Startup, "Ars800V1/file/csv/shoki_.txt"), Text.Encoding.Default)
+            Assert.Equal({132, 132, 132}, lines.Skip(9).Take(3).Select(Function(l) l.Split(","c).Length).ToArray())
+        Finally
+            Array.Clear(file_select, 0, file_select.Length)
+            Array.Clear(file_form, 0, file_form.Length)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MessageAudioConvertsToMuLawAndBackWithTheG711Values()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "filetests_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
