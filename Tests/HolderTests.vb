@@ -251,4 +251,32 @@ Public Class HolderTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' PC用パスワード設定 (Form8): 設定 with a confirmation that differs from the first entry asks again and stores
+    ''' nothing for the level.
+    ''' </summary>
+    <Fact>
+    Public Sub PasswordIsNotSetWhenTheConfirmationDiffers()
+        Dim screen As New Form8
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then f.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        Try
+            screen.Show()
+            Dim master As String = screen.TextBox55.Text
+            t.Start()
+            screen.TextBox42.Text = "pass1"
+            screen.TextBox41.Text = "pass2"
+            screen.Button4.PerformClick()
+            Assert.Equal(master, screen.TextBox55.Text)
+            Assert.Equal(master, screen.PCﾊﾟｽﾜｰﾄﾞDataSet.Tables("PCﾊﾟｽﾜｰﾄﾞ").Rows(0).Item("マスターパスワード") & "")
+        Finally
+            t.Dispose()
+            screen.Dispose()
+        End Try
+    End Sub
+
 End Class
