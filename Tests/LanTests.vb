@@ -256,6 +256,41 @@ Public Class LanTests
         f45.個人_グループDataSet.Clear()
     End Sub
 
+    ''' <summary>
+    ''' The membership file sent with the contacts: person 2, without e-mail (selection 0) and listed after person 1
+    ''' with e-mail 1, goes out with both e-mail items off although its group setting has them on.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactsSentToTheDeviceKeepEMailOffForAPersonWithoutIt()
+        Assert.Equal(0, Login(Password))
+        AddPersonInGroup1()
+        f2.個人_Adapter1.Fill(f2.個人情報DataSet, "個人情報")
+        Dim persons As DataTable = f2.個人情報DataSet.Tables("個人情報")
+        persons.Rows(0)("メールアドレス　選択") = 1
+        Dim p As DataRow = persons.NewRow()
+        For Each c As DataColumn In persons.Columns
+            If Not c.AutoIncrement Then p(c) = persons.Rows(0)(c)
+        Next
+        p("管理番号") = "2" : p("名前") = "LAN2" : p("ＩＤ（認証番号）") = "2" : p("メールアドレス　選択") = 0
+        persons.Rows.Add(p)
+        f2.個人_Adapter1.Update(f2.個人情報DataSet, "個人情報")
+        f2.個人情報DataSet.Clear()
+        f27.グループ情報内容Adapter1.Fill(f27.グループ内容DataSet, "グループ設定")
+        f27.グループ内容DataSet.Tables("グループ設定").Rows(0).Item("個人情報数") = 2
+        f27.グループ情報内容Adapter1.Update(f27.グループ内容DataSet, "グループ設定")
+        f27.グループ内容DataSet.Clear()
+        f45.個人_グループAdapter.Fill(f45.個人_グループDataSet, "個人_グループ")
+        Dim m As DataRow = f45.個人_グループDataSet.Tables("個人_グループ").NewRow()
+        m("シリアル番号") = 2 : m("グループ番号") = 1 : m("個人情報") = 2 : m("個人設定") = "1,1,1,1,1,1,1"
+        f45.個人_グループDataSet.Tables("個人_グループ").Rows.Add(m)
+        f45.個人_グループAdapter.Update(f45.個人_グループDataSet, "個人_グループ")
+        f45.個人_グループDataSet.Clear()
+
+        Assert.Equal(0, Post(_p_tsuuchsaki_exp))
+        Dim sent As String = IO.Path.Combine(Application.StartupPath, "Ars800V1", "file", "ars", "tuuch_a", "kogrp_a.txt")
+        Assert.Contains("2,1,2,1,0,0,0,0,0,1", IO.File.ReadAllLines(sent, System.Text.Encoding.Default))
+    End Sub
+
     ''' <summary>Form27's record of a manual notification: group 1, by phone only.</summary>
     Private Shared Sub ManualNotificationOfGroup1()
         f8.OleDbConnection1.ConnectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & _Application_StartupPath & "\マニュアル.mdb"
