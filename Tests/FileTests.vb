@@ -150,6 +150,49 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub DeviceFormatImportKeepsTimerRowsAfterAMalformedLine()
+        Dim saved = version_sel
+        Dim timerDb = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source = " & Startup & "\タイマー.mdb"
+        Try
+            version_sel = 0
+            IO.Directory.CreateDirectory(IO.Path.Combine(Startup, "Ars800V1/file/ars"))
+            f41.OleDbConnection1.ConnectionString = timerDb
+            f41.タイマー内容DataSet.Clear()
+            f41.タイマー情報内容Adapter1.Fill(f41.タイマー内容DataSet, "タイマー内容")
+            For Each r As DataRow In f41.タイマー内容DataSet.Tables("タイマー内容").Rows
+                r("タイマー名") = "T" & r("タイマー番号")
+            Next
+            f41.タイマー情報内容Adapter1.Update(f41.タイマー内容DataSet, "タイマー内容")
+            f41.タイマー内容DataSet.Clear()
+            ' Form5's device-format export, then timer 2's line spoilt before Form16's import reads it back.
+            SelectItem(1, 3)
+            Using f54 As New Form54
+                f54.ShowDialog()
+            End Using
+            Dim path = IO.Path.Combine(Startup, "Ars800V1/file/ars/timer_a.txt")
+            Dim lines = IO.File.ReadAllLines(path, Text.Encoding.Default)
+            Assert.StartsWith("2,T2,", lines(2))
+            lines(2) = "2"
+            IO.File.WriteAllLines(path, lines, Text.Encoding.Default)
+            SelectItem(1, 3)
+            Using f82 As New Form82
+                f82.ShowDialog()
+            End Using
+            f41.OleDbConnection1.ConnectionString = timerDb
+            f41.タイマー情報内容Adapter1.Fill(f41.タイマー内容DataSet, "タイマー内容")
+            Dim names = f41.タイマー内容DataSet.Tables("タイマー内容").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("タイマー名"))).ToArray()
+            f41.タイマー内容DataSet.Clear()
+            Assert.Equal({"T1", "T3", "T4", "T5", "T6", "T7", "T8", "T9", "T10"}, names.Where(Function(x, i) i <> 1).ToArray())
+        Finally
+            version_sel = saved
+            Array.Clear(file_select, 0, file_select.Length)
+            Array.Clear(file_form, 0, file_form.Length)
+            Array.Clear(file_error, 0, file_error.Length)
+            f18.tsuuchisaki_data_initial()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MessageAudioConvertsToMuLawAndBackWithTheG711Values()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "filetests_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
