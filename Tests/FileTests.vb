@@ -193,6 +193,35 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub DeviceFormatHistoryImportCopiesEveryLogFile()
+        Dim saved = version_sel
+        Dim source = IO.Path.Combine(Startup, "Ars800V1/rireki/rireki_a")
+        Dim target = IO.Path.Combine(Startup, "Ars800V1/rireki")
+        Try
+            version_sel = 1
+            IO.Directory.CreateDirectory(source)
+            For Each logName In {"arslog.txt", "heiko.txt", "maillog.txt"}
+                IO.File.WriteAllText(IO.Path.Combine(source, logName), logName)
+                IO.File.Delete(IO.Path.Combine(target, logName))
+            Next
+            SelectItem(5, 3)
+            Using f82 As New Form82
+                f82.ShowDialog()
+            End Using
+            Assert.Equal(0, file_error(5))
+            For Each logName In {"arslog.txt", "heiko.txt", "maillog.txt"}
+                Assert.True(IO.File.Exists(IO.Path.Combine(target, logName)), logName)
+            Next
+        Finally
+            version_sel = saved
+            Array.Clear(file_select, 0, file_select.Length)
+            Array.Clear(file_form, 0, file_form.Length)
+            IO.Directory.Delete(source, True)
+            For Each logName In {"arslog.txt", "heiko.txt", "maillog.txt"} : IO.File.Delete(IO.Path.Combine(target, logName)) : Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MessageAudioConvertsToMuLawAndBackWithTheG711Values()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "filetests_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
