@@ -362,6 +362,28 @@ Public Class LanTests
         Assert.Equal("LAN", name)
     End Sub
 
+    <Fact>
+    Public Sub MonitorCaptionsTheThirdUnconfirmedCountAfterAnAnswerCount()
+        Dim m As New Form6
+        Dim before As String = kekka_ans1_name
+        kekka_ans1_name = "了解"
+        Try
+            Array.Clear(tsuuchi_mikakunin_shuukei_dsp, 0, tsuuchi_mikakunin_shuukei_dsp.Length)
+            tsuuchi_mikakunin_shuukei_dsp(0, 0, 2) = "00003"
+            m.kekka_shuukei_dsp()
+            Assert.Equal("応答", m.Label51.Text)
+            tsuuchi_mikakunin_shuukei_dsp(0, 0, 2) = ""
+            tsuuchi_mikakunin_shuukei_dsp(0, 0, 3) = "00002"
+            m.kekka_shuukei_dsp()
+            Assert.Equal("2", m.TextBox24.Text)
+            Assert.Equal("了解", m.Label51.Text)
+        Finally
+            kekka_ans1_name = before
+            Array.Clear(tsuuchi_mikakunin_shuukei_dsp, 0, tsuuchi_mikakunin_shuukei_dsp.Length)
+            m.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Form91's one-touch entry 1 with group 1 (its person on the device), then Form31 starts it as the one-touch
     ''' notification; look sees the monitor once it holds a result.

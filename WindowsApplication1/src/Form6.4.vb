@@ -193,6 +193,7 @@ Partial Public Class Form6
             Label51.Text = "応答"
             Label51.Visible = True
         ElseIf tsuuchi_mikakunin_shuukei_dsp(0, 0, 3) <> "" Or tsuuchi_mikakunin_shuukei_dsp(1, 0, 3) <> "" Then
+            Label51.Text = Trim(kekka_ans1_name)
             Label51.Visible = True
         Else
             Label51.Visible = False
